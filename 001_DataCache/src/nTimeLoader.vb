@@ -1,0 +1,719 @@
+''' <summary>
+''' Loads one employee per call into the four tables set through the properties. Set them before
+''' calling GetEmployeeTimecard. RegularHours and OvertimeHours only ever grow, so use a new
+''' instance per employee.
+''' </summary>
+Public Class nTimeLoader
+
+#Region "DECLARATIONS"
+    Private Err As New SharedServices.ErrorHandler
+    ''' <summary>
+    ''' Connection string for AddLunch.
+    ''' </summary>
+    Private conn As String
+    '
+    ' source tables for loading time
+    ' 
+    Private dtTC As Data.time_cardDataTable                 ' Total Daily hours per transfer ID ( batch from the clocks )
+    Private dtTM As Data.time_masterDataTable               ' Daily Hours per all time transfer IDs
+    Private dtTO As Data.time_offDataTable                  ' Daily Time Off
+    Private dtTT As Data.total_timeDataTable                ' Total Hours
+    Private dtTimeOff As New Data.timeoff_typesDataTable    ' Use to check Overtime on Time Off
+    Private dtWorkCodes As New Data.workcode_masterDataTable
+
+    ' 
+    ' totals
+    '
+    Private dTotRegHours As Double
+    Private dTotOvertime As Double
+
+    Private sEmployeeExportID As String
+    Private sEmployeeDefaultWorkcode As String
+    Private sEmployeeADP As String
+
+    ''' <summary>
+    ''' "S" starts the first bucket on the Sunday before the pay period and runs the split-shift
+    ''' check. "B" and "W" start at the pay period start. Nothing leaves the start at the
+    ''' default Date.
+    ''' </summary>
+    Public prtype As String = Nothing
+#End Region
+
+#Region "PROPERTIES"
+    Public ReadOnly Property EmployeeADP()
+        Get
+            Return sEmployeeADP
+        End Get
+    End Property
+
+    Public ReadOnly Property EmployeeDefaultWorkcode()
+        Get
+            Return sEmployeeDefaultWorkcode
+        End Get
+    End Property
+
+    Public ReadOnly Property EmployeeExportID() As String
+        Get
+            Return sEmployeeExportID
+        End Get
+    End Property
+
+    Public ReadOnly Property OvertimeHours() As Double
+        Get
+            Return dTotOvertime
+        End Get
+    End Property
+
+    Public ReadOnly Property RegularHours() As Double
+        Get
+            Return dTotRegHours
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The DataTable is narrowed to the typed table on assignment, so a table of any other type
+    ''' throws InvalidCastException here.
+    ''' </summary>
+    Public WriteOnly Property TimeCard() As System.Data.DataTable
+        Set(ByVal value As System.Data.DataTable)
+            dtTC = value
+        End Set
+    End Property
+
+    Public WriteOnly Property TimeMaster() As System.Data.DataTable
+        Set(ByVal value As System.Data.DataTable)
+            dtTM = value
+        End Set
+    End Property
+
+    Public WriteOnly Property TimeOff() As System.Data.DataTable
+        Set(ByVal value As System.Data.DataTable)
+            dtTO = value
+        End Set
+    End Property
+
+    Public WriteOnly Property TotalTime() As System.Data.DataTable
+        Set(ByVal value As System.Data.DataTable)
+            dtTT = value
+        End Set
+    End Property
+
+#End Region
+
+#Region "METHODS"
+    ''' <summary>
+    ''' Splits one bucket into regular and overtime and appends one row to dtTotals. dRegNoCount
+    ''' holds hours dated before the pay period; they count toward the threshold oth but are
+    ''' never written. dTimeOffNoOT is added to REG after the split, so it never becomes OT.
+    ''' Example: oth 40, dRegNoCount 16, dReg 30 gives dOT 6 and dReg 24.
+    ''' </summary>
+    Private Sub AddHours(ByVal tempStart As Date, ByVal tempEnd As Date, ByVal dReg As Double, ByVal dRegNoCount As Double, ByVal dTimeOffNoOT As Double, ByVal dOT As Double, ByVal oth As Double, dtTotals As DataTable)
+        '
+        If (prtype <> "B" Or prtype <> "W") Then
+
+            If dRegNoCount > oth And dReg = 0 Then
+                dOT = dReg
+                dReg = 0
+            End If
+
+            If dRegNoCount + dReg > oth Then
+                dOT = (dRegNoCount + dReg) - oth                ' Make OT be remaining OT
+                dReg = dReg - dOT                               '  difference from hours.
+
+                ' If grace hours alone pass the threshold, dReg goes negative; the negative
+                ' part is taken back from OT and dReg ends at 0. Example: oth 40, dRegNoCount
+                ' 45, dReg 3 gives dOT 8 and dReg -5, then dOT 3 and dReg 0.
+                If dReg > 0 Then
+                Else                                            ' Need to give the OT back
+                    dOT = dOT + dReg
+                    ' This always evaluates to 0.
+                    dReg = dReg + dReg * -1
+                End If
+
+            End If
+
+        Else
+            '
+            If dRegNoCount > oth And dReg = 0 Then
+                dOT = dReg
+                dReg = 0
+            End If
+            ' This branch has no give-back step, so dReg ends below zero when grace hours
+            ' alone exceed oth.
+            If dRegNoCount + dReg > oth Then
+                dOT = (dRegNoCount + dReg) - oth                ' Make OT be remaining OT
+                dReg = dReg - dOT                               '  difference from hours.
+            End If
+
+        End If
+        '
+        ' Fields
+        '  S E REG OT
+        '
+        Dim r As DataRow = dtTotals.NewRow
+
+        ' Columns were added without a type, so they are String columns. Dates and hours are
+        ' stored as text here and converted back to Double when summed.
+        r("S") = tempStart
+        r("E") = tempEnd
+        r("REG") = dReg + dTimeOffNoOT
+        r("OT") = dOT
+        '
+        dtTotals.Rows.Add(r)
+        '
+    End Sub
+
+    ''' <summary>
+    ''' Records a lunch as a time_master row with negative hours noted "LUNCH". Example: 30
+    ''' minutes gives -0.5. Errors are trapped and not rethrown, and the connection is disposed
+    ''' in every case.
+    ''' </summary>
+    Public Sub AddLunch(eid As String, dDate As Date, iMinutes As Integer, wcid As String)
+        '
+        Dim mysqlConn As New Global.MySql.Data.MySqlClient.MySqlConnection
+        Dim mysqlCmd As New Global.MySql.Data.MySqlClient.MySqlCommand
+        '
+        Try
+            Dim nextTid As Integer
+            '
+            mysqlConn.ConnectionString = conn
+            If mysqlConn.State <> ConnectionState.Open Then mysqlConn.Open()
+            '
+            mysqlCmd = New Global.MySql.Data.MySqlClient.MySqlCommand
+            mysqlCmd.Connection = mysqlConn
+            mysqlCmd.CommandText = "SELECT MAX(tm_tid) FROM time_master"
+            mysqlCmd.Prepare()
+            '
+            If IsDBNull(mysqlCmd.ExecuteScalar()) Then
+                nextTid = 1
+            Else
+                nextTid = mysqlCmd.ExecuteScalar() + 1
+            End If
+            '
+            mysqlCmd = New Global.MySql.Data.MySqlClient.MySqlCommand
+            mysqlCmd.Connection = mysqlConn
+            mysqlCmd.CommandText = "INSERT INTO time_master (tm_tid, tm_eid, tm_wcid, tm_date, tm_type, tm_status, tm_hours, tm_note) VALUES(?tm_tid, ?tm_eid, ?tm_wcid, ?tm_date, ?tm_type, ?tm_status, ?tm_hours, ?tm_note)"
+            mysqlCmd.Parameters.AddWithValue("?tm_tid", nextTid)
+            mysqlCmd.Parameters.AddWithValue("?tm_eid", eid)
+            mysqlCmd.Parameters.AddWithValue("?tm_wcid", wcid)
+            ' Sent as text at midnight, so any time of day on dDate is dropped.
+            mysqlCmd.Parameters.AddWithValue("?tm_date", dDate.ToString("yyyy-MM-dd 00:00:00"))
+            mysqlCmd.Parameters.AddWithValue("?tm_type", 0)
+            mysqlCmd.Parameters.AddWithValue("?tm_toid", 0)
+            mysqlCmd.Parameters.AddWithValue("?tm_status", 1)
+            ' VB "/" is floating division, so 45 minutes gives -0.75, not 0.
+            mysqlCmd.Parameters.AddWithValue("?tm_hours", (iMinutes / 60) * -1)
+            mysqlCmd.Parameters.AddWithValue("?tm_note", "LUNCH")
+            '
+            mysqlCmd.Prepare()
+            mysqlCmd.ExecuteNonQuery()
+        Catch ex As Exception
+            Err.Trap(ex, "ModuleShared", "AddLunch", False)
+        Finally
+            mysqlCmd.Dispose()
+            mysqlConn.Dispose()
+        End Try
+        '
+    End Sub
+
+    ''' <summary>
+    ''' Copies this employee's rows from myData.overtime into dtTM. It then buckets them by day
+    ''' or by week, writes REG/OT per bucket, and adds one total_time row. dtTM is not cleared
+    ''' here, so rows add to whatever it already holds.
+    ''' </summary>
+    Public Sub CalculateOvertime(ByVal eid As Integer, ByVal myData As MySQL)
+        '
+        ' Objects
+        '
+        Dim dtTotals As New System.Data.DataTable
+        ' Needs at least one pay_period row and one constants row. These lines run outside the
+        ' Try, so an empty table raises to the caller.
+        Dim tm As MySQL.pay_periodRow = myData.pay_period.Rows(0)
+        Dim cons As MySQL.constantsRow = myData.constants.Rows(0)
+        Dim p_start As Date = tm.b_date
+        Dim p_end As Date = tm.e_date
+        Dim row As DataRow
+        '
+        ' Variables
+        '
+        Dim tempStart As Date
+        Dim tempEnd As Date
+        Dim i As Integer
+        Dim r As Data.time_masterRow
+        Dim dReg As Double
+        Dim dRegNoCount As Double
+        Dim dTimeOffNoOT As Double
+        Dim bIncludeWeekend As Boolean
+        Dim dOT As Double
+        Dim dfTimeOff As MySQL.timeoff_typesRow
+        Dim iCount As Integer
+        '
+        '
+        Try
+            '
+            '================================================================================================================
+            '
+            ' Create output datatable
+            '
+            dtTotals.Columns.Add("S")
+            dtTotals.Columns.Add("E")
+            dtTotals.Columns.Add("REG")
+            dtTotals.Columns.Add("OT")
+            '
+            '================================================================================================================
+            '
+            Select Case prtype
+                Case Nothing
+                Case "S" ' if the pr is written by a sun sat period then header will be that piece of this union PR
+                    ' DayOfWeek counts Sunday as 0, so this steps back to that week's Sunday.
+                    ' Example: a Wednesday start moves back 3 days.
+                    tempStart = p_start.AddDays(p_start.DayOfWeek * -1)
+                Case "B"
+                    tempStart = p_start
+                Case "W"
+                    tempStart = p_start
+            End Select
+            '
+            Do While (True)
+                '
+                ' 
+                ' for day and week count real days. for pay period num for controling sun - sats of bi-weekely pay prds
+                '
+                Select Case cons.cn_ottype.Trim
+                    Case "W"
+                        i = 6
+                    Case "D"
+                        i = 0
+                End Select
+                '
+                ' Logic to check for Employee Split Shift day
+                ' if they claimed any hours on the last day of the pay period and
+                ' there is no time on the day after then this is a "split shift day"
+                '
+                If bIncludeWeekend Then
+                    i = 12
+                End If
+                '
+                ' Check out rows and get this employees time
+                '
+                For Each row In myData.overtime.Rows
+                    '
+                    Dim eRow As MySQL.overtimeRow = row
+                    '
+                    ' if this employee get data
+                    '
+                    If eRow.tm_eid = eid Then
+                        r = dtTM.Newtime_masterRow
+                        r.tm_tid = eRow.tm_tid
+                        r.tm_eid = eRow.tm_eid
+                        r.tm_status = eRow.tm_status
+                        '
+                        If eRow.tm_wcid.Trim <> Nothing Then
+                            Dim wm As MySQL.workcode_masterRow = myData.workcode_master.Rows.Find(eRow.tm_wcid.Trim)
+                            If Not wm Is Nothing Then
+                                r.tm_desc = wm.wm_desc
+                                r.tm_wcid = wm.wm_wcid
+                            End If
+                        End If
+                        '
+                        If IsDBNull(eRow.tm_toid) = False Then
+                            Dim toType As MySQL.timeoff_typesRow = myData.timeoff_types.Rows.Find(eRow.tm_toid)
+                            If Not toType Is Nothing Then
+                                r.tm_desc = toType.tt_desc
+                                r.tm_toid = toType.tt_toid
+                            End If
+                        End If
+                        '
+                        r.tm_date = eRow.tm_date
+                        If eRow.Istm_inNull = False Then
+                            r.tm_in = eRow.tm_in
+                        End If
+                        If eRow.Istm_outNull = False Then
+                            r.tm_out = eRow.tm_out
+                        End If
+                        r.tm_hours = eRow.tm_hours
+                        r.tm_note = Trim(eRow.tm_note)
+                        dtTM.Rows.Add(r)
+                    End If
+                    '
+                Next
+                '
+                If prtype = "S" Then
+                    '
+                    ' Now look at the data and find out if this is a "Split Shift Day"
+                    '
+                    If (bIncludeWeekend = False And iCount = 0) Then
+                        '
+                        Dim tTotalHours As Double = 0
+                        '
+                        For Each r In dtTM.Rows
+                            tTotalHours = tTotalHours + r.tm_hours
+                        Next
+                        '
+                        If tTotalHours = 0 Then
+                            ' Zero hours on the first pass marks a split-shift day and loops
+                            ' once more. The second pass always exits with i still 12 and the
+                            ' rows loaded twice.
+                            bIncludeWeekend = True
+                        Else
+                            Exit Do
+                        End If
+                        iCount = iCount + 1
+                    Else
+                        bIncludeWeekend = False
+                        Exit Do
+                    End If
+                Else
+                    Exit Do
+                End If
+                '
+            Loop
+            '
+            '================================================================================================================
+            '
+            ' Now look at each day and add it up
+            '
+            '================================================================================================================
+            '
+            tempStart = CDate(tempStart.ToString("MM/dd/yyyy 00:00:00"))
+            tempEnd = CDate(tempStart.AddDays(i).ToString("MM/dd/yyyy 23:59:59"))
+            For Each r In dtTM.Rows
+                '
+                dfTimeOff = Nothing
+                '
+                If (r.tm_date < tempEnd) = False Then
+                    AddHours(tempStart, tempEnd, dReg, dRegNoCount, dTimeOffNoOT, dOT, cons.cn_othours, dtTotals)
+                    dReg = 0
+                    dRegNoCount = 0
+                    dTimeOffNoOT = 0
+                    dOT = 0
+                    tempStart = CDate(tempEnd.AddDays(1).ToString("MM/dd/yyyy 00:00:00"))       ' Begin of next period
+                    tempEnd = CDate(tempStart.AddDays(i).ToString("MM/dd/yyyy 23:59:59"))
+                End If
+                '
+                If r.tm_date < p_start = True Then                 ' Time is in the grace period.  
+                    '                                                      Count but do not write out
+                    dfTimeOff = myData.timeoff_types.Rows.Find(New Object() {r.tm_toid})
+                    '
+                    If Not dfTimeOff Is Nothing Then
+                        ' A time-off type with tt_overtime 0 is ignored in the lead-in. Other
+                        ' types and rows with no type count toward the threshold.
+                        If dfTimeOff.tt_overtime = 0 Then
+                        Else
+                            dRegNoCount = dRegNoCount + r.tm_hours
+                        End If
+                    Else
+                        dRegNoCount = dRegNoCount + r.tm_hours
+                    End If
+                Else ' Time is current
+                    '
+                    dfTimeOff = myData.timeoff_types.Rows.Find(New Object() {r.tm_toid})
+                    '
+                    If Not dfTimeOff Is Nothing Then
+                        ' Paid as regular time but kept out of the overtime threshold.
+                        If dfTimeOff.tt_overtime = 0 Then       ' Time off hours and do not count
+                            dTimeOffNoOT = dTimeOffNoOT + r.tm_hours
+                        Else                               ' Not time off or just regular working hours
+                            dReg = dReg + r.tm_hours
+                        End If
+                    Else
+                        dReg = dReg + r.tm_hours
+                    End If
+                    '
+                End If
+                '
+            Next
+            '
+            '================================================================================================================
+            '
+            ' Then FORMAT the final day
+            '
+            '================================================================================================================
+            '
+            AddHours(tempStart, tempEnd, dReg, dRegNoCount, dTimeOffNoOT, dOT, cons.cn_othours, dtTotals)
+            '
+        Catch ex As Exception
+            Err.Trap(ex, "TimeLoader", "CalculateOvertime", False)
+        Finally
+            '
+        End Try
+        '
+        ' Sum up the totals
+        '
+        Try
+            ' A failure partway through leaves partial totals, which are still written below.
+            For Each row In dtTotals.Rows
+                dTotRegHours += row("REG")
+                dTotOvertime += row("OT")
+            Next
+        Catch ex As Exception
+            Err.Trap(ex, "TimeLoader", "CalculateOvertime", False)
+        End Try
+        '
+        '
+        Dim rw As Data.total_timeRow
+        '
+        Try
+            rw = dtTT.Newtotal_timeRow
+            rw.tt_eid = eid
+            rw.tt_regular = dTotRegHours
+            rw.tt_overtime = dTotOvertime
+            ' tt_total is always regular plus overtime for this call's accumulated totals.
+            rw.tt_total = dTotOvertime + dTotRegHours
+            dtTT.Rows.Add(rw)
+        Catch ex As Exception
+            Err.Trap(ex, "TimeLoader", "CalculateOvertime", False)
+        End Try
+        '
+    End Sub
+
+    '
+    ' This needs to have all workcodes assigned and Daily Totals calculated.
+    ' Per daily processing
+    ' 1) Check for employee, status
+    '       - If clock, we have daily total and there may be different workcodes we need to recalculate
+    '       - CalcOT
+    '
+
+    Public Sub GetEmployeeTimecard(ByVal eid As Integer, ByVal myData As MySQL)
+        '
+        Dim rE As Data.time_cardRow
+        ' Rebuilds the working tables for one employee. It applies time reallocations to
+        ' myData.time_card and then calls CalculateOvertime.
+        Dim [to] As Data.time_offRow
+        Dim rM As MySQL.time_cardRow
+        Dim mtc As MySQL.time_cardDataTable = New MySQL.time_cardDataTable
+        Dim wkAdapter As New DataCache.MySQLTableAdapters.workcode_masterTableAdapter
+        Dim bProcess As Boolean
+        Dim sError As String = Nothing
+        Dim wcstring As String = Nothing
+        '
+        dtTC.Rows.Clear()
+        ' These clears run outside the Try, so an unset table property raises to the caller.
+        ' After the call the tables hold only this employee.
+        dtTM.Rows.Clear()
+        dtTO.Rows.Clear()
+        dtTT.Rows.Clear()
+        '
+        Try
+            ' Find returns Nothing for an unknown eid. The next line then throws, the Catch
+            ' traps it, and nothing more is loaded.
+            Dim emr As MySQL.employee_masterRow = myData.employee_master.Rows.Find(New Object() {eid})
+            sEmployeeDefaultWorkcode = emr.em_wcid
+            sEmployeeExportID = CStr(emr.em_export)
+            sEmployeeADP = CStr(emr.em_wcadp)
+            Dim tr As New DataCache.MySQLTableAdapters.time_reallocationsTableAdapter
+            '
+            tr.Fill(myData.time_reallocations)
+            '
+            Dim trlist As String = ""
+            ' Holds every reallocated tid from all employees, comma-separated.
+            For Each r In myData.time_reallocations
+                If trlist = "" Then
+                    trlist = r.ta_tid
+                Else
+                    trlist = trlist & "," & r.ta_tid
+                End If
+            Next
+            '
+            For Each rM In myData.time_card.Rows
+                '
+                bProcess = False
+                '
+                If trlist <> "" Then
+                    ' Each reallocated card row adds "tid,hours,workcode" to wcstring, with
+                    ' ":" between entries, for example "57,8,A:61,4,B". Workcodes must not
+                    ' contain "," or ":" because the entries are split on those.
+                    Dim trl() As String = trlist.Split(",")
+                    For Each testid In trl
+                        If CDbl(testid) = rM.tm_tid Then
+                            bProcess = True
+                            If IsNothing(wcstring) Then
+                                wcstring = String.Format("{0},{1},{2}", rM.tm_tid, rM.tm_hours, rM.tm_wcid)
+                            Else
+                                wcstring = wcstring & String.Format(":{0},{1},{2}", rM.tm_tid, rM.tm_hours, rM.tm_wcid)
+                            End If
+                        End If
+                        If bProcess = True Then
+                            Exit For
+                        End If
+                    Next
+                End If
+                '
+                If bProcess = True Then
+                    If rM.tm_eid = eid Then
+                        ' Adds one dtTC row per reallocation of this card row. It uses the
+                        ' reallocation's hours and workcode, and in/out times are not copied.
+                        For Each trr In myData.time_reallocations
+                            If trr.ta_tid = rM.tm_tid Then
+                                rE = dtTC.Newtime_cardRow
+                                rE.tm_tid = rM.tm_tid
+                                ' CDate parses with the current culture, so this month-first
+                                ' text round trip assumes a month-first culture. It drops the
+                                ' time of day.
+                                rE.tm_date = CDate(rM.tm_date.ToString("MM/dd/yyyy"))
+                                rE.tm_hours = trr.ta_hours
+                                rE.tm_note = Trim(rM.tm_note)
+                                rE.tm_status = rM.tm_status
+                                rE.tm_wcid = trr.ta_wcid
+                                '
+                                If rE.Istm_mgrchkNull = False Then
+                                    If rE.tm_mgrchk = 0 Then
+                                        rE.tm_mgrchk = ""
+                                    Else
+                                        rE.tm_mgrchk = rM.tm_mgrchk
+                                    End If
+                                    rE.tm_mgrchk = rM.tm_mgrchk
+                                Else
+                                    rE.tm_mgrchk = ""
+                                End If
+                                '
+                                If rE.Istm_mgrtsNull = False Then
+                                    rE.tm_mgrts = rM.tm_mgrts
+                                Else
+                                    rE.tm_mgrts = ""
+                                End If
+                                '
+                                dtTC.Rows.Add(rE)
+                                '
+                            End If
+                        Next
+                    End If
+                Else
+                    '
+                    If rM.tm_eid = eid Then
+                        rE = dtTC.Newtime_cardRow
+                        rE.tm_tid = rM.tm_tid
+                        rE.tm_date = CDate(rM.tm_date.ToString("MM/dd/yyyy"))
+                        If rM.Istm_inNull() = False Then
+                            rE.tm_in = rM.tm_in
+                        End If
+                        If rM.Istm_outNull() = False Then
+                            rE.tm_out = rM.tm_out
+                        End If
+                        rE.tm_hours = rM.tm_hours
+                        '
+                        ' 05 May 2021 - add an M for manual entry for the mob apps. 
+                        ' A transfer ID with mini apps
+                        '
+                        If rM.tm_apptag <> 0 And rE.tm_note <> vbNullString Then
+                            rE.tm_note = String.Format("M - {0}", rE.tm_wcid)
+                        Else
+                            rE.tm_note = Trim(rM.tm_note)
+                        End If
+                        '
+                        If rE.Istm_mgrchkNull = False Then
+                            If rE.tm_mgrchk = 0 Then
+                                rE.tm_mgrchk = ""
+                            Else
+                                rE.tm_mgrchk = rM.tm_mgrchk
+                            End If
+                            rE.tm_mgrchk = rM.tm_mgrchk
+                        Else
+                            rE.tm_mgrchk = ""
+                        End If
+                        If rE.Istm_mgrtsNull = False Then
+                            rE.tm_mgrts = rM.tm_mgrts
+                        Else
+                            rE.tm_mgrts = ""
+                        End If
+                        rE.tm_status = rM.tm_status
+                        rE.tm_wcid = rM.tm_wcid
+                        '
+                        dtTC.Rows.Add(rE)
+                    End If
+                End If
+            Next
+            '
+            For Each Mto As MySQL.time_offRow In myData.time_off.Rows
+                If Mto.tm_eid = eid Then
+                    '
+                    [to] = dtTO.NewRow
+                    [to].to_tid = Mto.tm_tid
+                    [to].to_toid = Mto.tt_toid
+                    [to].to_date = CDate(Mto.tm_date.ToString("MM/dd/yyyy"))
+                    [to].to_desc = Mto.tt_desc
+                    [to].to_hours = Mto.tm_hours
+                    [to].to_note = Trim(Mto.tm_note)
+                    [to].to_status = Mto.tm_status
+                    [to].to_type = Mto.tt_type
+                    '
+                    dtTO.Rows.Add([to])
+                End If
+            Next
+            '
+            ' We need to add the adjusted workcode hours back into time_cards.
+            '
+            If Not IsNothing(wcstring) Then
+                '
+                Dim xtcstr() As String = wcstring.Split(":")
+
+                '
+                For Each t In xtcstr
+                    Dim c() As String = t.Split(",")
+                    Dim tid As Long = CLng(c(0))
+                    Dim hr As Double = CDbl(c(1))
+                    Dim wc As String = c(2)
+                    '
+                    For Each rTotals As MySQL.time_cardRow In myData.time_card.Rows
+                        Dim realID As Long = rTotals.tm_tid
+                        If rTotals.tm_tid = tid And rTotals.tm_hours = hr And rTotals.tm_wcid = wc Then
+                            '
+                            realID = realID + 1000
+                            '
+                            For Each xRow As MySQL.time_reallocationsRow In myData.time_reallocations
+                                If xRow.ta_tid = rTotals.tm_tid Then
+                                    '
+                                    Dim rec As MySQL.time_cardRow = myData.time_card.Newtime_cardRow
+                                    rec.em_export = rTotals.em_export
+                                    rec.em_export1 = rTotals.em_export1
+                                    rec.em_wcadp = rTotals.em_wcadp
+                                    rec.em_wcid = xRow.ta_wcid
+                                    ' Runs one workcode lookup per added row.
+                                    rec.wm_desc = wkAdapter.WorkCodeDesc(xRow.ta_wcid)
+                                    rec.tm_apptag = rTotals.tm_apptag
+                                    rec.tm_date = rTotals.tm_date
+                                    rec.tm_desc = rTotals.tm_desc
+                                    rec.tm_eid = rTotals.tm_eid
+                                    rec.tm_hours = xRow.ta_hours
+                                    rec.tm_note = rTotals.tm_note
+                                    rec.tm_tid = realID
+                                    rec.tm_status = rTotals.tm_status
+                                    rec.tm_wcid = xRow.ta_wcid
+                                    rec.tm_type = rTotals.tm_type
+                                    '
+                                    Try
+                                        ' A row that fails to add is skipped silently, and the
+                                        ' remaining reallocations still run.
+                                        myData.time_card.Rows.Add(rec)
+                                    Catch ex As Exception
+
+                                    End Try
+                                    realID = realID + 10
+                                End If
+                            Next
+                            myData.time_card.Rows.Remove(rTotals)
+                            ' The row was just removed from the collection being looped over,
+                            ' so the loop must stop before its next step.
+                            Exit For
+                        End If
+                        '
+                    Next
+                Next
+                '
+            End If
+            '
+            CalculateOvertime(eid, myData)
+            '
+        Catch ex As Exception
+            Err.Trap(ex, "TimeLoader", "GetEmployeeTimecard", False)
+        Finally
+
+        End Try
+    End Sub
+    '
+    Sub New(ByVal myData As DataSet)
+    End Sub
+
+#End Region
+End Class

@@ -1,0 +1,14 @@
+Imports System.Diagnostics
+
+Partial Public NotInheritable Class SplashScreen
+
+    Private Sub SplashScreen_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Dim myFileVersion As FileVersionInfo
+
+        ' Get the version information.
+        myFileVersion = FileVersionInfo.GetVersionInfo("Client.exe")
+        Version.Text = System.String.Format("Version: {0}.{1}", myFileVersion.FileMajorPart, myFileVersion.FileMinorPart)
+
+    End Sub
+
+End Class
