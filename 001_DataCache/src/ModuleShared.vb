@@ -58,11 +58,7 @@ Public Module ModuleShared
 
         Dim fileNameNew As String = String.Format("{0}/{1}.xml", My.Computer.FileSystem.SpecialDirectories.Temp, Guid.NewGuid.ToString)
 
-        Dim sr As New System.IO.StreamReader(OldXML)
-
-        Dim sw As New System.IO.StreamWriter(fileNameNew)
-
-        Using sr, sw
+        Using sr As New System.IO.StreamReader(OldXML), sw As New System.IO.StreamWriter(fileNameNew)
 
             Try
 
@@ -103,8 +99,8 @@ Public Module ModuleShared
                                Optional ByVal sickBal As Double = 0.0, Optional ByVal vacaBal As Double = 0.0,
                                Optional ByVal isManager As Boolean = False)
 
-        Dim aCon As New MySql.Data.MySqlClient.MySqlConnection
-        Dim aCmd As New MySql.Data.MySqlClient.MySqlCommand
+        Dim aCon As New Global.MySql.Data.MySqlClient.MySqlConnection
+        Dim aCmd As New Global.MySql.Data.MySqlClient.MySqlCommand
 
         Dim newTid As Integer
         Dim workingDate As Date
@@ -139,7 +135,7 @@ Public Module ModuleShared
 
                     If aCon.State <> ConnectionState.Open Then aCon.Open()
 
-                    aCmd = New MySql.Data.MySqlClient.MySqlCommand
+                    aCmd = New Global.MySql.Data.MySqlClient.MySqlCommand
 
                     aCmd.Connection = aCon
 
@@ -207,7 +203,7 @@ Public Module ModuleShared
 
                     While ds <> -1
 
-                        aCmd = New MySql.Data.MySqlClient.MySqlCommand
+                        aCmd = New Global.MySql.Data.MySqlClient.MySqlCommand
 
                         aCmd.Connection = aCon
 
@@ -221,7 +217,7 @@ Public Module ModuleShared
                             newTid = aCmd.ExecuteScalar + 1
                         End If
 
-                        aCmd = New MySql.Data.MySqlClient.MySqlCommand
+                        aCmd = New Global.MySql.Data.MySqlClient.MySqlCommand
 
                         aCmd.Connection = aCon
 
@@ -248,7 +244,7 @@ Public Module ModuleShared
 
                             If kiosk Or c.ClientRequestTimeoff Then
 
-                                aCmd = New MySql.Data.MySqlClient.MySqlCommand
+                                aCmd = New Global.MySql.Data.MySqlClient.MySqlCommand
 
                                 aCmd.Connection = aCon
 
@@ -464,14 +460,14 @@ Public Module ModuleShared
 
         Try
 
-            Dim aCon As New MySql.Data.MySqlClient.MySqlConnection
-            Dim aCmd As New MySql.Data.MySqlClient.MySqlCommand
+            Dim aCon As New Global.MySql.Data.MySqlClient.MySqlConnection
+            Dim aCmd As New Global.MySql.Data.MySqlClient.MySqlCommand
 
             aCon.ConnectionString = String.Format("Data Source={0};Database={1};User ID={2};Password={3};", _
                                             "timesupport.example", "apcupdate", "supportuser", "<password>")
             If aCon.State <> ConnectionState.Open Then aCon.Open()
 
-            aCmd = New MySql.Data.MySqlClient.MySqlCommand
+            aCmd = New Global.MySql.Data.MySqlClient.MySqlCommand
 
             aCmd.Connection = aCon
             aCmd.CommandType = CommandType.StoredProcedure

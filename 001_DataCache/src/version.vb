@@ -13,3 +13,10 @@ Public Class GetFileList
     Public Property package As String
     Public Property files As List(Of Files)
 End Class
+
+''' <summary>
+''' The version answer of the update server, {"build":"M.m"}, that CheckForUpdates.HasUpdate reads.
+''' </summary>
+Public Class CheckVersion
+    Public Property build As String
+End Class
