@@ -15,8 +15,10 @@ Public Class SupportMode
     End Property
 
     Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
-        ' A wrong password also yields Cancel, so callers see it the same as cancelling.
-        If Me.TextPassword.Text = getSupportPassword() Then
+        ' A wrong password also yields Cancel, so callers see it the same as cancelling. A blank
+        ' password is refused too: getSupportPassword returns Nothing when the server can't be
+        ' reached, and "" = Nothing is True in Visual Basic.
+        If Me.TextPassword.Text <> "" AndAlso Me.TextPassword.Text = getSupportPassword() Then
             Me.DialogResult = DialogResult.OK
         Else
             Me.DialogResult = DialogResult.Cancel
