@@ -18,8 +18,8 @@ Public Class ChangePassword
         Dim myConnection As New MySqlConnection()
         Dim myCommand As New MySqlCommand
 
-        Dim ibmConn As OleDb.OleDbConnection = New OleDb.OleDbConnection(CStr(SharedServices.SharedParms.iSeriesConnSetup()))
-        Dim ibmCmd As New OleDb.OleDbCommand
+        Dim ibmConn As OleDb.OleDbConnection
+        Dim ibmCmd As OleDb.OleDbCommand
 
 
         Try
@@ -45,6 +45,8 @@ Public Class ChangePassword
                 End If
 
             Else
+                ibmConn = New OleDb.OleDbConnection(CStr(SharedServices.SharedParms.iSeriesConnSetup()))
+                ibmCmd = New OleDb.OleDbCommand
 
                 ibmConn.Open()
                 ibmCmd.Connection = ibmConn

@@ -81,13 +81,14 @@ Public Class CheckForUpdates
 
         Dim ibmConn As String = "Provider=IBMDA400;Data Source=updates.example;Default Collection=COADATA;User ID =<ibm-user>;Password=<ibm-password>;Block Size=128"
 
-        Dim ibmI As New OleDb.OleDbConnection(ibmConn)
-        Dim cmd As New OleDb.OleDbCommand
+        Dim ibmI As OleDb.OleDbConnection
+        Dim cmd As OleDb.OleDbCommand
 
 
         AddHandler webClient.DownloadFileCompleted, AddressOf DownloadComplete
 
         Try
+            ibmI = New OleDb.OleDbConnection(ibmConn)
             cmd = New OleDb.OleDbCommand
 
 

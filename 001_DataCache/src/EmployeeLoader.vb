@@ -76,8 +76,8 @@ Public Class EmployeeLoader
         Dim cmd As New MySqlCommand
         Dim myReader As MySqlDataReader
         Dim row As Data.employee_masterRow
-        Dim fIBMConn As New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
-        Dim fIbmCmd As New OleDb.OleDbCommand
+        Dim fIBMConn As OleDb.OleDbConnection
+        Dim fIbmCmd As OleDb.OleDbCommand
         Dim fIbmReader As OleDb.OleDbDataReader
 
         ' Clearing happens before the connection opens, so a failed open still leaves the table
@@ -118,6 +118,8 @@ Public Class EmployeeLoader
 
                 myConn.Close()
             Else
+                fIBMConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
+                fIbmCmd = New OleDb.OleDbCommand
                 If fIBMConn.State <> ConnectionState.Open Then
                     fIBMConn.Open()
                 End If
@@ -163,8 +165,8 @@ Public Class EmployeeLoader
         Dim cmd As New MySqlCommand
         Dim myReader As MySqlDataReader
         Dim row As Data.employee_masterRow
-        Dim fIBMConn As New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
-        Dim fIbmCmd As New OleDb.OleDbCommand
+        Dim fIBMConn As OleDb.OleDbConnection
+        Dim fIbmCmd As OleDb.OleDbCommand
         Dim fIbmReader As OleDb.OleDbDataReader
         Dim dr As DataRow
 
@@ -198,6 +200,8 @@ Public Class EmployeeLoader
 
                 myConn.Close()
             Else
+                fIBMConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
+                fIbmCmd = New OleDb.OleDbCommand
                 If fIBMConn.State <> ConnectionState.Open Then
                     fIBMConn.Open()
                 End If
@@ -258,8 +262,8 @@ Public Class EmployeeLoader
         Dim cmd As New MySqlCommand
         Dim myReader As MySqlDataReader
         Dim row As Data.employee_masterRow
-        Dim fIBMConn As New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
-        Dim fIbmCmd As New OleDb.OleDbCommand
+        Dim fIBMConn As OleDb.OleDbConnection
+        Dim fIbmCmd As OleDb.OleDbCommand
         Dim fIbmReader As OleDb.OleDbDataReader
 
         dtEM.Rows.Clear()
@@ -394,6 +398,8 @@ Public Class EmployeeLoader
 
                 myConn.Close()
             Else
+                fIBMConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
+                fIbmCmd = New OleDb.OleDbCommand
                 ' The IBM i branch runs a single query. It lists employees with recorded hours who
                 ' have no rows in time_default, and it does not add the time_default employees
                 ' that the MySQL branch adds.
@@ -494,8 +500,8 @@ Public Class EmployeeLoader
         Dim cmd As New MySqlCommand
         Dim myReader As MySqlDataReader
         Dim row As Data.employee_masterRow
-        Dim fIBMConn As New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
-        Dim fIbmCmd As New OleDb.OleDbCommand
+        Dim fIBMConn As OleDb.OleDbConnection
+        Dim fIbmCmd As OleDb.OleDbCommand
         Dim fIbmReader As OleDb.OleDbDataReader
 
         dtEM.Rows.Clear()
@@ -568,6 +574,8 @@ Public Class EmployeeLoader
 
                 myConn.Close()
             Else
+                fIBMConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
+                fIbmCmd = New OleDb.OleDbCommand
                 fIBMConn.Open()
                 fIbmCmd.Connection = fIBMConn
                 If one Then
@@ -654,8 +662,8 @@ Public Class EmployeeLoader
         Dim cmd As New MySqlCommand
         Dim myReader As MySqlDataReader
         Dim row As Data.employee_masterRow
-        Dim fIBMConn As New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
-        Dim fIbmCmd As New OleDb.OleDbCommand
+        Dim fIBMConn As OleDb.OleDbConnection
+        Dim fIbmCmd As OleDb.OleDbCommand
         Dim fIbmReader As OleDb.OleDbDataReader
 
         dtEM.Rows.Clear()
@@ -688,6 +696,8 @@ Public Class EmployeeLoader
 
                 myConn.Close()
             Else
+                fIBMConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
+                fIbmCmd = New OleDb.OleDbCommand
                 If fIBMConn.State <> ConnectionState.Open Then
                     fIBMConn.Open()
                 End If

@@ -12,7 +12,7 @@ Public Class GenericDataRequests
     ''' </summary>
     Dim Err As New ErrorHandler
     Private c As New MySqlConnection
-    Private ic As New OleDb.OleDbConnection
+    Private ic As OleDb.OleDbConnection
     ''' <summary>
     ''' Only canApproveTimecards writes this, and it appends to whatever is already here. Nothing in
     ''' this class clears it, so a second call on the same instance adds its rows after the first
@@ -30,7 +30,7 @@ Public Class GenericDataRequests
         Dim daR As MySqlDataReader
         Dim dao As New MySqlCommand
         Dim iDAR As OleDb.OleDbDataReader
-        Dim iDAO As New OleDb.OleDbCommand
+        Dim iDAO As OleDb.OleDbCommand
 
         Try
 
@@ -41,6 +41,7 @@ Public Class GenericDataRequests
                 dao.Prepare()
                 ea = dao.ExecuteScalar
             Else
+                iDAO = New OleDb.OleDbCommand
                 iDAO.Connection = ic
                 iDAO.CommandText = "SELECT em_export FROM employee_master WHERE em_eid = ?"
                 iDAO.Parameters.Add("?em_eid", OleDb.OleDbType.Integer).Value = eid
@@ -68,7 +69,7 @@ Public Class GenericDataRequests
         Dim daR As MySqlDataReader
         Dim dao As New MySqlCommand
         Dim iDAR As OleDb.OleDbDataReader
-        Dim iDAO As New OleDb.OleDbCommand
+        Dim iDAO As OleDb.OleDbCommand
 
         Try
 
@@ -84,6 +85,7 @@ Public Class GenericDataRequests
                 End If
                 daR.Close()
             Else
+                iDAO = New OleDb.OleDbCommand
                 iDAO.Connection = ic
                 iDAO.CommandText = "SELECT em_firstname, em_lastname FROM employee_master WHERE em_eid = ?"
                 iDAO.Parameters.Add("?em_eid", OleDb.OleDbType.Integer).Value = eid
@@ -117,10 +119,11 @@ Public Class GenericDataRequests
     Public Function EmployeeNameList(ByVal eidList As String) As String
         Dim en As String = Nothing
         Dim iDAR As OleDb.OleDbDataReader
-        Dim iDAO As New OleDb.OleDbCommand
+        Dim iDAO As OleDb.OleDbCommand
 
         Try
 
+            iDAO = New OleDb.OleDbCommand
             iDAO.Connection = ic
             Dim placeholders As New List(Of String)
             For Each eidPart As String In If(eidList, "").Split(","c)
@@ -166,9 +169,9 @@ Public Class GenericDataRequests
         Dim daR As MySqlDataReader
         Dim dao As New MySqlCommand
         Dim iDAR As OleDb.OleDbDataReader
-        Dim iDAO As New OleDb.OleDbCommand
+        Dim iDAO As OleDb.OleDbCommand
 
-        Dim iConn As New System.Data.OleDb.OleDbConnection(CStr(SharedParms.iSeriesConnSetup()))
+        Dim iConn As System.Data.OleDb.OleDbConnection
 
         Try
 
@@ -189,6 +192,8 @@ Public Class GenericDataRequests
                 End If
                 daR.Close()
             Else
+                iDAO = New OleDb.OleDbCommand
+                iConn = New System.Data.OleDb.OleDbConnection(CStr(SharedParms.iSeriesConnSetup()))
                 If iConn.State <> ConnectionState.Open Then iConn.Open()
                 iDAO.Connection = iConn
                 iDAO.CommandText = "SELECT em_export FROM employee_master WHERE em_omit = 1"
@@ -221,10 +226,11 @@ Public Class GenericDataRequests
     ''' </summary>
     Public Function logData(ByVal _dataToLog As String)
         Dim out As Object
-        Dim db As New System.Data.OleDb.OleDbCommand
+        Dim db As System.Data.OleDb.OleDbCommand
 
         Try
 
+            db = New System.Data.OleDb.OleDbCommand
             db.Connection = ic
             db.CommandText = "select * from etalog"
             db.Prepare()
@@ -258,7 +264,7 @@ Public Class GenericDataRequests
         Dim daR As MySqlDataReader
         Dim dao As New MySqlCommand
         Dim iDAR As OleDb.OleDbDataReader
-        Dim iDAO As New OleDb.OleDbCommand
+        Dim iDAO As OleDb.OleDbCommand
 
         Try
 
@@ -274,6 +280,7 @@ Public Class GenericDataRequests
                 End If
                 daR.Close()
             Else
+                iDAO = New OleDb.OleDbCommand
                 iDAO.Connection = ic
                 iDAO.CommandText = "SELECT wm_desc FROM workcode_master WHERE wm_wcid = ?"
                 iDAO.Parameters.Add("?wm_wcid", OleDb.OleDbType.Char, 45).Value = wcid
@@ -301,11 +308,13 @@ Public Class GenericDataRequests
     ''' </summary>
     Public Function getEmployeeList(ByVal dt As DataTable)
         Dim iDAR As OleDb.OleDbDataReader
-        Dim iDAO As New OleDb.OleDbCommand
+        Dim iDAO As OleDb.OleDbCommand
         Dim nr As DataRow
-        Dim iConn As New System.Data.OleDb.OleDbConnection(CStr(SharedParms.iSeriesConnSetup()))
+        Dim iConn As System.Data.OleDb.OleDbConnection
 
         Try
+            iDAO = New OleDb.OleDbCommand
+            iConn = New System.Data.OleDb.OleDbConnection(CStr(SharedParms.iSeriesConnSetup()))
             If iConn.State <> ConnectionState.Open Then iConn.Open()
             iDAO.Connection = iConn
             iDAO.CommandText = "SELECT * from employee_master order by em_export"
@@ -356,8 +365,8 @@ Public Class GenericDataRequests
         Dim daR As MySqlDataReader
         Dim dao As New MySqlCommand
         Dim iDAR As OleDb.OleDbDataReader
-        Dim iDAO As New OleDb.OleDbCommand
-        Dim iConn As New System.Data.OleDb.OleDbConnection(CStr(SharedParms.iSeriesConnSetup()))
+        Dim iDAO As OleDb.OleDbCommand
+        Dim iConn As System.Data.OleDb.OleDbConnection
 
         Try
 
@@ -379,6 +388,8 @@ Public Class GenericDataRequests
                 End If
                 daR.Close()
             Else
+                iDAO = New OleDb.OleDbCommand
+                iConn = New System.Data.OleDb.OleDbConnection(CStr(SharedParms.iSeriesConnSetup()))
                 If iConn.State <> ConnectionState.Open Then iConn.Open()
                 iDAO.Connection = iConn
                 iDAO.CommandText = "SELECT es_seid FROM employee_subordinates where es_eid = ?"
@@ -413,7 +424,7 @@ Public Class GenericDataRequests
         Dim daR As MySqlDataReader
         Dim dao As New MySqlCommand
         Dim iDAR As OleDb.OleDbDataReader
-        Dim iDAO As New OleDb.OleDbCommand
+        Dim iDAO As OleDb.OleDbCommand
 
         Try
 
@@ -431,6 +442,7 @@ Public Class GenericDataRequests
                 End If
                 daR.Close()
             Else
+                iDAO = New OleDb.OleDbCommand
                 If ic.State <> ConnectionState.Open Then ic.Open()
                 iDAO.Connection = ic
                 iDAO.CommandText = "SELECT tc_reason FROM time_changes where tc_tid = ?"
@@ -463,7 +475,7 @@ Public Class GenericDataRequests
         Dim daR As MySqlDataReader
         Dim dao As New MySqlCommand
         Dim iDAR As OleDb.OleDbDataReader
-        Dim iDAO As New OleDb.OleDbCommand
+        Dim iDAO As OleDb.OleDbCommand
 
         Try
 
@@ -539,6 +551,7 @@ Public Class GenericDataRequests
                     daR.Close()
                 End If
             Else
+                iDAO = New OleDb.OleDbCommand
                 If ic.State <> ConnectionState.Open Then ic.Open()
                 If mgrEID = Nothing Then
                     iDAO.Connection = ic

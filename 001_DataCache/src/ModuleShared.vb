@@ -105,13 +105,15 @@ Public Module ModuleShared
         Dim newTid As Integer
         Dim workingDate As Date
 
-        Dim cmd As OleDb.OleDbCommand = New OleDbCommand
-        Dim iConn As OleDbConnection = New OleDbConnection(iSeriesConnSetup)
+        Dim cmd As OleDb.OleDbCommand
+        Dim iConn As OleDbConnection
         Dim addLogId As OleDbDataReader
 
         ' Nothing here runs in a transaction, so if a later day fails, the days already inserted
         ' stay booked and the function still returns False.
         Try
+
+            If _ibmI Then iConn = New OleDbConnection(iSeriesConnSetup)
 
             ' get the number of days offset between start and end dates
             Dim ds As Integer = DateDiff(DateInterval.Day, sDate, eDate)
@@ -428,11 +430,12 @@ Public Module ModuleShared
     ''' </summary>
     Public Function getEmployeeName(ByVal EID As Long, ByVal c As OleDbConnection)
 
-        Dim cmd As OleDbCommand = New OleDbCommand
+        Dim cmd As OleDbCommand
         Dim rv As String = "Employee Not Found"
 
         Try
 
+            cmd = New OleDbCommand
             cmd.Connection = c
             If c.State <> ConnectionState.Open Then c.Open()
 

@@ -28,8 +28,8 @@ Public Class PayrollPeriod
         Dim conn As New MySqlConnection
         Dim cmd As New MySqlCommand
         Dim rdr As MySqlDataReader
-        Dim iSeriesConn As New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
-        Dim iSeriesCmd As New OleDb.OleDbCommand
+        Dim iSeriesConn As OleDb.OleDbConnection
+        Dim iSeriesCmd As OleDb.OleDbCommand
         Try
 
 
@@ -67,6 +67,8 @@ Public Class PayrollPeriod
                 rdr.Close()
                 conn.Close()
             Else
+                iSeriesConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
+                iSeriesCmd = New OleDb.OleDbCommand
                 ' For a timecard export on the midrange server, nothing is queried: StartingDate
                 ' and EndingDate stay at Date.MinValue and PRLockout stays False.
                 If timecardExport = True Then
@@ -123,8 +125,8 @@ Public Class PayrollPeriod
     End Sub
 
     Public Function isPRLocked(ByVal ConnString As String, ByVal startDate As Date, ByVal endDate As Date)
-        Dim iSeriesConn As New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
-        Dim iSeriesCmd As New OleDb.OleDbCommand
+        Dim iSeriesConn As OleDb.OleDbConnection
+        Dim iSeriesCmd As OleDb.OleDbCommand
 
         Dim conn As New MySqlConnection
         Dim cmd As New MySqlCommand
@@ -146,6 +148,8 @@ Public Class PayrollPeriod
                     isPRLocked = False
                 End If
             Else
+                iSeriesConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
+                iSeriesCmd = New OleDb.OleDbCommand
                 iSeriesConn.Open()
                 iSeriesCmd.Connection = iSeriesConn
                 iSeriesCmd.CommandText = "select pp_lockout from payroll_periods WHERE pp_sdate <= ? AND pp_edate >= ?"
@@ -179,8 +183,8 @@ Public Class PayrollPeriod
         Dim conn As New MySqlConnection
         Dim cmd As New MySqlCommand
 
-        Dim iSeriesConn As New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
-        Dim iSeriesCmd As New OleDb.OleDbCommand
+        Dim iSeriesConn As OleDb.OleDbConnection
+        Dim iSeriesCmd As OleDb.OleDbCommand
         Try
             If SharedServices.SharedParms._ibmI = False Then
                 conn.ConnectionString = ConnString
@@ -196,6 +200,8 @@ Public Class PayrollPeriod
                 cmd.ExecuteNonQuery()
                 conn.Close()
             Else
+                iSeriesConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
+                iSeriesCmd = New OleDb.OleDbCommand
                 iSeriesConn.Open()
                 iSeriesCmd.Connection = iSeriesConn
                 ' OleDb parameters bind by position, so the order of Parameters.Add must follow
@@ -258,8 +264,8 @@ Public Class PayrollPeriod
     Public Function logPRLock(ByVal ConnString As String, ByVal eid As String, ByVal sDate As DateTime, ByVal eDate As DateTime, ByVal lockStatus As String, ByVal callingLoc As String)
         Dim conn As New MySqlConnection
         Dim cmd As New MySqlCommand
-        Dim iSeriesConn As New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
-        Dim iSeriesCmd As New OleDb.OleDbCommand
+        Dim iSeriesConn As OleDb.OleDbConnection
+        Dim iSeriesCmd As OleDb.OleDbCommand
         Try
             If SharedServices.SharedParms._ibmI = False Then
                 cmd = New MySqlCommand
@@ -283,6 +289,7 @@ Public Class PayrollPeriod
                 cmd.Dispose()
                 conn.Dispose()
             Else
+                iSeriesConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
                 iSeriesCmd = New OleDb.OleDbCommand
                 iSeriesConn.Open()
                 iSeriesCmd.Connection = iSeriesConn

@@ -401,10 +401,10 @@ Public Class Constants
         ' Description: Loads constants from the constants table of the TEIL database
         Using cn As New MySqlConnection
             Using cm As New MySqlCommand
-                ' This is built before the Try on both paths, so iSeriesConnSetup() runs even
-                ' under MySQL. An exception from it is not trapped and leaves the constructor.
-                Dim cniSeries As New OleDbConnection(SharedParms.iSeriesConnSetup())
-                Dim cmiSeries As New OleDbCommand
+                ' These are built only at the top of the IBM i branch inside the Try, so
+                ' iSeriesConnSetup() runs only under IBM i and an exception from it is trapped.
+                Dim cniSeries As OleDbConnection
+                Dim cmiSeries As OleDbCommand
                 Try
                     ' The two branches select different column lists. The MySQL query omits
                     ' CN_COMPPASS and CN_noPR.
@@ -463,6 +463,8 @@ Public Class Constants
                         dr.Close()
                         cn.Close()
                     Else
+                        cniSeries = New OleDbConnection(SharedParms.iSeriesConnSetup())
+                        cmiSeries = New OleDbCommand
                         cniSeries.Open()
                         cmiSeries.Connection = cniSeries
                         cmiSeries.CommandText = "SELECT cn_company, cn_address1, cn_address2, cn_address3, cn_city, cn_state, cn_zipcode, " & _
@@ -531,8 +533,8 @@ Public Class Constants
         ' Description: Saves the information on the companies Constants form
         Using cn As New MySqlConnection
             Using cm As New MySqlCommand
-                Dim cniSeries As New OleDbConnection(SharedParms.iSeriesConnSetup())
-                Dim cmiSeries As New OleDbCommand
+                Dim cniSeries As OleDbConnection
+                Dim cmiSeries As OleDbCommand
                 Try
                     If SharedParms._ibmI = False Then
                         'January Issue
@@ -617,6 +619,8 @@ Public Class Constants
                         cm.ExecuteNonQuery()
                         cn.Close()
                     Else
+                        cniSeries = New OleDbConnection(SharedParms.iSeriesConnSetup())
+                        cmiSeries = New OleDbCommand
                         ' IBM i 7 August 2012
                         cniSeries.Open()
                         cmiSeries.Connection = cniSeries
