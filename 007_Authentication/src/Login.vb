@@ -32,6 +32,12 @@ Public Class Login
     Public Property ibmIdataLibrary As String
 
     Private Sub Login_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        LabelSystemI.Visible = IBMi
+        TextSystemI.Visible = IBMi
+        LabelLibrary.Visible = IBMi
+        TextLibrary.Visible = IBMi
+        LinkSupport.Visible = AdminInterface
+
         Try
             Dim settings As New SharedServices.Settings
             configured = settings.IsConfigured
@@ -45,12 +51,6 @@ Public Class Login
                 TextSystemI.Text = settings.AldeRiaSystemI
                 TextLibrary.Text = settings.AldeRiaCompanyLib
             End If
-
-            LabelSystemI.Visible = IBMi
-            TextSystemI.Visible = IBMi
-            LabelLibrary.Visible = IBMi
-            TextLibrary.Visible = IBMi
-            LinkSupport.Visible = AdminInterface
         Catch ex As Exception
             Err.Trap(ex, Name, "Login_Load", True)
         End Try
