@@ -11,7 +11,7 @@ Public Class DialogCloser
     Private WithEvents timer As New Timer With {.Interval = 200}
     Private ReadOnly guarded As Form
     Private ticks As Integer
-    Public Count As Integer
+    Private ReadOnly closed As New List(Of Form)
 
     Public Sub New(Optional guarded As Form = Nothing)
         Me.guarded = guarded
@@ -21,12 +21,19 @@ Public Class DialogCloser
     Private Sub Tick(sender As Object, e As EventArgs) Handles timer.Tick
         ticks += 1
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            If f.GetType().Name = "MessageBoxForm" OrElse (f Is guarded AndAlso ticks > 100) Then
-                Count += 1
+            ' A closed form may still be listed at the next tick.
+            If (f.GetType().Name = "MessageBoxForm" OrElse (f Is guarded AndAlso ticks > 100)) AndAlso Not closed.Contains(f) Then
+                closed.Add(f)
                 f.Close()
             End If
         Next
     End Sub
+
+    Public ReadOnly Property Count As Integer
+        Get
+            Return closed.Count
+        End Get
+    End Property
 
     Public Sub Dispose() Implements IDisposable.Dispose
         timer.Dispose()
