@@ -41,6 +41,9 @@ CREATE TABLE employee_master (
   em_export2           INT              NOT NULL DEFAULT 0,
   em_vacpol            VARCHAR(256)     NOT NULL DEFAULT '',
   em_sickpol           VARCHAR(256)     NOT NULL DEFAULT '',
+  -- hours of vacation and sick time left, read by TimeLoader.GetTimeOffRemaining
+  em_vacbal            DOUBLE           NOT NULL DEFAULT 0,
+  em_sickbal           DOUBLE           NOT NULL DEFAULT 0,
   PRIMARY KEY (em_eid)
 );
 

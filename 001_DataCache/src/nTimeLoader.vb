@@ -1,16 +1,27 @@
 ''' <summary>
 ''' Loads one employee per call into the four tables set through the properties. Set them before
-''' calling GetEmployeeTimecard. RegularHours and OvertimeHours only ever grow, so use a new
-''' instance per employee.
+''' calling GetEmployeeTimecard. RegularHours and OvertimeHours only ever grow unless Reset is set,
+''' so without it use a new instance per employee. New(myData) works on a MySQL DataSet the caller
+''' filled; New(connString, ...) reads MySQL through connString, or the IBM i when ibmI is set.
 ''' </summary>
-Public Class nTimeLoader
+Public Class TimeLoader
 
 #Region "DECLARATIONS"
     Private Err As New SharedServices.ErrorHandler
     ''' <summary>
-    ''' Connection string for AddLunch.
+    ''' Connection string of the MySQL branch, set by New(connString, ...).
     ''' </summary>
     Private conn As String
+    Private _ibmI As Boolean
+    Private bReset As Boolean
+    Private bManagerApproval As Boolean
+    Private bApproved As Boolean
+    Private bHasTime As Boolean
+    ''' <summary>
+    ''' Hours left, set by GetTimeOffRemaining.
+    ''' </summary>
+    Public _VacationBalance As Double
+    Public _SickBalance As Double
     '
     ' source tables for loading time
     ' 
@@ -40,6 +51,52 @@ Public Class nTimeLoader
 #End Region
 
 #Region "PROPERTIES"
+    ''' <summary>
+    ''' True reads and writes the IBM i (SharedParms.iSeriesConnSetup), False MySQL.
+    ''' </summary>
+    Public WriteOnly Property ibmI() As Boolean
+        Set(ByVal value As Boolean)
+            _ibmI = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' True starts RegularHours and OvertimeHours at 0 on every GetEmployeeTimecard.
+    ''' </summary>
+    Public WriteOnly Property Reset() As Boolean
+        Set(ByVal value As Boolean)
+            bReset = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' True makes GetEmployeeTimecard(eid, sdate, edate, ...) work out TimeCardApproved.
+    ''' </summary>
+    Public WriteOnly Property ManagerApproval() As Boolean
+        Set(ByVal value As Boolean)
+            bManagerApproval = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' True when the last card loaded with ManagerApproval set has rows, and every row of it that
+    ''' is not inactive carries a manager's id.
+    ''' </summary>
+    Public ReadOnly Property TimeCardApproved() As Boolean
+        Get
+            Return bApproved
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Set by GetEmployeesWithTime.
+    ''' </summary>
+    Public ReadOnly Property HasTimeRecords() As Boolean
+        Get
+            Return bHasTime
+        End Get
+    End Property
+
     Public ReadOnly Property EmployeeADP()
         Get
             Return sEmployeeADP
@@ -175,6 +232,16 @@ Public Class nTimeLoader
         '
         Try
             Dim nextTid As Integer
+            '
+            If _ibmI Then
+                ' The same rule and row on the IBM i.
+                Dim maxTid As New DataTable
+                RunSql(maxTid, "SELECT MAX(tm_tid) FROM time_master")
+                If IsDBNull(maxTid.Rows(0)(0)) Then nextTid = 1 Else nextTid = maxTid.Rows(0)(0) + 1
+                RunSql(Nothing, "INSERT INTO time_master (tm_tid, tm_eid, tm_wcid, tm_date, tm_type, tm_status, tm_hours, tm_note) VALUES(?p0, ?p1, ?p2, ?p3, 0, 1, ?p4, 'LUNCH')",
+                       nextTid, eid, wcid, dDate.Date, (iMinutes / 60) * -1)
+                Exit Try
+            End If
             '
             mysqlConn.ConnectionString = conn
             If mysqlConn.State <> ConnectionState.Open Then mysqlConn.Open()
@@ -494,6 +561,10 @@ Public Class nTimeLoader
         dtTM.Rows.Clear()
         dtTO.Rows.Clear()
         dtTT.Rows.Clear()
+        If bReset Then
+            dTotRegHours = 0
+            dTotOvertime = 0
+        End If
         '
         Try
             ' Find returns Nothing for an unknown eid. The next line then throws, the Catch
@@ -504,7 +575,8 @@ Public Class nTimeLoader
             sEmployeeADP = CStr(emr.em_wcadp)
             Dim tr As New DataCache.MySQLTableAdapters.time_reallocationsTableAdapter
             '
-            tr.Fill(myData.time_reallocations)
+            ' On the IBM i the caller has filled them.
+            If Not _ibmI Then tr.Fill(myData.time_reallocations)
             '
             Dim trlist As String = ""
             ' Holds every reallocated tid from all employees, comma-separated.
@@ -670,7 +742,11 @@ Public Class nTimeLoader
                                     rec.em_wcadp = rTotals.em_wcadp
                                     rec.em_wcid = xRow.ta_wcid
                                     ' Runs one workcode lookup per added row.
-                                    rec.wm_desc = wkAdapter.WorkCodeDesc(xRow.ta_wcid)
+                                    If _ibmI Then
+                                        rec.wm_desc = myData.workcode_master.FindBywm_wcid(xRow.ta_wcid).wm_desc
+                                    Else
+                                        rec.wm_desc = wkAdapter.WorkCodeDesc(xRow.ta_wcid)
+                                    End If
                                     rec.tm_apptag = rTotals.tm_apptag
                                     rec.tm_date = rTotals.tm_date
                                     rec.tm_desc = rTotals.tm_desc
@@ -715,5 +791,226 @@ Public Class nTimeLoader
     Sub New(ByVal myData As DataSet)
     End Sub
 
+    ''' <summary>
+    ''' The two flags change nothing: each job is called with (False, False) by one caller and with
+    ''' True by another, and every caller uses the result the same way.
+    ''' </summary>
+    Sub New(ByVal connString As String, ByVal flag1 As Boolean, ByVal flag2 As Boolean)
+        conn = connString
+    End Sub
+
+    ''' <summary>
+    ''' Runs sql on MySQL through conn, or on the IBM i when ibmI is set. The values are named ?p0,
+    ''' ?p1 ... and each stands once, in the order given, because the IBM i takes them by position.
+    ''' With a table it fills the table; with Nothing it runs the statement.
+    ''' </summary>
+    Private Function RunSql(ByVal table As DataTable, ByVal sql As String, ByVal ParamArray values() As Object) As Integer
+        If _ibmI = False Then
+            Using c As New Global.MySql.Data.MySqlClient.MySqlConnection(conn), cmd As New Global.MySql.Data.MySqlClient.MySqlCommand(sql, c)
+                For i As Integer = 0 To values.Length - 1
+                    cmd.Parameters.AddWithValue("?p" & i, values(i))
+                Next
+                If table IsNot Nothing Then Return New Global.MySql.Data.MySqlClient.MySqlDataAdapter(cmd).Fill(table)
+                c.Open()
+                Return cmd.ExecuteNonQuery()
+            End Using
+        Else
+            Using c As New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup), cmd As New OleDb.OleDbCommand(System.Text.RegularExpressions.Regex.Replace(sql, "\?p\d+", "?"), c)
+                For i As Integer = 0 To values.Length - 1
+                    cmd.Parameters.AddWithValue("?p" & i, values(i))
+                Next
+                If table IsNot Nothing Then Return New OleDb.OleDbDataAdapter(cmd).Fill(table)
+                c.Open()
+                Return cmd.ExecuteNonQuery()
+            End Using
+        End If
+    End Function
+
+    ''' <summary>
+    ''' What CalculateOvertime reads for eid: the period sdate to edate, the constants, work codes,
+    ''' time-off types and the employee's time_master rows that are not inactive. For prtype "S"
+    ''' the rows start on the Sunday before sdate, as the printed cards load them.
+    ''' </summary>
+    Private Function LoadOvertime(ByVal eid As Integer, ByVal sdate As Date, ByVal edate As Date) As MySQL
+        Dim myData As New MySQL
+        Dim pp As MySQL.pay_periodRow = myData.pay_period.Newpay_periodRow
+        pp.b_date = sdate
+        pp.e_date = edate
+        myData.pay_period.Rows.Add(pp)
+        RunSql(myData.constants, "SELECT * FROM constants")
+        RunSql(myData.workcode_master, "SELECT wm_wcid, wm_status, wm_desc, wm_lunch, wm_hours FROM workcode_master")
+        RunSql(myData.timeoff_types, "SELECT tt_toid, tt_desc, tt_overtime, tt_status, tt_type FROM timeoff_types")
+        If prtype = "S" Then sdate = sdate.AddDays(sdate.DayOfWeek * -1)
+        RunSql(myData.overtime, "SELECT tm_tid, tm_eid, tm_in, tm_out, tm_date, tm_type, tm_wcid, tm_toid, tm_hours, tm_status, tm_note FROM time_master " &
+               "WHERE tm_eid = ?p0 AND tm_date >= ?p1 AND tm_date <= ?p2 AND tm_status <> 9 ORDER BY tm_date, tm_in, tm_tid", eid, sdate, edate)
+        Return myData
+    End Function
+
+    ''' <summary>
+    ''' Loads eid's card for sdate to edate into the tables set through the properties, through
+    ''' GetEmployeeTimecard(eid, myData) and its overtime rules, then adds what that leaves out:
+    ''' tm_eid/to_eid, the manager's id and time, lockout and computer name. inactive True also
+    ''' lists the rows of status 9, which never count as hours (EmployeeManager shows them to be made
+    ''' active again; the printed cards leave them out). errors True marks the rows whose work code
+    ''' or time-off type is not on file (EmployeeManager refuses to approve them). flag3 and state
+    ''' change nothing: the backend follows ibmI as everywhere. pt is the pay type; its first letter
+    ''' becomes prtype.
+    ''' </summary>
+    Public Sub GetEmployeeTimecard(ByVal eid As Integer, ByVal sdate As Date, ByVal edate As Date, ByVal inactive As Boolean, ByVal errors As Boolean, ByVal flag3 As Boolean, ByVal state As Integer, ByVal pt As String)
+        Dim rows As String = "WHERE tm_eid = ?p0 AND tm_date >= ?p1 AND tm_date <= ?p2 "
+        If Not inactive Then rows &= "AND tm_status <> 9 "
+        Try
+            prtype = Left(pt, 1)
+            Dim myData As MySQL = LoadOvertime(eid, sdate, edate)
+            RunSql(myData.employee_master, "SELECT * FROM employee_master WHERE em_eid = ?p0", eid)
+            RunSql(myData.time_card, "SELECT tm_tid, tm_eid, tm_in, tm_out, tm_date, tm_type, tm_wcid, COALESCE(wm_desc, '') AS wm_desc, tm_hours, tm_status, em_export, tm_note, tm_apptag, em_wcadp, " &
+                   "COALESCE(wm_desc, '') AS tm_desc, COALESCE(tm_mgrchk, '0') AS tm_mgrchk, tm_mgrts, em_export AS em_export1, em_wcid " &
+                   "FROM time_master JOIN employee_master ON em_eid = tm_eid LEFT JOIN workcode_master ON wm_wcid = tm_wcid " & rows & "AND tm_type = 0 ORDER BY tm_date, tm_in", eid, sdate, edate)
+            RunSql(myData.time_off, "SELECT tm_tid, tm_eid, tm_in, tm_out, tm_date, tm_type, tm_wcid, tm_toid AS tt_toid, COALESCE(tt_desc, '') AS tt_desc, tm_hours, tm_status, tm_note, COALESCE(tt_type, 9) AS tt_type, em_export, em_wcadp " &
+                   "FROM time_master JOIN employee_master ON em_eid = tm_eid LEFT JOIN timeoff_types ON tt_toid = tm_toid " & rows & "AND tm_type = 1 ORDER BY tm_date", eid, sdate, edate)
+            If _ibmI Then RunSql(myData.time_reallocations, "SELECT ta_tid, ta_wcid, ta_percent, ta_hours FROM time_reallocations WHERE ta_tid IN (SELECT tm_tid FROM time_master WHERE tm_eid = ?p0)", eid)
+            GetEmployeeTimecard(eid, myData)
+            '
+            ' What the DataSet leaves out comes from time_master by tid.
+            '
+            Dim tm As New DataTable
+            RunSql(tm, "SELECT tm_tid, COALESCE(tm_mgrchk, '0') AS tm_mgrchk, tm_mgrts, tm_lockout, tm_computerName FROM time_master " & rows, eid, sdate, edate)
+            tm.PrimaryKey = New DataColumn() {tm.Columns("tm_tid")}
+            bApproved = bManagerApproval And dtTC.Rows.Count + dtTO.Rows.Count > 0
+            For Each rC As Data.time_cardRow In dtTC.Rows
+                Dim d As DataRow = tm.Rows.Find(rC.tm_tid)
+                rC.tm_eid = eid
+                rC.tm_mgrchk = d("tm_mgrchk")
+                rC.tm_mgrts = d("tm_mgrts")
+                rC.tm_lockout = d("tm_lockout")
+                rC.tm_computerName = d("tm_computerName")
+                rC.tm_error = errors AndAlso myData.workcode_master.FindBywm_wcid(rC.tm_wcid) Is Nothing
+                If rC.tm_status <> 9 And (rC.tm_mgrchk = "0" Or rC.tm_mgrchk = "") Then bApproved = False
+            Next
+            For Each rO As Data.time_offRow In dtTO.Rows
+                Dim d As DataRow = tm.Rows.Find(rO.to_tid)
+                rO.to_eid = eid
+                rO.to_mgrchk = d("tm_mgrchk")
+                rO.to_mgrts = d("tm_mgrts")
+                rO.to_lockout = d("tm_lockout")
+                rO.to_error = errors AndAlso myData.timeoff_types.FindBytt_toid(rO.to_toid) Is Nothing
+                If rO.to_status <> 9 And (rO.to_mgrchk = "0" Or rO.to_mgrchk = "") Then bApproved = False
+            Next
+        Catch ex As Exception
+            Err.Trap(ex, "TimeLoader", "GetEmployeeTimecard", False)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Sets HasTimeRecords: True when eid has rows in sdate to edate that are not inactive and whose
+    ''' hours do not add up to 0, the rule EmployeeLoader.GetEmployeesWithTime lists employees by.
+    ''' </summary>
+    Public Sub GetEmployeesWithTime(ByVal sdate As Date, ByVal edate As Date, ByVal eid As Integer)
+        Dim t As New DataTable
+        bHasTime = False
+        Try
+            RunSql(t, "SELECT tm_eid FROM time_master WHERE tm_eid = ?p0 AND tm_date >= ?p1 AND tm_date <= ?p2 AND tm_status <> 9 GROUP BY tm_eid HAVING SUM(tm_hours) <> 0", eid, sdate, edate)
+            bHasTime = t.Rows.Count > 0
+        Catch ex As Exception
+            Err.Trap(ex, "TimeLoader", "GetEmployeesWithTime", False)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' One "description,hours" a time-off type eid took in sdate to edate, for example "Vacation,16".
+    ''' </summary>
+    Public Function GetTimeOffTotals(ByVal eid As Integer, ByVal sdate As Date, ByVal edate As Date) As List(Of String)
+        Dim totals As New List(Of String)
+        Dim t As New DataTable
+        Try
+            RunSql(t, "SELECT tt_desc, SUM(tm_hours) AS hours FROM time_master JOIN timeoff_types ON tt_toid = tm_toid " &
+                   "WHERE tm_eid = ?p0 AND tm_date >= ?p1 AND tm_date <= ?p2 AND tm_type = 1 AND tm_status <> 9 GROUP BY tt_desc ORDER BY tt_desc", eid, sdate, edate)
+            For Each r As DataRow In t.Rows
+                totals.Add(String.Format("{0},{1}", Trim(r("tt_desc")), r("hours")))
+            Next
+        Catch ex As Exception
+            Err.Trap(ex, "TimeLoader", "GetTimeOffTotals", False)
+        End Try
+        Return totals
+    End Function
+
+    ''' <summary>
+    ''' One "approver,timestamp" for each approval on eid's rows of day dDate that are not inactive.
+    ''' </summary>
+    Public Function ManagerApproved(ByVal eid As Integer, ByVal dDate As Date) As List(Of String)
+        Dim approvals As New List(Of String)
+        Dim t As New DataTable
+        Try
+            RunSql(t, "SELECT DISTINCT tm_mgrchk, tm_mgrts FROM time_master WHERE tm_eid = ?p0 AND tm_date = ?p1 AND tm_status <> 9 AND tm_mgrchk <> '0' AND tm_mgrchk <> ''", eid, dDate.Date)
+            For Each r As DataRow In t.Rows
+                approvals.Add(String.Format("{0},{1}", Trim(r("tm_mgrchk")), r("tm_mgrts")))
+            Next
+        Catch ex As Exception
+            Err.Trap(ex, "TimeLoader", "ManagerApproved", False)
+        End Try
+        Return approvals
+    End Function
+
+    ''' <summary>
+    ''' Sets _VacationBalance and _SickBalance to the hours eid has left (em_vacbal, em_sickbal).
+    ''' </summary>
+    Public Sub GetTimeOffRemaining(ByVal eid As Integer)
+        Dim t As New DataTable
+        Try
+            RunSql(t, "SELECT em_vacbal, em_sickbal FROM employee_master WHERE em_eid = ?p0", eid)
+            If t.Rows.Count > 0 Then
+                _VacationBalance = t.Rows(0)("em_vacbal")
+                _SickBalance = t.Rows(0)("em_sickbal")
+            End If
+        Catch ex As Exception
+            Err.Trap(ex, "TimeLoader", "GetTimeOffRemaining", False)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Daily overtime: works RegularHours and OvertimeHours out again for eid over sdate to edate
+    ''' with a bucket a day and 8 hours as the threshold, whatever the constants hold. TimeCard and
+    ''' TimeOff stay as they are. pt is the pay type; its first letter becomes prtype. The flag
+    ''' changes nothing; its one caller passes False.
+    ''' </summary>
+    Public Sub CalcOT8(ByVal eid As Integer, ByVal sdate As Date, ByVal edate As Date, ByVal pt As String, ByVal flag As Boolean)
+        Try
+            prtype = Left(pt, 1)
+            Dim myData As MySQL = LoadOvertime(eid, sdate, edate)
+            Dim cons As MySQL.constantsRow = myData.constants.Rows(0)
+            cons.cn_ottype = "D"
+            cons.cn_othours = 8
+            dtTM.Rows.Clear()
+            dtTT.Rows.Clear()
+            dTotRegHours = 0
+            dTotOvertime = 0
+            CalculateOvertime(eid, myData)
+        Catch ex As Exception
+            Err.Trap(ex, "TimeLoader", "CalcOT8", False)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Stores note as the tm_note of time_master row tid of employee eid.
+    ''' </summary>
+    Public Sub SaveNote(ByVal note As String, ByVal tid As Integer, ByVal eid As Integer)
+        Try
+            RunSql(Nothing, "UPDATE time_master SET tm_note = ?p0 WHERE tm_tid = ?p1 AND tm_eid = ?p2", note, tid, eid)
+        Catch ex As Exception
+            Err.Trap(ex, "TimeLoader", "SaveNote", False)
+        End Try
+    End Sub
+
 #End Region
+End Class
+
+''' <summary>
+''' The name the callers that hand in their own MySQL DataSet use for TimeLoader.
+''' </summary>
+Public Class nTimeLoader
+    Inherits TimeLoader
+
+    Sub New(ByVal myData As DataSet)
+        MyBase.New(myData)
+    End Sub
 End Class
