@@ -210,4 +210,14 @@ Partial Public Class Document
 
     End Sub
 
+    ''' <summary>
+    ''' The page is already turned, so e.MarginBounds is the landscape one and the entries page
+    ''' as on a portrait page.
+    ''' </summary>
+    Private Sub OnPrintPageL(sender As Object, e As PrintPageEventArgs)
+
+        OnPrintPage(sender, e)
+
+    End Sub
+
 End Class
