@@ -24,9 +24,8 @@ Public Class AutoHoursReport
             Dim mySQLPHCmd As New MySqlCommand
             Dim mySQLPHDr As MySqlDataReader
 
-            ' This OLE DB connection is created even when the MySQL branch runs.
-            Dim iSeriesConn As New OleDbConnection(SharedParms.iSeriesConnSetup())
-            Dim iSeriesCmd As New OleDbCommand
+            Dim iSeriesConn As OleDbConnection
+            Dim iSeriesCmd As OleDbCommand
             Dim iSeriesRdr As OleDbDataReader
 
             If Not SharedParms._ibmI Then
@@ -81,6 +80,7 @@ Public Class AutoHoursReport
                 End If
             Else
                 Dim lCount As Long
+                iSeriesConn = New OleDbConnection(SharedParms.iSeriesConnSetup())
                 iSeriesCmd = New OleDbCommand
                 iSeriesCmd.Connection = iSeriesConn
                 If iSeriesConn.State <> ConnectionState.Open Then

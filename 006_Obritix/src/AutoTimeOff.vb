@@ -109,9 +109,9 @@ Public Class AutoTimeOff
         Dim dr As MySql.Data.MySqlClient.MySqlDataReader
         Dim drNew As DataRow
 
-        Dim c As New OleDb.OleDbCommand()
+        Dim c As OleDb.OleDbCommand
         Dim ir As OleDb.OleDbDataReader
-        Dim cc As New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
+        Dim cc As OleDb.OleDbConnection
 
         Try
             If Not SharedServices.SharedParms._ibmI Then
@@ -144,6 +144,8 @@ Public Class AutoTimeOff
                 cn.Close()
 
             Else
+                c = New OleDb.OleDbCommand()
+                cc = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
                 cc.Open()
                 c.Connection = cc
 
@@ -174,8 +176,8 @@ Public Class AutoTimeOff
             Err.Trap(ex, "SetTimeOff", "GetTimeOff", False)
 
         Finally
-            cc.Dispose()
-            c.Dispose()
+            cc?.Dispose()
+            c?.Dispose()
 
         End Try
 
@@ -188,8 +190,8 @@ Public Class AutoTimeOff
         Dim cn As New MySql.Data.MySqlClient.MySqlConnection()
         Dim cmd As New MySql.Data.MySqlClient.MySqlCommand()
 
-        Dim c As New OleDb.OleDbCommand()
-        Dim cc As New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
+        Dim c As OleDb.OleDbCommand
+        Dim cc As OleDb.OleDbConnection
 
         Try
             If Not SharedServices.SharedParms._ibmI Then
@@ -232,6 +234,8 @@ Public Class AutoTimeOff
                 cn.Close()
 
             Else
+                c = New OleDb.OleDbCommand()
+                cc = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
                 cc.Open()
                 c.Connection = cc
 
@@ -270,8 +274,8 @@ Public Class AutoTimeOff
         Finally
             cn.Dispose()
             cmd.Dispose()
-            cc.Dispose()
-            c.Dispose()
+            cc?.Dispose()
+            c?.Dispose()
 
             ' Always reloads, even after a failure, so the grid shows what is actually stored and
             ' unsaved rows are dropped.
@@ -289,12 +293,8 @@ Public Class AutoTimeOff
             Dim dt As Date = DataGridPayPeriods.Rows.Item(RowIndex).Cells(1).Value
             Dim cn As New MySql.Data.MySqlClient.MySqlConnection()
             Dim cmd As New MySql.Data.MySqlClient.MySqlCommand()
-            Dim sCommand As OleDb.OleDbCommand = New OleDb.OleDbCommand
-            Dim sConnect As OleDb.OleDbConnection = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
-
-            sCommand.Connection = sConnect
-
-            sConnect.Open()
+            Dim sCommand As OleDb.OleDbCommand
+            Dim sConnect As OleDb.OleDbConnection
 
             If Not SharedServices.SharedParms._ibmI Then
                 cmd.Connection = cn
@@ -309,6 +309,13 @@ Public Class AutoTimeOff
                 cmd.ExecuteNonQuery()
 
             Else
+                sCommand = New OleDb.OleDbCommand
+                sConnect = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
+
+                sCommand.Connection = sConnect
+
+                sConnect.Open()
+
                 sCommand.CommandText = "Delete from auto_hours where ah_date = ?"
                 sCommand.Parameters.Add("?ah_date", OleDb.OleDbType.DBTimeStamp).Value = dt
                 sCommand.Prepare()

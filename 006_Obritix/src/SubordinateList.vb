@@ -39,12 +39,12 @@ Public Class SubordinateList
             Dim MyReader2 As MySqlDataReader
             Dim MysqlCmd2 As MySqlCommand
 
-            Dim myIConn As New OleDbConnection(SharedParms.iSeriesConnSetup)
+            Dim myIConn As OleDbConnection
             ' A separate connection for the subordinate query, for the same reason as on the MySQL
             ' side.
-            Dim myIConn2 As New OleDbConnection(SharedParms.iSeriesConnSetup)
+            Dim myIConn2 As OleDbConnection
             Dim sqlIQuery As String
-            Dim iCmd As New OleDbCommand
+            Dim iCmd As OleDbCommand
             Dim iCmd2 As OleDbCommand
             Dim iReader As OleDbDataReader
             Dim iReader2 As OleDbDataReader
@@ -99,6 +99,8 @@ Public Class SubordinateList
                 End If
             Else
                 'iseries
+                myIConn = New OleDbConnection(SharedParms.iSeriesConnSetup)
+                myIConn2 = New OleDbConnection(SharedParms.iSeriesConnSetup)
                 sqlIQuery = "SELECT  es_eid, em_firstname, em_lastname, em_export FROM employee_subordinates, employee_master where em_eid = es_eid group by es_eid, em_firstname, em_lastname, em_export order by es_eid asc"
                 ' Every selected column is in the GROUP BY because DB2 for IBM i rejects
                 ' non-aggregated columns missing from it.
@@ -206,9 +208,9 @@ Public Class SubordinateList
             Dim MyMySqlConnection2 As New MySqlConnection
             Dim MySqlCmd As New MySqlCommand
             Dim MyReader As MySqlDataReader
-            Dim myIConn As New OleDbConnection(SharedParms.iSeriesConnSetup)
+            Dim myIConn As OleDbConnection
             Dim sqlIQuery As String
-            Dim iCmd As New OleDbCommand
+            Dim iCmd As OleDbCommand
             Dim iReader As OleDbDataReader
 
             If Not SharedParms._ibmI Then
@@ -265,6 +267,7 @@ Public Class SubordinateList
                 End If
                 MyReader.Close()
             Else
+                myIConn = New OleDbConnection(SharedParms.iSeriesConnSetup)
                 Dim sqlSelectWC As String = "select distinct em_eid, em_firstname, em_lastname, em_wcid, em_export, wm_desc "
                 Dim fromIWC As String = " from employee_master, employee_subordinates, workcode_master "
                 ' The join to workcode_master drops employees whose em_wcid has no match there.
