@@ -1,5 +1,8 @@
 Imports System.IO
 
+' The tests share one printer folder, one database and the WinForms of one process: one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>What the cups-pdf printer writes: the newest PDF in ~/PDF and its text, page by page.</summary>
 Public Module Pdf
 

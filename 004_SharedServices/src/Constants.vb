@@ -617,7 +617,8 @@ Public Class Constants
 
                         cm.Prepare()
                         cm.ExecuteNonQuery()
-                        cn.Close()
+                        ' cn closes at End Using, after cm: MySql.Data throws when a prepared
+                        ' command is disposed once its connection is closed.
                     Else
                         cniSeries = New OleDbConnection(SharedParms.iSeriesConnSetup())
                         cmiSeries = New OleDbCommand
