@@ -5,42 +5,43 @@ Imports MySql.Data.MySqlClient
 Public Class LoginTests
 
     Public Sub New()
-        TestDb.Reset()
-        TestDb.Exec("INSERT INTO employee_master (em_eid, em_active, em_email, em_password, em_doh, em_admin, em_superuser, em_hrmgr, em_preventActivation) VALUES " &
-                    "(7, 1, 'boss@example.com', 'Secret1', '2020-01-01', 1, 1, 0, 1), " &
-                    "(8, 0, 'gone@example.com', 'Secret2', '2020-01-01', 1, 0, 0, 0), " &
-                    "(9, 1, 'clerk@example.com', 'Secret3', '2020-01-01', 0, 0, 1, 0)")
+        Seed.Company()
+        ' Sue (1) the super user may not activate; Bob (4) is HR manager and no admin.
+        TestDb.Exec("UPDATE employee_master SET em_preventActivation = 1 WHERE em_eid = 1")
+        TestDb.Exec("UPDATE employee_master SET em_admin = 0, em_hrmgr = 1 WHERE em_eid = 4")
     End Sub
 
     <Fact>
     Public Sub RightPasswordLogsInAndASecondStartLogsInFromSettings()
-        Dim l = TryLogin("boss@example.com", "Secret1", TestDb.Name)
+        Dim l = TryLogin("sue@example.com", "secret", TestDb.Name)
         Assert.Equal(DialogResult.OK, l.DialogResult)
-        Assert.Equal(7L, l.EmployeeID)
+        Assert.Equal(1L, l.EmployeeID)
         Assert.True(l.SuperUser)
         Assert.False(l.HrMgr)
         Assert.True(l.preventActivation)
         Using c As New MySqlConnection(New Encryption.RijSimple().Decrypt(l.ConnString))
             c.Open()
-            Assert.Equal(3L, New MySqlCommand("SELECT COUNT(*) FROM employee_master", c).ExecuteScalar())
+            Assert.Equal(5L, New MySqlCommand("SELECT COUNT(*) FROM employee_master", c).ExecuteScalar())
         End Using
         Assert.Equal(TestDb.Name, Registry.LocalMachine.OpenSubKey("SOFTWARE\Obritix").GetValue("coDatabase"))
 
         Dim again As New Authentication.Login With {.AdminInterface = True, .AutoLoad = True}
-        Using New DialogCloser(again)
-            Assert.Equal(DialogResult.OK, again.ShowDialog())
-        End Using
-        Assert.Equal(7L, again.EmployeeID)
+        Answering(Sub()
+                      again.Show()
+                      Application.DoEvents()
+                  End Sub)
+        Assert.Equal(DialogResult.OK, again.DialogResult)
+        Assert.Equal(1L, again.EmployeeID)
     End Sub
 
     <Fact>
     Public Sub RefusesWrongPasswordInactiveEmployeeEmptyFieldAndNonAdmin()
-        Assert.NotEqual(DialogResult.OK, TryLogin("boss@example.com", "secret1", TestDb.Name).DialogResult)
-        Assert.NotEqual(DialogResult.OK, TryLogin("gone@example.com", "Secret2", TestDb.Name).DialogResult)
-        Assert.NotEqual(DialogResult.OK, TryLogin("boss@example.com", "Secret1", "").DialogResult)
-        Assert.NotEqual(DialogResult.OK, TryLogin("clerk@example.com", "Secret3", TestDb.Name).DialogResult)
+        Assert.NotEqual(DialogResult.OK, TryLogin("sue@example.com", "Secret", TestDb.Name, refused:=True).DialogResult)
+        Assert.NotEqual(DialogResult.OK, TryLogin("ivy@example.com", "secret", TestDb.Name, refused:=True).DialogResult)
+        Assert.NotEqual(DialogResult.OK, TryLogin("sue@example.com", "secret", "", refused:=True).DialogResult)
+        Assert.NotEqual(DialogResult.OK, TryLogin("bob@example.com", "secret", TestDb.Name, refused:=True).DialogResult)
         ' Outside the admin program the same employee may log in.
-        Dim l = TryLogin("clerk@example.com", "Secret3", TestDb.Name, admin:=False)
+        Dim l = TryLogin("bob@example.com", "secret", TestDb.Name, admin:=False)
         Assert.Equal(DialogResult.OK, l.DialogResult)
         Assert.True(l.HrMgr)
     End Sub
@@ -56,17 +57,14 @@ Public Class LoginTests
     End Sub
 
     ''' <summary>Types into the Login form and clicks OK; a refusal must show one message.</summary>
-    Private Function TryLogin(email As String, password As String, db As String, Optional admin As Boolean = True) As Authentication.Login
+    Private Function TryLogin(email As String, password As String, db As String, Optional admin As Boolean = True, Optional refused As Boolean = False) As Authentication.Login
         Dim l As New Authentication.Login With {.AdminInterface = admin}
-        Using closer As New DialogCloser
-            l.Show()
-            l.ComboEmail.Text = email
-            l.TextPassword.Text = password
-            l.TextDatabase.Text = db
-            l.TextServer.Text = "localhost"
-            l.OK_Button.PerformClick()
-            Assert.Equal(If(l.DialogResult = DialogResult.OK, 0, 1), closer.Count)
-        End Using
+        l.Show()
+        l.ComboEmail.Text = email
+        l.TextPassword.Text = password
+        l.TextDatabase.Text = db
+        l.TextServer.Text = "localhost"
+        Answering(Sub() l.OK_Button.PerformClick(), If(refused, {Press("OK")}, {}))
         l.Close()
         Return l
     End Function
