@@ -5,7 +5,7 @@ Imports MySql.Data.MySqlClient
 
 Public Class UpdateLoader
     Private obritixUID As String = "access"
-    Private obritixPWD As String = "YOUR_DB_PASSWORD"
+    Private obritixPWD As String = "<db-password>"
     Private obritixSVR As String = ""
 
     Private fileSize As Integer
