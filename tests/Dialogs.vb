@@ -31,3 +31,20 @@ Public Class Dialogs
     End Sub
 
 End Class
+
+''' <summary>Brings async completions back to the thread of the form that started them, as .NET's
+''' WindowsFormsSynchronizationContext does (Mono's sends all to the first UI thread of the process).</summary>
+Public Class FormContext
+    Inherits Threading.SynchronizationContext
+
+    Private ReadOnly form As Form
+
+    Public Sub New(form As Form)
+        Me.form = form
+    End Sub
+
+    Public Overrides Sub Post(d As Threading.SendOrPostCallback, state As Object)
+        form.BeginInvoke(d, state)
+    End Sub
+
+End Class

@@ -31,6 +31,7 @@ Public Class UpdateTests
                 form.Show()
                 Dim rows = form.DataGridUpdates.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", r.Cells(1).FormattedValue, r.Cells(3).FormattedValue, r.Cells(8).FormattedValue))
                 Assert.Equal({"Client 2.1.0.7 1,234", "Kiosk 2.0.0.7 70,000"}, rows)
+                Threading.SynchronizationContext.SetSynchronizationContext(New FormContext(form))
                 form.ButtonDownloadUpdates.PerformClick()
                 Dialogs.Pump(Function() dialogs.Closed.Any())
                 Assert.Equal({"Obritix Updater"}, dialogs.Closed)
