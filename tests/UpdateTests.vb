@@ -25,26 +25,27 @@ Public Class UpdateTests
                 cmd.Parameters.AddWithValue("?size", bytes(i).Length)
                 cmd.ExecuteNonQuery()
             Next
-        End Using
-        Try
-            Using dialogs As New Dialogs, form As New Update.UpdateLoader
-                form.Show()
-                Dim rows = form.DataGridUpdates.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", r.Cells(1).FormattedValue, r.Cells(3).FormattedValue, r.Cells(8).FormattedValue))
-                Assert.Equal({"Client 2.1.0.7 1,234", "Kiosk 2.0.0.7 70,000"}, rows)
-                Threading.SynchronizationContext.SetSynchronizationContext(New FormContext(form))
-                form.ButtonDownloadUpdates.PerformClick()
-                Dialogs.Pump(Function() dialogs.Closed.Any())
-                Assert.Equal({"Obritix Updater"}, dialogs.Closed)
-                For i = 0 To 1
-                    Assert.Equal(bytes(i), File.ReadAllBytes(Path.Combine(installed, names(i))))
+            Try
+                Using dialogs As New Dialogs, form As New Update.UpdateLoader
+                    form.Show()
+                    Dim rows = form.DataGridUpdates.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", r.Cells(1).FormattedValue, r.Cells(3).FormattedValue, r.Cells(8).FormattedValue))
+                    Assert.Equal({"Client 2.1.0.7 1,234", "Kiosk 2.0.0.7 70,000"}, rows)
+                    Threading.SynchronizationContext.SetSynchronizationContext(New FormContext(form))
+                    form.ButtonDownloadUpdates.PerformClick()
+                    Dialogs.Pump(Function() dialogs.Closed.Any())
+                    Assert.Equal({"Obritix Updater"}, dialogs.Closed)
+                    For i = 0 To 1
+                        Assert.Equal(bytes(i), File.ReadAllBytes(Path.Combine(installed, names(i))))
+                    Next
+                End Using
+            Finally
+                For Each n In names
+                    File.Delete(Path.Combine(installed, n))
+                    File.Delete(Path.Combine(Served, n))
                 Next
-            End Using
-        Finally
-            For Each n In names
-                File.Delete(Path.Combine(installed, n))
-                File.Delete(Path.Combine(Served, n))
-            Next
-        End Try
+                Call New MySqlCommand("DELETE FROM version_updates", db).ExecuteNonQuery()
+            End Try
+        End Using
     End Sub
 
     <Fact>
