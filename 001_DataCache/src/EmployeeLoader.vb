@@ -115,8 +115,6 @@ Public Class EmployeeLoader
                 ' The reader is closed before the connection so the connection can be released
                 ' with no pending result set.
                 myReader.Close()
-
-                myConn.Close()
             Else
                 fIBMConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
                 fIbmCmd = New OleDb.OleDbCommand
@@ -197,8 +195,6 @@ Public Class EmployeeLoader
                 Loop
 
                 myReader.Close()
-
-                myConn.Close()
             Else
                 fIBMConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
                 fIbmCmd = New OleDb.OleDbCommand
@@ -395,8 +391,6 @@ Public Class EmployeeLoader
                         dtEM.Rows.Add(row)
                     End If
                 Loop
-
-                myConn.Close()
             Else
                 fIBMConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
                 fIbmCmd = New OleDb.OleDbCommand
@@ -571,8 +565,6 @@ Public Class EmployeeLoader
                 Loop
 
                 myReader.Close()
-
-                myConn.Close()
             Else
                 fIBMConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
                 fIbmCmd = New OleDb.OleDbCommand
@@ -693,8 +685,6 @@ Public Class EmployeeLoader
                 Loop
 
                 myReader.Close()
-
-                myConn.Close()
             Else
                 fIBMConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
                 fIbmCmd = New OleDb.OleDbCommand

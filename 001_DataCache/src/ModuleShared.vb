@@ -279,8 +279,6 @@ Public Module ModuleShared
 
                     End While
 
-                    aCon.Close()
-
                     aCmd.Dispose()
                     aCon.Dispose()
 
