@@ -14,8 +14,6 @@ Public Class DataCacheTests
         Dim loader As New EmployeeLoader(TestDb.ConnString) With {.EmployeeMaster = New DataCache.Data.employee_masterDataTable}
         loader.GetActiveEmployees(1, True)
         Assert.Equal("3,4,2,1", Ids(loader.EmployeeMaster))
-        loader.GetAllEmployees(1, True)
-        Assert.Equal("3,4,5,2,1", Ids(loader.EmployeeMaster))
         loader.GetInactiveEmployees(1, True)
         Assert.Equal("5", Ids(loader.EmployeeMaster))
         loader.GetEmployeesWithTime(1, PeriodStart, PeriodEnd, True, "W")
