@@ -21,6 +21,8 @@ Public Module Dialogs
                 End Sub
             t.Start()
             job()
+            ' A dialog that async work opens may come after the job returns.
+            Pump(Function() left.Count = 0)
         End Using
         Assert.True(extra.Count = 0, "unexpected dialog: " & String.Join(", ", extra))
         Assert.True(left.Count = 0, left.Count & " dialog(s) never opened")
@@ -36,6 +38,15 @@ Public Module Dialogs
                End Sub
     End Function
 
+    ''' <summary>Lets the forms run until done() holds or the time is up.</summary>
+    Public Sub Pump(done As Func(Of Boolean), Optional seconds As Integer = 30)
+        Dim limit = Date.Now.AddSeconds(seconds)
+        Do Until done() OrElse Date.Now > limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
     ''' <summary>The text of a Mono message box (it draws its text rather than holding a label).</summary>
     Private Function MessageText(f As Form) As String
         Return CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f))
@@ -46,3 +57,20 @@ Public Module Dialogs
     End Function
 
 End Module
+
+''' <summary>Brings async completions back to the thread of the form that started them, as .NET's
+''' WindowsFormsSynchronizationContext does (Mono's sends all to the first UI thread of the process).</summary>
+Public Class FormContext
+    Inherits Threading.SynchronizationContext
+
+    Private ReadOnly form As Form
+
+    Public Sub New(form As Form)
+        Me.form = form
+    End Sub
+
+    Public Overrides Sub Post(d As Threading.SendOrPostCallback, state As Object)
+        form.BeginInvoke(d, state)
+    End Sub
+
+End Class

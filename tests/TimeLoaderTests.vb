@@ -1,7 +1,6 @@
 Imports DataCache
 
 ''' <summary>DataCache.TimeLoader against MariaDB. The week is Mon 2024-01-01 to Sun 2024-01-07.</summary>
-<Collection("TestDb")>
 Public Class TimeLoaderTests
 
     Private ReadOnly Mon As New Date(2024, 1, 1)
