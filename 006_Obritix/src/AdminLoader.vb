@@ -147,12 +147,12 @@ Public Class AdminLoader
             Dim cmd As New MySqlCommand
             Dim cmd2 As New MySqlCommand
             Dim cmd3 As New MySqlCommand
-            Dim Ibmcmd As New OleDb.OleDbCommand
-            Dim Ibmcmd2 As New OleDb.OleDbCommand
-            Dim Ibmcmd3 As New OleDb.OleDbCommand
-            Dim Ibmcn As New OleDb.OleDbConnection(iSeriesConnSetup())
-            Dim Ibmcn2 As New OleDb.OleDbConnection(iSeriesConnSetup())
-            Dim Ibmcn3 As New OleDb.OleDbConnection(iSeriesConnSetup())
+            Dim Ibmcmd As OleDb.OleDbCommand
+            Dim Ibmcmd2 As OleDb.OleDbCommand
+            Dim Ibmcmd3 As OleDb.OleDbCommand
+            Dim Ibmcn As OleDb.OleDbConnection
+            Dim Ibmcn2 As OleDb.OleDbConnection
+            Dim Ibmcn3 As OleDb.OleDbConnection
             Try
                 If Not _ibmI Then
                     cn2.ConnectionString = Parameters.ConnString
@@ -263,9 +263,13 @@ Public Class AdminLoader
                     End If
 
 
-                    cn.Close()
-
                 Else
+                    Ibmcmd = New OleDb.OleDbCommand
+                    Ibmcmd2 = New OleDb.OleDbCommand
+                    Ibmcmd3 = New OleDb.OleDbCommand
+                    Ibmcn = New OleDb.OleDbConnection(iSeriesConnSetup())
+                    Ibmcn2 = New OleDb.OleDbConnection(iSeriesConnSetup())
+                    Ibmcn3 = New OleDb.OleDbConnection(iSeriesConnSetup())
                     Ibmcn.Open()
                     Ibmcn2.Open()
                     Ibmcn3.Open()
@@ -380,10 +384,10 @@ Public Class AdminLoader
 
             Finally
 
+                cmd.Dispose()
                 cn.Dispose()
                 cn2.Dispose()
                 cn3.Dispose()
-                cmd.Dispose()
 
                 If SuppMode Then
                     Parameters.supportSystem = Login.ibmISystem
