@@ -128,6 +128,7 @@ Public Class AdminLoader
                 SetupToolStripMenuItem.Enabled = False
             End If
             SuppMode = Login.SupportModeEnabled
+            Parameters.isSupportMode = SuppMode
         Else
             Application.Exit()
         End If
