@@ -131,6 +131,7 @@ Public Class AdminLoader
             Parameters.isSupportMode = SuppMode
         Else
             Application.Exit()
+            Exit Sub
         End If
 
         If Not didLogin Then
