@@ -4,8 +4,9 @@ Public Class iSeriesConnection
     Private Sub iSeriesConnection_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = "iSeries Connection"
         Me.Icon = My.Resources.ico_edit
-        ' Opened writable and kept open so that Save writes to the same key read here.
-        reg = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Obritix", True)
+        ' Opened writable (created when the machine has none yet) and kept open so that Save
+        ' writes to the same key read here.
+        reg = My.Computer.Registry.LocalMachine.CreateSubKey("SOFTWARE\Obritix")
         ' If a value is absent, its box is left empty.
         Me.TextSystemI.Text = reg.GetValue("AgVantageSystemI", Nothing)
         Me.TextCompanyLib.Text = reg.GetValue("AgVantageCompanyLib", Nothing)
