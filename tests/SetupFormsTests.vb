@@ -49,13 +49,13 @@ Public Class SetupFormsTests
                           f.ButtonAdd.PerformClick()
                       End Sub, Press("OK", "YARD"))
             Answering(Sub()
-                          f.Data.workcode_master.FindBywm_wcid("YARD").wm_desc = "Yard work"
+                          ' Rows sort by code: FIELD, SHOP, YARD.
+                          f.DataGridWorkcodes.Rows(2).Cells("DescColumn").Value = "Yard work"
                           f.ButtonSave.PerformClick()
                           Assert.Equal("Yard work", TestDb.Scalar("SELECT wm_desc FROM workcode_master WHERE wm_wcid = 'YARD' AND wm_status = 1"))
                           f.Data.workcode_master.FindBywm_wcid("YARD").wm_hours = 8
                           f.ButtonSave.PerformClick()
                           Assert.Equal(8L, TestDb.Scalar("SELECT wm_hours FROM workcode_master WHERE wm_wcid = 'YARD'"))
-                          ' Rows sort by code: FIELD, SHOP, YARD.
                           Pick(f.DataGridWorkcodes, 2)
                           f.ButtonDelete.PerformClick()
                           f.ButtonSave.PerformClick()

@@ -68,6 +68,8 @@ Public Class PayPeriods
 
     Private Sub ButtonSave_Click(sender As Object, e As EventArgs) Handles ButtonSave.Click
         DataGridPayPeriods.EndEdit()
+        ' Ends the grid's pending row edit too, so that the row shows as changed.
+        Me.BindingContext(Data, "payroll_periods").EndCurrentEdit()
         SavePayPeriods()
 
     End Sub

@@ -46,6 +46,8 @@ Public Class TimeoffEditor
 
     Private Sub ButtonSave_Click(sender As Object, e As EventArgs) Handles ButtonSave.Click
         DataGridTimeoff.EndEdit()
+        ' Ends the grid's pending row edit too, so that the row shows as changed.
+        Me.BindingContext(Data, "timeoff_types").EndCurrentEdit()
         SaveTimeoffTypes()
 
     End Sub

@@ -45,6 +45,8 @@ Public Class WorkcodeEditor
 
     Private Sub ButtonSave_Click(sender As Object, e As EventArgs) Handles ButtonSave.Click
         DataGridWorkcodes.EndEdit()
+        ' Ends the grid's pending row edit too, so that the row shows as changed.
+        Me.BindingContext(Data, "workcode_master").EndCurrentEdit()
         SaveWorkcodes()
 
     End Sub
