@@ -1003,14 +1003,3 @@ Public Class TimeLoader
 
 #End Region
 End Class
-
-''' <summary>
-''' The name the callers that hand in their own MySQL DataSet use for TimeLoader.
-''' </summary>
-Public Class nTimeLoader
-    Inherits TimeLoader
-
-    Sub New(ByVal myData As DataSet)
-        MyBase.New(myData)
-    End Sub
-End Class

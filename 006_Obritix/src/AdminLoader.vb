@@ -493,7 +493,7 @@ Public Class AdminLoader
 
         If _ibmI Then
 
-            Dim iv As New testIreports
+            Dim iv As New nTimecardCreate
             With iv
                 .MdiParent = Me
                 .suppMode = SuppMode

@@ -31,7 +31,7 @@ Partial Public Class Document
 
     End Sub
 
-    Public Sub Add(s As String, font As Font, brush As Brush, x As Single, height As Single, justify As StringFormat, break As Boolean)
+    Public Sub Add(s As String, font As Font, brush As Brush, x As Single, height As Single, justify As StringFormat, Optional break As Boolean = False)
 
         ' Each entry is an array whose first element names its kind, with the rest by position;
         ' here break is stored before justify, unlike the parameter order.

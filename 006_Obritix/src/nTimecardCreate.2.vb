@@ -161,7 +161,7 @@ Partial Public Class nTimecardCreate
                             Dim doc As Document
                             ' The summary figures come from the loader, while the day lines below
                             ' come from the time tables in IDB.
-                            Dim tloader As New DataCache.nTimeLoader(IDB)
+                            Dim tloader As New DataCache.TimeLoader(IDB)
                             Dim fmessage As String = Nothing
                             tloader.prtype = pt
                             tloader.TimeCard = Data.time_card
@@ -424,7 +424,7 @@ Partial Public Class nTimecardCreate
                             Dim dofftime As Double = 0.0
                             Dim dtimecardtotals As Double = 0.0
                             Dim doc As Document
-                            Dim tloader As New DataCache.nTimeLoader(IDB)
+                            Dim tloader As New DataCache.TimeLoader(IDB)
                             Dim fmessage As String = Nothing
                             tloader.prtype = pt
                             tloader.TimeCard = Data.time_card
@@ -998,7 +998,7 @@ Partial Public Class nTimecardCreate
                         End If
                         doc.Add(150)
 
-                        Dim C As New SharedServices.Constants("")
+                        Dim C As New SharedServices.Constants(Parameters.ConnString)
                         ' Here the blank signature lines print only when ManagerApproval is off.
                         ' With it on, only a recorded approver is printed.
                         If C.ManagerApproval Then

@@ -5,7 +5,7 @@ Imports SharedServices.SharedParms
 Partial Public Class nTimecardCreate
     Inherits System.Windows.Forms.Form
 
-    Private Err As SharedServices.ErrorHandler
+    Private Err As New SharedServices.ErrorHandler
     Private Time As TimeServer.Time
     Private isLoaded As Boolean
     Private PayrollSDate As Date
@@ -15,6 +15,7 @@ Partial Public Class nTimecardCreate
     Public pt As String
     Public suppMode As Boolean
     Private offset As Integer
+    Private pname As String
 
     Friend WithEvents Data As DataCache.Data
 
@@ -83,7 +84,7 @@ Partial Public Class nTimecardCreate
             Call GetEmployees()
         End If
     End Sub
-    Private Sub TimecardCreate_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub TimecardCreate_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         Dim conn As New MySqlConnection
         If _ibmI = False Then
             conn.ConnectionString = Parameters.ConnString
@@ -94,9 +95,10 @@ Partial Public Class nTimecardCreate
 
     End Sub
 
-    Private Sub GenerateTimecards_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub GenerateTimecards_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = "Generate Timecards"
         Me.Icon = My.Resources.ico_timecard
+        offset = econst.UTCOffset
         Call GetPayrollPeriod()
         ' Holds the saved export settings and default pay type. The code assumes the key exists,
         ' since reg is used without a Nothing check.
@@ -198,7 +200,7 @@ Partial Public Class nTimecardCreate
 
     ''' <summary>
     ''' Splits one employee's hours across work codes into TimeExport, one row per (emp, wcid). The
-    ''' first branch loads through nTimeLoader from the given MySQL cache. The second loads through
+    ''' first branch loads through TimeLoader from the given MySQL cache. The second loads through
     ''' TimeLoader for sdate to edate. In both, work-code defaults in mysql.time_default replace the
     ''' recorded hours entirely. TimeExport is never cleared here, so rows for earlier employees
     ''' stay and every loop filters on emp.
@@ -220,7 +222,7 @@ Partial Public Class nTimecardCreate
                 ' again. The loader fills these same tables.
                 Data.time_card.Rows.Clear()
                 Data.time_off.Rows.Clear()
-                Dim adp As New DataCache.nTimeLoader(mysql)
+                Dim adp As New DataCache.TimeLoader(mysql)
                 adp.TimeCard = Data.time_card
                 adp.TimeMaster = Data.time_master
                 adp.TimeOff = Data.time_off

@@ -393,6 +393,7 @@ Partial Public Class nTimecardCreate
                     ibmLoader.TimeOff = Data.time_off
                     ibmLoader.TotalTime = Data.total_time
                     ibmLoader.ibmI = SharedServices.SharedParms._ibmI
+                    ibmLoader.Reset = True
                     ' This first load decides ok2prt; the card itself is built from the reload
                     ' below.
                     ibmLoader.GetEmployeeTimecard(CInt(ComboEmployee.SelectedValue), sdate, edate, False, False, False, 0, pt)
@@ -550,7 +551,7 @@ Partial Public Class nTimecardCreate
                         End If
 
                         doc.Add(150)
-                        Dim ndb2 As New SharedServices.Constants("")
+                        Dim ndb2 As New SharedServices.Constants(Parameters.ConnString)
                         ' Unlike the other paths, the blank signature and date lines here print
                         ' only when manager approval is off.
                         If (ndb2.ManagerApproval = True) Then
@@ -709,7 +710,7 @@ Partial Public Class nTimecardCreate
                                 Dim tot_timeoff As Double = 0
                                 ' A fresh loader is made for each employee; its hour totals are
                                 ' taken from data1, which was filled above for the whole range.
-                                Dim tloader As New nTimeLoader(data1)
+                                Dim tloader As New TimeLoader(data1)
                                 Dim totline As String = Nothing
 
 
@@ -963,7 +964,7 @@ Partial Public Class nTimecardCreate
                         Dim tot_reghours As Double = 0
                         Dim tot_overtime As Double = 0
                         Dim tot_timeoff As Double = 0
-                        Dim tloader As New nTimeLoader(data1)
+                        Dim tloader As New TimeLoader(data1)
                         Dim totline As String = Nothing
 
 

@@ -168,7 +168,7 @@ Partial Public Class nTimecardCreate
                             Dim HoursOver As Double = 0.0
                             Dim HoursOff As Double = 0.0
                             Dim TotalHours As Double = 0.0
-                            Dim tl As New DataCache.nTimeLoader(ds)
+                            Dim tl As New DataCache.TimeLoader(ds)
                             Dim hrs As String = Nothing
 
                             tl.prtype = pt
@@ -484,7 +484,7 @@ Partial Public Class nTimecardCreate
                         Dim HoursOff As Double = 0.0
                         Dim TotalHours As Double = 0.0
                         Dim hrs As String = Nothing
-                        Dim tl As New DataCache.nTimeLoader(ds)
+                        Dim tl As New DataCache.TimeLoader(ds)
 
                         tl.prtype = pt
                         tl.TimeCard = Data.time_card
@@ -1161,7 +1161,7 @@ Partial Public Class nTimecardCreate
 
                         pdf.Add(150)
 
-                        Dim cst As New SharedServices.Constants("")
+                        Dim cst As New SharedServices.Constants(Parameters.ConnString)
                         Dim printAuth As Boolean = cst.ManagerApproval
 
                         ' In this branch the recorded approval and the blank signature lines are

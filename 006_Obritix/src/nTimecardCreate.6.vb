@@ -8,6 +8,12 @@ Imports System.Data.SqlClient
 
 Partial Public Class nTimecardCreate
     Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' The AgVantage payroll's IBM i, where the export writes U3PTIME.
+    ''' </summary>
+    Private c As OleDbConnection
+
 #Disable Warning IDE1006 ' Naming Styles
     Private Sub ExportTimeCardsBackgroundWorker_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles ExportTimeCardsBackgroundWorker.DoWork
 
@@ -29,12 +35,9 @@ Partial Public Class nTimecardCreate
         Dim ta_employees As New DataCache.MySQLTableAdapters.employee_masterTableAdapter
         Dim ta_timerealloc As New DataCache.MySQLTableAdapters.time_reallocationsTableAdapter
         Dim ta_timedefault As New DataCache.MySQLTableAdapters.time_defaultTableAdapter
-        Dim report As DataCache.nTimeLoader
+        Dim report As DataCache.TimeLoader
         Dim gdr As DataCache.GenericDataRequests
         Try
-            ' The server and library come from the form fields and are stored again after a
-            ' successful payroll update.
-            c = New OleDbConnection(String.Format("Provider=IBMDA400;Data Source={0};Default Collection={1};Block Size=128", TextSystemI.Text, TextCompanyLib.Text))
             gdr = New DataCache.GenericDataRequests(Parameters.ConnString)
             Dim omit As String
             Dim tid_filter As Long
@@ -113,7 +116,7 @@ Partial Public Class nTimecardCreate
                 ta_timedefault.Fill(save_data.time_default)
 
                 'build the report
-                report = New DataCache.nTimeLoader(save_data)
+                report = New DataCache.TimeLoader(save_data)
                 report.prtype = pt
 
             End If
@@ -198,6 +201,9 @@ Partial Public Class nTimecardCreate
             Dim payrollexported As Boolean
             ' Index 0 writes into U3PTIME, and index 1 writes the CSV batch file.
             If ComboExportType.SelectedIndex = 0 Then
+                ' The server and library come from the form fields and are stored again after a
+                ' successful payroll update.
+                c = New OleDbConnection(String.Format("Provider=IBMDA400;Data Source={0};Default Collection={1};Block Size=128", TextSystemI.Text, TextCompanyLib.Text))
 
                 Dim cmd As New OleDbCommand
                 If c.State <> ConnectionState.Open Then c.Open()

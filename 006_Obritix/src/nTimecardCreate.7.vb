@@ -3,7 +3,7 @@ Imports System.ComponentModel
 Partial Public Class nTimecardCreate
     Inherits System.Windows.Forms.Form
 
-    Private econst As SharedServices.Constants
+    Private econst As New SharedServices.Constants(Parameters.ConnString)
     Private success As Boolean
 
     Private Sub ExportTimeCardsBackgroundWorker_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles ExportTimeCardsBackgroundWorker.RunWorkerCompleted
