@@ -396,7 +396,6 @@ Public Class EmployeeLoader
                     End If
                 Loop
 
-                myConn.Close()
             Else
                 fIBMConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
                 fIbmCmd = New OleDb.OleDbCommand

@@ -65,7 +65,6 @@ Public Class PayrollPeriod
                     pLockout = False
                 End If
                 rdr.Close()
-                conn.Close()
             Else
                 iSeriesConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
                 iSeriesCmd = New OleDb.OleDbCommand
@@ -198,7 +197,6 @@ Public Class PayrollPeriod
                 cmd.Parameters.AddWithValue("?endDate", endDate)
                 cmd.Prepare()
                 cmd.ExecuteNonQuery()
-                conn.Close()
             Else
                 iSeriesConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
                 iSeriesCmd = New OleDb.OleDbCommand
