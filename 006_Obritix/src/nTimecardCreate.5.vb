@@ -1020,6 +1020,7 @@ Partial Public Class nTimecardCreate
                         tld.TimeOff = Data.time_off
                         tld.TotalTime = Data.total_time
                         tld.ibmI = parms._ibmI
+                        tld.GetEmployeeTimecard(ComboEmployee.SelectedValue, sdate, edate, False, False, False, 0, pt)
 
                         ' Same hour derivation as the other branches, read from this loader.
                         HoursOver = FormatNumber(tld.OvertimeHours, 2)
