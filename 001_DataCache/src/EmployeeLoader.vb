@@ -572,7 +572,6 @@ Public Class EmployeeLoader
 
                 myReader.Close()
 
-                myConn.Close()
             Else
                 fIBMConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
                 fIbmCmd = New OleDb.OleDbCommand
@@ -694,7 +693,6 @@ Public Class EmployeeLoader
 
                 myReader.Close()
 
-                myConn.Close()
             Else
                 fIBMConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
                 fIbmCmd = New OleDb.OleDbCommand

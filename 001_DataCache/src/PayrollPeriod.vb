@@ -65,7 +65,6 @@ Public Class PayrollPeriod
                     pLockout = False
                 End If
                 rdr.Close()
-                conn.Close()
             Else
                 iSeriesConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
                 iSeriesCmd = New OleDb.OleDbCommand
