@@ -10,7 +10,7 @@ Public Class ObritixTests
     End Sub
 
     ''' <summary>Picks the PDF printer in the program's PrinterSelection dialog.</summary>
-    Private Shared ReadOnly PickPdf As Action(Of Form) =
+    Friend Shared ReadOnly PickPdf As Action(Of Form) =
         Sub(f)
             Dim p = DirectCast(f, Obritix.PrinterSelection)
             p.ComboPrinter.SelectedItem = "PDF"
