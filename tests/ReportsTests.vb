@@ -41,6 +41,58 @@ Public Class ReportsTests
             View(f, PeriodEnd.AddDays(20), PeriodEnd.AddDays(30))
             Assert.Equal(0, f.Data.totals_workcode.Count)
         End Using
+        Using f As New Obritix.rv_TotalsByWorkcodePerDay
+            View(f)
+            Assert.Equal("11/02 FIELD 4 0 4; 11/02 SHOP 8 0 8; 11/03 SHOP 6 0 6; 11/04 SHOP 0 8 8", Rows(f.Data.totals_workcode, "tw_date", "tw_wcid", "tw_hours", "tw_timeOff", "tw_totalHours"))
+        End Using
+    End Sub
+
+    ''' <summary>Three requests: Ann's punch on the 2nd was 7 to 13 (6 hours); Ann's vacation on the
+    ''' 4th as AddTimeOff asks for it (the entry booked, no old values); Bob's punch on the 3rd was 5 hours.</summary>
+    Private Shared Sub Requests()
+        TestDb.Exec("INSERT INTO time_changes (tc_tid, tc_changed, tc_ceid, tc_reason, tc_request, tc_oin, tc_oout, tc_ohours) VALUES (10, NOW(), 3, 'forgot to punch', 1, ?p0, ?p1, 6)",
+                    PeriodStart.AddDays(1).AddHours(7), PeriodStart.AddDays(1).AddHours(13))
+        TestDb.Exec("REPLACE INTO time_changes (tc_tid, tc_changed, tc_toid, tc_hours, tc_ceid, tc_reason, tc_request) VALUES (15, NOW(), 1, 8, 3, 'vacation', 1)")
+        TestDb.Exec("INSERT INTO time_changes (tc_tid, tc_changed, tc_ceid, tc_reason, tc_request, tc_ohours) VALUES (12, NOW(), 4, 'wrong hours', 1, 5)")
+    End Sub
+
+    <Fact>
+    Public Sub ChangeLogListsTheChangesOfThePeriod()
+        Requests()
+        Using f As New Obritix.rv_ChangeLog
+            View(f)
+            Assert.Equal("11/02 Ann Able 6 8  Ann Able forgot to punch; 11/03 Bob Baker 5 6  Bob Baker wrong hours; 11/04 Ann Able 0 8 Vacation Ann Able vacation",
+                         Rows(f.Data.time_changes, "tc_date", "tc_ename", "tc_ohours", "tc_nhours", "tc_ntoid", "tc_cename", "tc_reason"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ManagerDeniesHisStaffsRequestsAndSuperUserApprovesTheRest()
+        Requests()
+        Obritix.Parameters.EmployeeID = "2"
+        Obritix.Parameters.SuperUser = False
+        Using f As New Obritix.ApproveChanges
+            f.Show()
+            Assert.Equal("10; 15", Rows(f.Data.time_changes, "tc_tid"))
+            f.DataGridView1.SelectAll()
+            f.ButtonDeny.PerformClick()
+            Assert.Equal(0, f.Data.time_changes.Count)
+        End Using
+        ' The punch is back to 7 to 13; the vacation the request booked is gone.
+        Assert.Equal(6.0, TestDb.Scalar("SELECT tm_hours FROM time_master WHERE tm_tid = 10 AND tm_in = ?p0 AND tm_out = ?p1", PeriodStart.AddDays(1).AddHours(7), PeriodStart.AddDays(1).AddHours(13)))
+        Assert.Equal(9, CInt(TestDb.Scalar("SELECT tm_status FROM time_master WHERE tm_tid = 15")))
+        Assert.Equal("12", TestDb.Scalar("SELECT GROUP_CONCAT(tc_tid) FROM time_changes").ToString())
+
+        Obritix.Parameters.EmployeeID = "1"
+        Obritix.Parameters.SuperUser = True
+        Using f As New Obritix.ApproveChanges
+            f.Show()
+            f.DataGridView1.SelectAll()
+            f.ButtonApprove.PerformClick()
+            Assert.Equal(0, f.Data.time_changes.Count)
+        End Using
+        Assert.Equal(0, CInt(TestDb.Scalar("SELECT tc_request FROM time_changes WHERE tc_tid = 12")))
+        Assert.Equal(6.0, TestDb.Scalar("SELECT tm_hours FROM time_master WHERE tm_tid = 12"))
     End Sub
 
 End Class
