@@ -94,5 +94,55 @@ Public Class ReportsTests
         Assert.Equal(0, CInt(TestDb.Scalar("SELECT tc_request FROM time_changes WHERE tc_tid = 12")))
         Assert.Equal(6.0, TestDb.Scalar("SELECT tm_hours FROM time_master WHERE tm_tid = 12"))
     End Sub
+    <Fact>
+    Public Sub HoursAndTimeOffPerEmployeeAndAManagerSeesOnlyHisStaff()
+        ' Bob is sick 4 hours on the 5th.
+        TestDb.Exec("INSERT INTO time_master (tm_tid, tm_eid, tm_date, tm_type, tm_toid, tm_hours, tm_status) VALUES (16, 4, ?p0, 1, 2, 4, 1)", PeriodStart.AddDays(4))
+        Using f As New Obritix.HoursWorkedReport With {.superuser = True, .pt = "W"}
+            View(f)
+            Assert.Equal("Able, Ann 12; Baker, Bob 6", Rows(f.Data.totals_employee, "te_name", "te_hours"))
+        End Using
+        Using f As New Obritix.CombinedHoursReport With {.superuser = True}
+            View(f)
+            Assert.Equal("103 Able, Ann 12 8 20; 104 Baker, Bob 6 4 10", Rows(f.Hours, "em_export", "em_name", "worked", "timeoff", "total"))
+        End Using
+        Using f As New Obritix.TimeOffReport With {.empid = 1, .superuser = True}
+            f.Show()
+            f.ComboPRType.SelectedIndex = 2
+            View(f)
+            Assert.Equal("Able, Ann; Baker, Bob", Rows(f.Data.employee_master, "em_name"))
+            Assert.Equal("3 11/04 Vacation 8; 4 11/05 Sick 4", Rows(f.Data.time_off, "to_eid", "to_date", "to_desc", "to_hours"))
+            ' The time off grid shows the first employee's.
+            Assert.Equal(1, f.GridTimeOff.Rows.Count)
+        End Using
+
+        ' Mark manages only Ann.
+        Obritix.Parameters.EmployeeID = "2"
+        Using f As New Obritix.HoursWorkedReport With {.superuser = False, .pt = "W"}
+            View(f)
+            Assert.Equal("Able, Ann 12", Rows(f.Data.totals_employee, "te_name", "te_hours"))
+        End Using
+        Using f As New Obritix.TimeOffReport With {.empid = 2, .superuser = False}
+            f.Show()
+            f.ComboPRType.SelectedIndex = 2
+            View(f)
+            Assert.Equal("3 11/04 Vacation 8", Rows(f.Data.time_off, "to_eid", "to_date", "to_desc", "to_hours"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PunchedInListsOpenPunchesAndInactiveListListsIvy()
+        ' Bob punched in on FIELD two hours ago (the server's clock; the company's offset is 0).
+        TestDb.Exec("INSERT INTO time_master (tm_tid, tm_eid, tm_date, tm_in, tm_type, tm_wcid, tm_status) VALUES (20, 4, UTC_DATE(), UTC_TIMESTAMP() - INTERVAL 2 HOUR, 0, 'FIELD', 1)")
+        Using f As New Obritix.PunchedIn
+            f.Show()
+            Assert.Equal("20 Baker, Bob FIELD", Rows(f.Data.punched_in, "pi_tid", "pi_name", "pi_workcode"))
+            Assert.InRange(f.Data.punched_in(0).pi_hours, 1.95, 2.05)
+        End Using
+        Using f As New Obritix.employeesInactive
+            f.Show()
+            Assert.Equal("105 Idle, Ivy", Rows(f.Data.employee_master, "em_export", "em_name"))
+        End Using
+    End Sub
 
 End Class
