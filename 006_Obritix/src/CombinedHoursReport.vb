@@ -54,11 +54,11 @@ Public Class CombinedHoursReport
     Private Sub ButtonPrint_Click(sender As Object, e As EventArgs) Handles ButtonPrint.Click
         Dim D As New Document
         D.Add(String.Format("Combined Report {0} - {1}", DateTimePicker1.Value.ToShortDateString, DateTimePicker2.Value.ToShortDateString), D.fCN10b, Brushes.Black, 25, D.fCN10b.GetHeight, D.jL, True)
-        D.Add(String.Format("{0,-8} {1,-30} {2,9} {3,9} {4,9}", "Number", "Employee", "Worked", "Time Off", "Total"), D.fCN10b, Brushes.Black, 25, D.fCN10b.GetHeight, D.jL, True)
+        D.Add(String.Format("{0,-8} {1,-25} {2,8} {3,8} {4,8}", "Number", "Employee", "Worked", "Time Off", "Total"), D.fCN10b, Brushes.Black, 25, D.fCN10b.GetHeight, D.jL, True)
         D.Add(Pens.Gray, 25, 700, 0)
         D.Add(5)
         For Each r As DataRow In Hours.Rows
-            D.Add(String.Format("{0,-8} {1,-30} {2,9:0.00} {3,9:0.00} {4,9:0.00}", r("em_export"), r("em_name"), r("worked"), r("timeoff"), r("total")), D.fCN10, Brushes.Black, 25, D.fCN10.GetHeight, D.jL, True)
+            D.Add(String.Format("{0,-8} {1,-25} {2,8:0.00} {3,8:0.00} {4,8:0.00}", r("em_export"), r("em_name"), r("worked"), r("timeoff"), r("total")), D.fCN10, Brushes.Black, 25, D.fCN10.GetHeight, D.jL, True)
         Next
 
         Dim Printer As New PrinterSelection

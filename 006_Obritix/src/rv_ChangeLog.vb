@@ -53,15 +53,17 @@ Public Class rv_ChangeLog
     End Sub
 
     ''' <summary>
-    ''' One line a change: the entry's date, the employee, old and new hours, who changed it and why.
+    ''' One line a change: the entry's date, the employee, old and new hours and who changed it; the
+    ''' reason under it.
     ''' </summary>
     Protected Overridable Sub PrintLog(D As Document)
         D.Add(String.Format("Change Log {0} - {1}", DateTimePicker1.Value.ToShortDateString, DateTimePicker2.Value.ToShortDateString), D.fCN10b, Brushes.Black, 25, D.fCN10b.GetHeight, D.jL, True)
-        D.Add(String.Format("{0,-10} {1,-20} {2,7} {3,7} {4,-20} {5}", "Date", "Employee", "Old", "New", "Changed By", "Reason"), D.fCN10b, Brushes.Black, 25, D.fCN10b.GetHeight, D.jL, True)
+        D.Add(String.Format("{0,-10} {1,-16} {2,6} {3,6} {4}", "Date", "Employee", "Old", "New", "Changed By"), D.fCN10b, Brushes.Black, 25, D.fCN10b.GetHeight, D.jL, True)
         D.Add(Pens.Gray, 25, 750, 0)
         D.Add(5)
         For Each r As DataCache.Data.time_changesRow In Data.time_changes
-            D.Add(String.Format("{0,-10:MM/dd/yyyy} {1,-20} {2,7:0.00} {3,7:0.00} {4,-20} {5}", r.tc_date, r.tc_ename, r.tc_ohours, r.tc_nhours, r.tc_cename, r.tc_reason), D.fCN10, Brushes.Black, 25, D.fCN10.GetHeight, D.jL, True)
+            D.Add(String.Format("{0,-10:MM/dd/yyyy} {1,-16} {2,6:0.00} {3,6:0.00} {4}", r.tc_date, r.tc_ename, r.tc_ohours, r.tc_nhours, r.tc_cename), D.fCN10, Brushes.Black, 25, D.fCN10.GetHeight, D.jL, True)
+            If r.tc_reason <> "" Then D.Add(r.tc_reason, D.fCN10, Brushes.Black, 45, D.fCN10.GetHeight, D.jL, True)
         Next
     End Sub
 

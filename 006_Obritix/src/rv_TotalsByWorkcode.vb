@@ -57,11 +57,11 @@ Public Class rv_TotalsByWorkcode
     Private Sub ButtonPrint_Click(sender As Object, e As EventArgs) Handles ButtonPrint.Click
         Dim D As New Document
         D.Add(String.Format("Totals by Workcode {0} - {1}", DateTimePicker1.Value.ToShortDateString, DateTimePicker2.Value.ToShortDateString), D.fCN10b, Brushes.Black, 25, D.fCN10b.GetHeight, D.jL, True)
-        D.Add(String.Format("{0,-10} {1,-30} {2,9} {3,9} {4,9}", "Workcode", "Description", "Hours", "Time Off", "Total"), D.fCN10b, Brushes.Black, 25, D.fCN10b.GetHeight, D.jL, True)
+        D.Add(String.Format("{0,-10} {1,-25} {2,8} {3,8} {4,8}", "Workcode", "Description", "Hours", "Time Off", "Total"), D.fCN10b, Brushes.Black, 25, D.fCN10b.GetHeight, D.jL, True)
         D.Add(Pens.Gray, 25, 750, 0)
         D.Add(5)
         For Each r As DataCache.Data.totals_workcodeRow In Data.totals_workcode
-            D.Add(String.Format("{0,-10} {1,-30} {2,9:0.00} {3,9:0.00} {4,9:0.00}", r.tw_wcid, r.tw_desc, r.tw_hours, r.tw_timeOff, r.tw_totalHours), D.fCN10, Brushes.Black, 25, D.fCN10.GetHeight, D.jL, True)
+            D.Add(String.Format("{0,-10} {1,-25} {2,8:0.00} {3,8:0.00} {4,8:0.00}", r.tw_wcid, r.tw_desc, r.tw_hours, r.tw_timeOff, r.tw_totalHours), D.fCN10, Brushes.Black, 25, D.fCN10.GetHeight, D.jL, True)
         Next
 
         Dim Printer As New PrinterSelection

@@ -50,11 +50,11 @@ Public Class rv_TotalsByWorkcodePerDay
     Private Sub ButtonPrint_Click(sender As Object, e As EventArgs) Handles ButtonPrint.Click
         Dim D As New Document
         D.Add(String.Format("Totals by Workcode per Day {0} - {1}", DateTimePicker1.Value.ToShortDateString, DateTimePicker2.Value.ToShortDateString), D.fCN10b, Brushes.Black, 25, D.fCN10b.GetHeight, D.jL, True)
-        D.Add(String.Format("{0,-10} {1,-10} {2,-25} {3,9} {4,9} {5,9}", "Date", "Workcode", "Description", "Hours", "Time Off", "Total"), D.fCN10b, Brushes.Black, 25, D.fCN10b.GetHeight, D.jL, True)
+        D.Add(String.Format("{0,-10} {1,-8} {2,-16} {3,8} {4,8} {5,8}", "Date", "Workcode", "Description", "Hours", "Time Off", "Total"), D.fCN10b, Brushes.Black, 25, D.fCN10b.GetHeight, D.jL, True)
         D.Add(Pens.Gray, 25, 750, 0)
         D.Add(5)
         For Each r As DataCache.Data.totals_workcodeRow In Data.totals_workcode
-            D.Add(String.Format("{0,-10:MM/dd/yyyy} {1,-10} {2,-25} {3,9:0.00} {4,9:0.00} {5,9:0.00}", r.tw_date, r.tw_wcid, r.tw_desc, r.tw_hours, r.tw_timeOff, r.tw_totalHours), D.fCN10, Brushes.Black, 25, D.fCN10.GetHeight, D.jL, True)
+            D.Add(String.Format("{0,-10:MM/dd/yyyy} {1,-8} {2,-16} {3,8:0.00} {4,8:0.00} {5,8:0.00}", r.tw_date, r.tw_wcid, r.tw_desc, r.tw_hours, r.tw_timeOff, r.tw_totalHours), D.fCN10, Brushes.Black, 25, D.fCN10.GetHeight, D.jL, True)
         Next
 
         Dim Printer As New PrinterSelection
