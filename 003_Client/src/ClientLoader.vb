@@ -15,7 +15,6 @@ Public Class ClientLoader
     Private Sub ClientLoader_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.Text = My.Application.Info.Title
         Me.Icon = My.Resources.ico_clock
-        Me.Enabled = False
     End Sub
 
     Private Sub ClientLoader_Shown(sender As Object, e As EventArgs) Handles Me.Shown
@@ -27,7 +26,6 @@ Public Class ClientLoader
         End If
         Parameters.ConnString = crypt.Decrypt(Login.ConnString)
         Parameters.EmployeeID = Login.EmployeeID
-        Enabled = True
 
         Try
             Using cn As New MySqlConnection(Parameters.ConnString), cmd As New MySqlCommand(
