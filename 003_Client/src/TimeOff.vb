@@ -11,6 +11,11 @@ Public Class TimeOff
     Dim _canClose As Boolean = False
     Dim vac As Double
     Dim sck As Double
+    ' The employee booked: the logged-in one, or the one the admin program picked.
+    Dim eid As String = Parameters.EmployeeID
+    Dim ename As String
+    Dim export As String
+    Dim mgr As Boolean = False
 
     ''' <summary>
     ''' Set this before showing the dialog. An unset balance stays 0 and is passed to AddTimeOff for
@@ -25,6 +30,29 @@ Public Class TimeOff
     Public WriteOnly Property VacationBalance As Double
         Set(value As Double)
             vac = value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Set by the admin program (EmployeeManager) for the employee it picked. A manager books the
+    ''' time off: it is not a request waiting for approval.
+    ''' </summary>
+    Public WriteOnly Property EmployeeID As String
+        Set(value As String)
+            eid = value
+            mgr = True
+        End Set
+    End Property
+
+    Public WriteOnly Property EmployeeName As String
+        Set(value As String)
+            ename = value
+        End Set
+    End Property
+
+    Public WriteOnly Property EmployeeExport As String
+        Set(value As String)
+            export = value
         End Set
     End Property
 
@@ -57,8 +85,8 @@ Public Class TimeOff
                     End If
 
                     ' With no type selected, SelectedValue is Nothing and CInt turns it into 0.
-                    Dim Result As String = AddTimeOff(Parameters.ConnString, Parameters.EmployeeID, CInt(ComboTimeOff.SelectedValue), _
-                                                      DateTimeStart.Value, DateTimeEnd.Value, CDbl(TextHours.Text), timeoff_request, TextReason.Text.Trim, sck, vac, False)
+                    Dim Result As String = AddTimeOff(Parameters.ConnString, eid, CInt(ComboTimeOff.SelectedValue), _
+                                                      DateTimeStart.Value, DateTimeEnd.Value, CDbl(TextHours.Text), timeoff_request, TextReason.Text.Trim, sck, vac, mgr)
                     'Was the entry successful
                     Select Case Result
                         ' AddTimeOff answers with a string: "True", "False" or an exceeded code.
@@ -82,7 +110,7 @@ Public Class TimeOff
                             Exit Sub
                     End Select
                     If _canClose Then
-                        If Consts.ClientRequestTimeoff Then
+                        If Consts.ClientRequestTimeoff And Not mgr Then
                             MessageBox.Show("The changes you have made have been requested.  The record will continue to show its original values until a manager approves the change.", My.Application.Info.Title, _
                                             MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
@@ -120,6 +148,7 @@ Public Class TimeOff
 
     Private Sub TimeOff_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = "Time Off"
+        If ename <> "" Then Me.Text = String.Format("Time Off - ({0}) {1}", export, ename)
         Me.Icon = My.Resources.ico_calendar
         ' Opens at the mouse pointer.
         Location = New Point(Cursor.Position)
@@ -137,8 +166,8 @@ Public Class TimeOff
         Dim cm As New MySql.Data.MySqlClient.MySqlCommand
         Dim dr As MySql.Data.MySqlClient.MySqlDataReader
 
-        Dim i5cn As New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
-        Dim i5cm As New OleDb.OleDbCommand
+        Dim i5cn As OleDb.OleDbConnection
+        Dim i5cm As OleDb.OleDbCommand
         Dim dri5 As OleDb.OleDbDataReader
 
         Try
@@ -160,6 +189,8 @@ Public Class TimeOff
 
                 cn.Close()
             Else
+                i5cn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
+                i5cm = New OleDb.OleDbCommand
                 i5cn.Open()
                 i5cm.Connection = i5cn
                 i5cm.CommandText = "SELECT tt_toid, tt_desc FROM timeoff_types WHERE tt_status = 1"

@@ -68,6 +68,16 @@ Namespace My.Resources
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Icon similar to (Icon).
         '''</summary>
+        Friend ReadOnly Property ico_calendar() As System.Drawing.Icon
+            Get
+                Dim obj As Object = ResourceManager.GetObject("ico_calendar", resourceCulture)
+                Return CType(obj,System.Drawing.Icon)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Icon similar to (Icon).
+        '''</summary>
         Friend ReadOnly Property ico_clock() As System.Drawing.Icon
             Get
                 Dim obj As Object = ResourceManager.GetObject("ico_clock", resourceCulture)
