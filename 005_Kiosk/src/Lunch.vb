@@ -3,12 +3,12 @@ Imports System.Data.OleDb
 Imports DataCache
 Imports SharedServices
 
-Public Class Lunch
+Partial Public Class Lunch
     Dim Err As ErrorHandler = New ErrorHandler
     Dim wcid As String
     Dim conn As String
     Dim eid As Long
-    Dim econst As Constants = New Constants("")
+    Dim econst As Constants
     Dim offset As Long = 0
     Dim Time As TimeServer.Time
     WriteOnly Property EmployeeID() As Long
@@ -29,6 +29,7 @@ Public Class Lunch
     Private Sub Lunch_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = "Lunch Break"
         Me.TextHours.Focus()
+        econst = New Constants(conn)
         offset = econst.UTCOffset
     End Sub
     Private Sub AddLunch(ByVal eid As String, ByVal dDate As Date, ByVal iMinutes As Integer)
