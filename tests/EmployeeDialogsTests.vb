@@ -1,0 +1,37 @@
+Imports System.Windows.Forms
+
+''' <summary>EmployeeManager's dialogs, opened as it opens them: Mark (2) the manager works on Ann (3).</summary>
+Public Class EmployeeDialogsTests
+
+    Public Sub New()
+        Seed.Company()
+        Obritix.Parameters.ConnString = TestDb.ConnString
+        Obritix.Parameters.EmployeeID = "2"
+    End Sub
+
+    ''' <summary>Shows dialog modally, as EmployeeManager does, and hands it to fill once it is up.</summary>
+    Private Function Run(Of T As Form)(dialog As T, fill As Action(Of T), ParamArray more() As Action(Of Form)) As DialogResult
+        Dim result As DialogResult
+        Answering(Sub() result = dialog.ShowDialog(), {CType(Sub(f) fill(DirectCast(f, T)), Action(Of Form))}.Concat(more).ToArray())
+        Return result
+    End Function
+
+    <Fact>
+    Public Sub EditedPunchChangesTheRowAndLogsTheChange()
+        Seed.Punch(10, 3, PeriodStart, 8)
+        Dim result = Run(New Obritix.EditTime With {.Employee = 3, .TimeID = 10, .HoursOrTimeOff = "H"},
+                         Sub(f)
+                             f.DateTimeOut.Value = PeriodStart.AddHours(14)
+                             f.ComboWorkcode.SelectedValue = "FIELD"
+                             f.TextReason.Text = "left early"
+                             f.ButtonOK.PerformClick()
+                         End Sub)
+        Assert.Equal(DialogResult.OK, result)
+        Assert.Equal({"FIELD", "6", PeriodStart.AddHours(14).ToString()},
+                     {TestDb.Scalar("SELECT tm_wcid FROM time_master WHERE tm_tid = 10"), TestDb.Scalar("SELECT tm_hours FROM time_master WHERE tm_tid = 10").ToString(),
+                      TestDb.Scalar("SELECT tm_out FROM time_master WHERE tm_tid = 10").ToString()})
+        Assert.Equal("left early", New DataCache.GenericDataRequests(TestDb.ConnString).GetChangeReason(10))
+        Assert.Equal("2 Shop work Field work 8 6", TestDb.Scalar("SELECT CONCAT_WS(' ', tc_ceid, tc_owcdesc, tc_nwcdesc, tc_ohours, tc_nhours) FROM time_changes WHERE tc_tid = 10"))
+    End Sub
+
+End Class
