@@ -34,4 +34,22 @@ Public Class EmployeeDialogsTests
         Assert.Equal("2 Shop work Field work 8 6", TestDb.Scalar("SELECT CONCAT_WS(' ', tc_ceid, tc_owcdesc, tc_nwcdesc, tc_ohours, tc_nhours) FROM time_changes WHERE tc_tid = 10"))
     End Sub
 
+    <Fact>
+    Public Sub ManualEntryAddsAPunch()
+        Seed.Punch(10, 4, PeriodStart, 8)
+        Dim day = PeriodStart.AddDays(1)
+        Dim result = Run(New Obritix.ManualEntry With {.EmployeeExport = "103", .EmployeeID = 3, .EmployeeName = "Ann Able", .ManagerID = "2"},
+                         Sub(f)
+                             f.DateTimeDate.Value = day
+                             f.DateTimeIn.Value = day.AddHours(8)
+                             f.DateTimeOut.Value = day.AddHours(12.5)
+                             f.ComboWorkcode.SelectedValue = "FIELD"
+                             f.TextNote.Text = "forgot her card"
+                             f.ButtonOK.PerformClick()
+                         End Sub)
+        Assert.Equal(DialogResult.OK, result)
+        Assert.Equal(String.Join(" ", 3, day.ToString("yyyy-MM-dd"), "08:00:00 12:30:00 FIELD 4.5 1 forgot her card 2"),
+                     TestDb.Scalar("SELECT CONCAT_WS(' ', tm_eid, tm_date, TIME(tm_in), TIME(tm_out), tm_wcid, tm_hours, tm_status, tm_note, tm_ceid) FROM time_master WHERE tm_tid = 11"))
+    End Sub
+
 End Class
