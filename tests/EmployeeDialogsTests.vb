@@ -52,4 +52,23 @@ Public Class EmployeeDialogsTests
                      TestDb.Scalar("SELECT CONCAT_WS(' ', tm_eid, tm_date, TIME(tm_in), TIME(tm_out), tm_wcid, tm_hours, tm_status, tm_note, tm_ceid) FROM time_master WHERE tm_tid = 11"))
     End Sub
 
+    <Fact>
+    Public Sub ReallocationSplitsTheHoursAndTheCardShowsBothWorkCodes()
+        Seed.Punch(10, 3, PeriodStart, 8)
+        Run(New Obritix.EditReallocations With {.TimeID = 10, .Employee = 3, .WorkCode = "SHOP", .WorkCodeDesc = "Shop work"},
+            Sub(f)
+                f.ComboWorkcode.SelectedValue = "FIELD"
+                f.TextPercent.Text = "25"
+                f.ButtonAdd.PerformClick()
+                f.ButtonOK.PerformClick()
+            End Sub)
+        Assert.Equal("FIELD 25 2,SHOP 75 6", TestDb.Scalar("SELECT GROUP_CONCAT(CONCAT_WS(' ', ta_wcid, ta_percent, ta_hours) ORDER BY ta_wcid) FROM time_reallocations WHERE ta_tid = 10"))
+
+        Dim d As New DataCache.Data
+        Dim tl As New DataCache.TimeLoader(TestDb.ConnString, False, False) With {.TimeCard = d.time_card, .TimeMaster = d.time_master, .TimeOff = d.time_off, .TotalTime = d.total_time}
+        tl.GetEmployeeTimecard(3, PeriodStart, PeriodEnd, False, False, False, 0, "W")
+        Assert.Equal({"FIELD 2", "SHOP 6"}, d.time_card.Select(Function(r) r.tm_wcid & " " & r.tm_hours).OrderBy(Function(x) x))
+        Assert.Equal(8.0, tl.RegularHours)
+    End Sub
+
 End Class
