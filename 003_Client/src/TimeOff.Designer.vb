@@ -93,15 +93,15 @@ Partial Class TimeOff
         '
         'ComboTimeOff
         '
-        Me.ComboTimeOff.DataSource = Me.Data
-        Me.ComboTimeOff.DisplayMember = "timeoff_types.tt_desc"
+        Me.ComboTimeOff.DataSource = Me.timeoff_types
+        Me.ComboTimeOff.DisplayMember = "tt_desc"
         Me.ComboTimeOff.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboTimeOff.FormattingEnabled = True
         Me.ComboTimeOff.Location = New System.Drawing.Point(14, 26)
         Me.ComboTimeOff.Name = "ComboTimeOff"
         Me.ComboTimeOff.Size = New System.Drawing.Size(235, 21)
         Me.ComboTimeOff.TabIndex = 0
-        Me.ComboTimeOff.ValueMember = "timeoff_types.tt_toid"
+        Me.ComboTimeOff.ValueMember = "tt_toid"
         '
         'DateTimeStart
         '
