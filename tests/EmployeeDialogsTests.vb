@@ -9,10 +9,11 @@ Public Class EmployeeDialogsTests
         Obritix.Parameters.EmployeeID = "2"
     End Sub
 
-    ''' <summary>Shows dialog modally, as EmployeeManager does, and hands it to fill once it is up.</summary>
+    ''' <summary>Shows dialog modally, as EmployeeManager does, and hands it to fill once it is up
+    ''' (from the dialog's own loop, so that the message boxes it opens are answered by more).</summary>
     Private Function Run(Of T As Form)(dialog As T, fill As Action(Of T), ParamArray more() As Action(Of Form)) As DialogResult
         Dim result As DialogResult
-        Answering(Sub() result = dialog.ShowDialog(), {CType(Sub(f) fill(DirectCast(f, T)), Action(Of Form))}.Concat(more).ToArray())
+        Answering(Sub() result = dialog.ShowDialog(), {CType(Sub(f) f.BeginInvoke(fill, f), Action(Of Form))}.Concat(more).ToArray())
         Return result
     End Function
 
@@ -69,6 +70,72 @@ Public Class EmployeeDialogsTests
         tl.GetEmployeeTimecard(3, PeriodStart, PeriodEnd, False, False, False, 0, "W")
         Assert.Equal({"FIELD 2", "SHOP 6"}, d.time_card.Select(Function(r) r.tm_wcid & " " & r.tm_hours).OrderBy(Function(x) x))
         Assert.Equal(8.0, tl.RegularHours)
+    End Sub
+
+    Private Function BookTimeOff(hours As String, ParamArray more() As Action(Of Form)) As DialogResult
+        Return Run(New Obritix.TimeOff With {.EmployeeExport = "103", .EmployeeID = "3", .EmployeeName = "Ann Able", .VacationBalance = 40, .SickBalance = 40},
+                   Sub(f)
+                       f.ComboTimeOff.SelectedIndex = 0
+                       f.DateTimeStart.Value = PeriodStart.AddDays(2)
+                       f.DateTimeEnd.Value = PeriodStart.AddDays(3)
+                       f.TextHours.Text = hours
+                       f.ButtonOK.PerformClick()
+                       If f.Visible Then f.ButtonCancel.PerformClick()
+                   End Sub, more)
+    End Function
+
+    Private Function AddLunch(ParamArray more() As Action(Of Form)) As DialogResult
+        Return Run(New Obritix.Lunch With {.EmployeeNumber = 3, .WorkCodeID = "SHOP"},
+                   Sub(f)
+                       f.DateTimeStart.Value = PeriodStart.AddDays(4)
+                       f.TextHours.Text = "30"
+                       f.ButtonOK.PerformClick()
+                       If f.Visible Then f.ButtonCancel.PerformClick()
+                   End Sub, more)
+    End Function
+
+    <Fact>
+    Public Sub TimeOffIsBookedForThePickedEmployee()
+        ' Where employees' time off waits for approval, the manager's booking does not.
+        TestDb.Exec("UPDATE constants SET cn_clientRequestTimeoff = 1")
+        Assert.Equal(DialogResult.OK, BookTimeOff("8"))
+        Assert.Equal(0L, TestDb.Scalar("SELECT COUNT(*) FROM time_changes"))
+        Assert.Equal(String.Format("3 1 8 {0:yyyy-MM-dd},3 1 8 {1:yyyy-MM-dd}", PeriodStart.AddDays(2), PeriodStart.AddDays(3)),
+                     TestDb.Scalar("SELECT GROUP_CONCAT(CONCAT_WS(' ', tm_eid, tm_toid, tm_hours, tm_date) ORDER BY tm_date) FROM time_master WHERE tm_type = 1"))
+    End Sub
+
+    <Fact>
+    Public Sub LunchIsDeducted()
+        Assert.Equal(DialogResult.OK, AddLunch())
+        Assert.Equal(String.Format("3 {0:yyyy-MM-dd} SHOP -0.5 LUNCH", PeriodStart.AddDays(4)),
+                     TestDb.Scalar("SELECT CONCAT_WS(' ', tm_eid, tm_date, tm_wcid, tm_hours, tm_note) FROM time_master"))
+    End Sub
+
+    <Fact>
+    Public Sub TimeOffAndLunchAreRefusedInALockedPeriod()
+        TestDb.Exec("UPDATE payroll_periods SET pp_lockout = 1")
+        Dim shown As New List(Of String)
+        Dim seen As Action(Of Form) = Sub(m)
+                                          shown.Add(m.Text)
+                                          Press("OK")(m)
+                                      End Sub
+        Assert.Equal(DialogResult.Cancel, BookTimeOff("8", seen))
+        Assert.Equal(DialogResult.Cancel, AddLunch(seen))
+        Assert.Equal({"Pay Period Locked", "Pay Period Locked"}, shown)
+        Assert.Equal(0L, TestDb.Scalar("SELECT COUNT(*) FROM time_master"))
+    End Sub
+
+    <Fact>
+    Public Sub TimeOffBeyondTheBalanceTheAdminGaveIsRefused()
+        TestDb.Exec("UPDATE constants SET cn_negativeVacation = 1")
+        Dim shown As String = Nothing
+        ' 41 hours a day pass the 40 hours of vacation left that EmployeeManager passed in.
+        Assert.Equal(DialogResult.Cancel, BookTimeOff("41", Sub(m)
+                                                              shown = m.Text
+                                                              Press("OK")(m)
+                                                          End Sub))
+        Assert.Equal("Vacation Exceeded", shown)
+        Assert.Equal(0L, TestDb.Scalar("SELECT COUNT(*) FROM time_master"))
     End Sub
 
 End Class
