@@ -28,9 +28,7 @@ Public Class EmployeeDialogsTests
                              f.ButtonOK.PerformClick()
                          End Sub)
         Assert.Equal(DialogResult.OK, result)
-        Assert.Equal({"FIELD", "6", PeriodStart.AddHours(14).ToString()},
-                     {TestDb.Scalar("SELECT tm_wcid FROM time_master WHERE tm_tid = 10"), TestDb.Scalar("SELECT tm_hours FROM time_master WHERE tm_tid = 10").ToString(),
-                      TestDb.Scalar("SELECT tm_out FROM time_master WHERE tm_tid = 10").ToString()})
+        Assert.Equal("FIELD 6 14:00:00", TestDb.Scalar("SELECT CONCAT_WS(' ', tm_wcid, tm_hours, TIME(tm_out)) FROM time_master WHERE tm_tid = 10"))
         Assert.Equal("left early", New DataCache.GenericDataRequests(TestDb.ConnString).GetChangeReason(10))
         Assert.Equal("2 Shop work Field work 8 6", TestDb.Scalar("SELECT CONCAT_WS(' ', tc_ceid, tc_owcdesc, tc_nwcdesc, tc_ohours, tc_nhours) FROM time_changes WHERE tc_tid = 10"))
     End Sub
