@@ -7,10 +7,47 @@ Imports System.Windows.Forms
 Public Class ClientTests
 
     Private ReadOnly Today As Date = Date.Today
+    Private ReadOnly titles As New List(Of String)
 
     Public Sub New()
         Seed.Company()
         TestDb.Exec("INSERT INTO payroll_periods (pp_sdate, pp_edate, pp_lockout) VALUES (?p0, ?p1, 0)", Today.AddDays(-3), Today.AddDays(3))
+    End Sub
+
+    <Fact>
+    Public Sub TimeOffIsBookedForTheEmployeeButNotInALockedPeriod()
+        Using w = LoggedIn()
+            Answering(Sub() w.ButtonTimeOff.PerformClick(), AskTimeOff(Today, Today, "8"))
+            Assert.Equal(8.0, TestDb.Scalar("SELECT tm_hours FROM time_master WHERE tm_eid = 3 AND tm_type = 1 AND tm_toid = 1 AND tm_date = ?p0", Today))
+            Assert.Equal(1, w.GridTime.Rows.Count)
+
+            TestDb.Exec("UPDATE payroll_periods SET pp_lockout = 1 WHERE pp_sdate = ?p0", Seed.PeriodStart)
+            Answering(Sub() w.ButtonTimeOff.PerformClick(), AskTimeOff(Seed.PeriodStart, Seed.PeriodStart, "8"), Noted)
+            Assert.Equal({"Pay Period Locked"}, titles)
+            Assert.Equal(1L, TestDb.Scalar("SELECT COUNT(*) FROM time_master"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TimeOffRefusesNonNumericHoursAnEndBeforeTheStartAndMoreThanTheBalance()
+        ' The balances are looked up where an IBM i system is set: Ann has 16 vacation hours left.
+        TestDb.Exec("UPDATE constants SET cn_negativeVacation = 1")
+        TestDb.Exec("UPDATE employee_master SET em_vacbal = 16 WHERE em_eid = 3")
+        SharedServices.SharedParms.sIseries = "SYS1"
+        Try
+            Using w = LoggedIn()
+                Answering(Sub() w.ButtonTimeOff.PerformClick(), AskTimeOff(Today, Today, "eight"))
+                Answering(Sub() w.ButtonTimeOff.PerformClick(), AskTimeOff(Today, Today.AddDays(-1), "8"), Noted)
+                Answering(Sub() w.ButtonTimeOff.PerformClick(), AskTimeOff(Today, Today, "24"), Noted)
+                Assert.Equal({"Invalid Date Range", "Vacation Exceeded"}, titles)
+                Assert.Equal(0L, TestDb.Scalar("SELECT COUNT(*) FROM time_master"))
+
+                Answering(Sub() w.ButtonTimeOff.PerformClick(), AskTimeOff(Today, Today, "16"))
+                Assert.Equal(16.0, TestDb.Scalar("SELECT tm_hours FROM time_master WHERE tm_eid = 3"))
+            End Using
+        Finally
+            SharedServices.SharedParms.sIseries = Nothing
+        End Try
     End Sub
 
     <Fact>
@@ -71,6 +108,30 @@ Public Class ClientTests
                       l.OK_Button.PerformClick()
                   End Sub)
         Return w
+    End Function
+
+    ''' <summary>Asks for vacation (the first type) in the TimeOff dialog; cancels it when it stays open.</summary>
+    Private Function AskTimeOff(start As Date, [end] As Date, hours As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim t = DirectCast(f, Client.TimeOff)
+                   t.ComboTimeOff.SelectedIndex = 0
+                   t.DateTimeStart.Value = start
+                   t.DateTimeEnd.Value = [end]
+                   t.TextHours.Text = hours
+                   ' Clicked from the dialog's own loop, so that the timer answers its messages.
+                   t.BeginInvoke(Sub()
+                                     t.ButtonOK.PerformClick()
+                                     If t.DialogResult = DialogResult.None Then t.ButtonCancel.PerformClick()
+                                 End Sub)
+               End Sub
+    End Function
+
+    ''' <summary>Notes a message box's title and closes it.</summary>
+    Private Function Noted() As Action(Of Form)
+        Return Sub(f)
+                   titles.Add(f.Text)
+                   Press("OK")(f)
+               End Sub
     End Function
 
 End Class
