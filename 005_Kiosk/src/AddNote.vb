@@ -63,8 +63,8 @@ Public Class AddNote
         Dim myConn As New MySqlConnection
         Dim myCmd As New MySqlCommand
         Dim myReader As MySqlDataReader
-        Dim oleDbConn As New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
-        Dim oleDbCmd As New OleDb.OleDbCommand
+        Dim oleDbConn As OleDb.OleDbConnection
+        Dim oleDbCmd As OleDb.OleDbCommand
         Dim oleDbReader As OleDb.OleDbDataReader
 
         Try
@@ -88,8 +88,9 @@ Public Class AddNote
                     TextReason.Text = myReader.Item("tm_note")
                 End If
                 myReader = Nothing
-                myConn.Close()
             Else
+                oleDbConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
+                oleDbCmd = New OleDb.OleDbCommand
                 oleDbConn.Open()
                 oleDbCmd.Connection = oleDbConn
                 oleDbCmd.CommandText = "SELECT tm_note FROM time_master WHERE tm_tid = ? AND tm_eid = ?"
@@ -119,8 +120,8 @@ Public Class AddNote
         Dim myConn As New MySqlConnection
         Dim myCmd As New MySqlCommand
         Dim myReader As MySqlDataReader
-        Dim oleDbConn As New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
-        Dim oleDbCmd As New OleDb.OleDbCommand
+        Dim oleDbConn As OleDb.OleDbConnection
+        Dim oleDbCmd As OleDb.OleDbCommand
         Dim oleDbReader As OleDb.OleDbDataReader
 
         Try
@@ -168,8 +169,9 @@ Public Class AddNote
                     Me.Close()
                 End If
                 myReader.Close()
-                myConn.Close()
             Else
+                oleDbConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
+                oleDbCmd = New OleDb.OleDbCommand
                 oleDbConn.Open()
                 oleDbCmd.Connection = oleDbConn
                 oleDbCmd.CommandText = "SELECT em_export, em_firstname, em_lastname, tm_date, tm_in, tm_out, tm_wcid, " &
