@@ -87,7 +87,7 @@ Public Class AddNote
                     myReader.Read()
                     TextReason.Text = myReader.Item("tm_note")
                 End If
-                myReader = Nothing
+                myReader.Close()
             Else
                 oleDbConn = New OleDb.OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
                 oleDbCmd = New OleDb.OleDbCommand
