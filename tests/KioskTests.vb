@@ -69,6 +69,28 @@ Public Class KioskTests
     End Sub
 
     <Fact>
+    Public Sub LunchIsRecordedUnderTheDefaultWorkCodeButNotInALockedPeriod()
+        TestDb.Exec("UPDATE employee_master SET em_wcid = 'FIELD' WHERE em_eid = 3")
+        Using k = LogIn()
+            Answering(Sub() k.ButtonLunch.PerformClick(), Press("OK", "30"))
+            Assert.Equal({"FIELD -0.5 LUNCH"}, k.GridTime.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", r.Cells("tm_wcid").Value, r.Cells("tm_hours").Value, r.Cells("tm_note").Value)))
+            TestDb.Exec("UPDATE payroll_periods SET pp_lockout = 1")
+            ' The refusal's message shows inside Lunch's OK click, so both clicks are posted.
+            Dim lunch As Form = Nothing
+            Answering(Sub() k.ButtonLunch.PerformClick(),
+                      Sub(f)
+                          lunch = f
+                          f.BeginInvoke(Press("OK", "45"), f)
+                      End Sub,
+                      Sub(m)
+                          Press("OK")(m)
+                          lunch.BeginInvoke(Press("Cancel"), lunch)
+                      End Sub)
+        End Using
+        Assert.Equal(1L, TestDb.Scalar("SELECT COUNT(*) FROM time_master"))
+    End Sub
+
+    <Fact>
     Public Sub AddNoteClosesOnAnotherEmployeesEntry()
         Seed.Punch(3, 4, Today, 8)
         Using f As New Kiosk.AddNote With {.ConnString = TestDb.ConnString, .Employee = 3, .TimeID = 3}
