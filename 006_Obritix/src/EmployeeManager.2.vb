@@ -15,7 +15,7 @@ Partial Public Class EmployeeManager
     ''' Taken once when the form is built, so a daylight-saving change while it stays open is not
     ''' picked up. CInt rounds half-hours to the even hour: +5:30 gives 5.5, which becomes 6.
     ''' </summary>
-    Private ReadOnly offset As Integer = CInt(TimeZone.CurrentTimeZone.GetUtcOffset(Date.Now).TotalHours)
+    Private offset As Integer = CInt(TimeZone.CurrentTimeZone.GetUtcOffset(Date.Now).TotalHours)
 
     Private _isloading As Boolean = False
     Private _selectedEid As Long = 0
