@@ -33,10 +33,9 @@ Partial Public Class EmployeeManager
 
     Private c As New MySql.Data.MySqlClient.MySqlConnection
     ''' <summary>
-    ''' Field initializers run before InitializeComponent, so the connection string is read when the
-    ''' form is constructed.
+    ''' The IBM i connection, made when the form loads in IBM i mode.
     ''' </summary>
-    Private ic As New OleDb.OleDbConnection(CStr(SharedServices.SharedParms.iSeriesConnSetup()))
+    Private ic As OleDb.OleDbConnection
 
     Public Sub New()
         InitializeComponent()

@@ -41,9 +41,8 @@ Partial Public Class EmployeeManager
         Dim cn As New MySqlConnection
         Dim ccmd As New MySqlCommand
 
-        Dim readOleCmd As New OleDbCommand
-        ' This is built for both branches but only opened in the OleDb branch.
-        Dim myOleconn As New OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup())
+        Dim readOleCmd As OleDbCommand
+        Dim myOleconn As OleDbConnection
 
 
         ' HolidayTOID from these constants is the time-off id that both the existence check and
@@ -261,6 +260,7 @@ Partial Public Class EmployeeManager
                 End If
                 cn.Close()
             Else
+                myOleconn = New OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup())
                 myOleconn.Open()
 
                 readOleCmd = New OleDbCommand

@@ -352,6 +352,7 @@ Partial Public Class EmployeeManager
                     c.Open()
                 End If
             Else
+                ic = New OleDb.OleDbConnection(CStr(SharedServices.SharedParms.iSeriesConnSetup()))
                 If ic.State <> ConnectionState.Open Then
                     ic.Open()
                 End If

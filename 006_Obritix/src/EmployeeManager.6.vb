@@ -8,8 +8,8 @@ Partial Public Class EmployeeManager
 
     Private Sub AddEmployee(email As String, password As String, firstname As String, lastname As String, empid As String, admin As Integer, active As Integer, dob As Date, doh As Date, autotimeoff As Integer, autohours As Integer)
         Dim cmd As New MySqlCommand
-        Dim iscmd As New OleDbCommand
-        Dim conn As New OleDbConnection(iSeriesConnSetup)
+        Dim iscmd As OleDbCommand
+        Dim conn As OleDbConnection
         Try
             If Not _ibmI Then
                 cmd = New MySqlCommand
@@ -72,6 +72,7 @@ Partial Public Class EmployeeManager
                     cmd.ExecuteNonQuery()
                 Next
             Else
+                conn = New OleDbConnection(iSeriesConnSetup)
                 iscmd = New OleDbCommand
                 If conn.State <> ConnectionState.Open Then
                     conn.Open()

@@ -6,8 +6,8 @@ Partial Public Class EmployeeManager
     Private Sub GetEmployeeData(ByVal eid As Integer)
         Dim cmd As New MySqlCommand
         Dim dr As MySqlDataReader
-        Dim iroot As New OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
-        Dim icmd As New OleDbCommand
+        Dim iroot As OleDbConnection
+        Dim icmd As OleDbCommand
 
         Try
             Dim mgrt As String = "Manager: Unassigned"
@@ -144,6 +144,8 @@ Partial Public Class EmployeeManager
                     dr.Close()
                     LabelManager.Text = mgrt
                 Case Else
+                    iroot = New OleDbConnection(SharedServices.SharedParms.iSeriesConnSetup)
+                    icmd = New OleDbCommand
                     icmd.Connection = iroot
                     If iroot.State <> ConnectionState.Open Then
                         iroot.Open()
@@ -347,7 +349,7 @@ Partial Public Class EmployeeManager
                 ButtonLunch.Enabled = False
                 ButtonTimeoff.Enabled = False
             End If
-            icmd.Dispose()
+            icmd?.Dispose()
         End Try
     End Sub
     Private Sub GetEmployees()

@@ -11,8 +11,8 @@ Partial Public Class EmployeeManager
         Dim m As New MySqlCommand
         Dim r1 As MySqlDataReader = Nothing
         Dim d As DataCache.Data.subordinatesRow
-        Dim m1 As New OleDbCommand
-        Dim c1 As New OleDbConnection(SharedParms.iSeriesConnSetup())
+        Dim m1 As OleDbCommand
+        Dim c1 As OleDbConnection
         ' The table is cleared before any query, so it is empty even if the load below fails.
         Data.subordinates.Rows.Clear()
         Dim r2 As OleDbDataReader = Nothing
@@ -90,6 +90,8 @@ Partial Public Class EmployeeManager
                 Loop
                 r1.Close()
             Else
+                m1 = New OleDbCommand
+                c1 = New OleDbConnection(SharedParms.iSeriesConnSetup())
                 loadingSubs = True
                 Me.ListView1.Clear()
 
@@ -184,7 +186,7 @@ Partial Public Class EmployeeManager
             ' exit path.
             m.Dispose()
 
-            m1.Dispose()
+            m1?.Dispose()
             loadingSubs = False
 
             setBusy(False)
@@ -196,8 +198,8 @@ Partial Public Class EmployeeManager
         Dim m As New MySqlCommand
         Dim r1 As MySqlDataReader
         Dim d As DataCache.Data.time_defaultRow
-        Dim m1 As New OleDbCommand
-        Dim c1 As New OleDbConnection(SharedParms.iSeriesConnSetup())
+        Dim m1 As OleDbCommand
+        Dim c1 As OleDbConnection
         Data.time_default.Rows.Clear()
         Dim r2 As OleDbDataReader
 
@@ -242,6 +244,8 @@ Partial Public Class EmployeeManager
 
                 r1.Close()
             Else
+                m1 = New OleDbCommand
+                c1 = New OleDbConnection(SharedParms.iSeriesConnSetup())
 
                 m1.Connection = c1
                 If Not c1.State = System.Data.ConnectionState.Open Then

@@ -23,11 +23,10 @@ Partial Public Class EmployeeManager
         Dim newKioskId As String = TextCardNumber.Text
         Dim reader As MySqlDataReader
         Dim empName As String
-        Dim accessCmd As OleDbCommand = New OleDbCommand
+        Dim accessCmd As OleDbCommand
         Dim reader2 As OleDbDataReader
-        ' connI5 is created on every call but opened only on the IBM i path, just before its first
-        ' command.
-        Dim connI5 As New OleDbConnection(SharedParms.iSeriesConnSetup)
+        ' connI5 is made on the IBM i path only, and opened just before its first command.
+        Dim connI5 As OleDbConnection
 
         Try
             ' The IBM i path uses connI5 with positional ? markers. The MySQL path uses named
@@ -342,6 +341,7 @@ Partial Public Class EmployeeManager
                 End If
             Else
                 ' AS400
+                connI5 = New OleDbConnection(SharedParms.iSeriesConnSetup)
                 If isnew Then
 
                     'GET THE NEXT VALUE FOR EID
