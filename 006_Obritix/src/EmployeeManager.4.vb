@@ -428,7 +428,7 @@ Partial Public Class EmployeeManager
         Try
             If CheckAdmin.Checked = False Then
                 For index = 0 To DataGridSubordinates.Rows.Count - 1
-                    DataGridSubordinates.Rows(index).Cells("subordinate_check").Value = 0
+                    DataGridSubordinates.Rows(index).Cells("es_subordinate").Value = 0
                 Next
                 If Not SharedServices.SharedParms._ibmI Then
                     Dim sqlUpdate As New MySqlCommand

@@ -189,7 +189,7 @@ Partial Public Class EmployeeManager
     ''' The buttons start disabled and are enabled from the selected row's tm_status: 0 and 1 allow
     ''' edit and deactivate, 9 allows only reactivate. HR managers get none of them.
     ''' </summary>
-    Private Sub DataGridTimecard_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridTimecard.SelectionChanged
+    Private Sub DataGridTimecard_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridTimecard.SelectionChanged, DataGridTimecard.CellContentClick
         ButtonEditTransaction.Enabled = False
         ButtonMarkActive.Enabled = False
         ButtonMarkInactive.Enabled = False
@@ -242,7 +242,7 @@ Partial Public Class EmployeeManager
     ''' Reallocate is always off for time off. The timecard selection is cleared only when exactly
     ''' one time-off row is selected.
     ''' </summary>
-    Private Sub DataGridTimeoff_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridtimeoff.SelectionChanged
+    Private Sub DataGridTimeoff_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridtimeoff.SelectionChanged, DataGridtimeoff.CellContentClick
         ButtonEditTransaction.Enabled = False
         ButtonMarkActive.Enabled = False
         ButtonMarkInactive.Enabled = False
@@ -329,6 +329,7 @@ Partial Public Class EmployeeManager
         Me.Icon = My.Resources.ico_employees
         _isloading = True
         _isAldeRia = (econst.CompanyName = "AldeRia Software, Inc.")
+        _isAgVantage = _isAldeRia
         GroupPRid.Visible = _isAldeRia
         GroupASiADP.Visible = _isAldeRia
         ' This lets the background workers below read and set controls without raising the
@@ -452,6 +453,29 @@ Partial Public Class EmployeeManager
                 MessageBox.Show("Kiosk ID can only be numbers." & vbCrLf & vbCrLf & "Please check your entry and try again", "Kiosk ID Incorrect")
             End If
         End If
+    End Sub
+
+    Private Sub TextExportID_TextChanged(sender As Object, e As EventArgs) Handles TextExportID.TextChanged
+        haschanges = True
+    End Sub
+
+    Private Sub TextSickPolicy_TextChanged(sender As Object, e As EventArgs) Handles TextSickPolicy.TextChanged
+        haschanges = True
+    End Sub
+
+    Private Sub TextVacationPolicy_TextChanged(sender As Object, e As EventArgs) Handles TextVacationPolicy.TextChanged
+        haschanges = True
+    End Sub
+
+    Private Sub TextiSeriesUser_TextChanged(sender As Object, e As EventArgs) Handles TextiSeriesUser.TextChanged
+        haschanges = True
+    End Sub
+
+    ''' <summary>
+    ''' The IBM i user profile is kept in capitals, as GetEmployeeData shows it and SaveChanges sends it.
+    ''' </summary>
+    Private Sub TextiSeriesUser_Leave(sender As Object, e As EventArgs) Handles TextiSeriesUser.Leave
+        TextiSeriesUser.Text = TextiSeriesUser.Text.Trim.ToUpper
     End Sub
 
     Private Sub TextEmployeeFilter_TextChanged(sender As Object, e As EventArgs) Handles TextEmployeeFilter.TextChanged
