@@ -224,9 +224,6 @@ Partial Class EmployeeManager
         Me.DataColumn15 = New System.Data.DataColumn()
         Me.DataColumn16 = New System.Data.DataColumn()
         CType(Me.Data, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.DS1, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.employeeList, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.timeoffList, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Employee_masterBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.TimeOffBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Workcode_masterBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -1645,9 +1642,6 @@ Partial Class EmployeeManager
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Employee Manager"
         CType(Me.Data, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.DS1, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.employeeList, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.timeoffList, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Employee_masterBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.TimeOffBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Workcode_masterBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
