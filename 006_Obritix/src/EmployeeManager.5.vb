@@ -528,8 +528,7 @@ Partial Public Class EmployeeManager
 #End Region
 
     ''' <summary>
-    ''' Does nothing while an employee is being added. CInt on TextEmployeeID throws if
-    ''' GetEmployeeData left that box empty or non-numeric.
+    ''' Does nothing while an employee is being added.
     ''' </summary>
     Private Sub refreshData()
         If _addEmployee Then
@@ -548,7 +547,7 @@ Partial Public Class EmployeeManager
                 If econst.ManagerApproval Then
                     TimeCardsNeedingApproval()
                 End If
-                GetTimeOffRemaining(CInt(TextEmployeeID.Text))
+                GetTimeOffRemaining(emp)
 
             End If
             ' The period, the subordinate reload and the label run whenever a row is selected,
@@ -590,7 +589,7 @@ Partial Public Class EmployeeManager
 
             GetEmployeeData(DataGridEmployees.SelectedRows(0).Cells("employee_id").Value)
 
-            GetTimeOffRemaining(CInt(TextEmployeeID.Text))
+            GetTimeOffRemaining(emp)
             ButtonRefresh.Enabled = True
             If Not Parameters.HrMgr Then
                 ButtonManualEntry.Enabled = True
