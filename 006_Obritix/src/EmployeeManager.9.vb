@@ -72,9 +72,8 @@ Partial Public Class EmployeeManager
                         While reader.Read()
                             If reader.HasRows = True Then
 
-                                ' A row whose em_eid equals empid is treated as the current holder
-                                ' and does not block the save.
-                                If reader("em_eid") = empid Then
+                                ' A row of this employee's own (em_eid = emp) does not block the save.
+                                If reader("em_eid") = emp Then
                                     'This is the same employee
                                     reader.Close()
                                 Else
@@ -377,7 +376,7 @@ Partial Public Class EmployeeManager
                                 ' the holder of the card. CONCAT is nested because DB2 CONCAT
                                 ' takes exactly two arguments.
                                 empName = reader2("empName")
-                                If reader2("em_eid") = empid Then
+                                If reader2("em_eid") = emp Then
                                     'This is the same employee
                                     reader2.Close()
                                 Else
