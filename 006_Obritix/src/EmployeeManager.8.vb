@@ -200,6 +200,9 @@ Partial Public Class EmployeeManager
         Dim d As DataCache.Data.time_defaultRow
         Dim m1 As OleDbCommand
         Dim c1 As OleDbConnection
+        ' Mono's grid takes the first row added to an empty list for its own new row and adds a row
+        ' of its own in its place, so the new row is left out while the defaults load.
+        DataGridTimeDefault.AllowUserToAddRows = False
         Data.time_default.Rows.Clear()
         Dim r2 As OleDbDataReader
 
@@ -288,7 +291,7 @@ Partial Public Class EmployeeManager
         Finally
 
             m.Dispose()
-
+            DataGridTimeDefault.AllowUserToAddRows = True
         End Try
 
     End Sub
