@@ -849,12 +849,12 @@ Public Class TimeLoader
     ''' <summary>
     ''' Loads eid's card for sdate to edate into the tables set through the properties, through
     ''' GetEmployeeTimecard(eid, myData) and its overtime rules, then adds what that leaves out:
-    ''' tm_eid/to_eid, the manager's id and time, lockout and computer name. inactive True also
-    ''' lists the rows of status 9, which never count as hours (EmployeeManager shows them to be made
-    ''' active again; the printed cards leave them out). errors True marks the rows whose work code
-    ''' or time-off type is not on file (EmployeeManager refuses to approve them). flag3 and state
-    ''' change nothing: the backend follows ibmI as everywhere. pt is the pay type; its first letter
-    ''' becomes prtype.
+    ''' tm_eid/to_eid, the work code's description, the manager's id and time, lockout and computer
+    ''' name. inactive True also lists the rows of status 9, which never count as hours
+    ''' (EmployeeManager shows them to be made active again; the printed cards leave them out).
+    ''' errors True marks the rows whose work code or time-off type is not on file (EmployeeManager
+    ''' refuses to approve them). flag3 and state change nothing: the backend follows ibmI as
+    ''' everywhere. pt is the pay type; its first letter becomes prtype.
     ''' </summary>
     Public Sub GetEmployeeTimecard(ByVal eid As Integer, ByVal sdate As Date, ByVal edate As Date, ByVal inactive As Boolean, ByVal errors As Boolean, ByVal flag3 As Boolean, ByVal state As Integer, ByVal pt As String)
         Dim rows As String = "WHERE tm_eid = ?p0 AND tm_date >= ?p1 AND tm_date <= ?p2 "
@@ -884,6 +884,7 @@ Public Class TimeLoader
                 rC.tm_mgrts = d("tm_mgrts")
                 rC.tm_lockout = d("tm_lockout")
                 rC.tm_computerName = d("tm_computerName")
+                rC.tm_desc = If(myData.workcode_master.FindBywm_wcid(rC.tm_wcid)?.wm_desc, "")
                 rC.tm_error = errors AndAlso myData.workcode_master.FindBywm_wcid(rC.tm_wcid) Is Nothing
                 If rC.tm_status <> 9 And (rC.tm_mgrchk = "0" Or rC.tm_mgrchk = "") Then bApproved = False
             Next
