@@ -995,6 +995,7 @@ Partial Class EmployeeManager
         Me.TextRegHours.Name = "TextRegHours"
         Me.TextRegHours.Size = New System.Drawing.Size(60, 20)
         Me.TextRegHours.TabIndex = 33
+        Me.TextRegHours.Text = "0.00"
         Me.TextRegHours.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
         Me.TextRegHours.ReadOnly = True
         '
@@ -1014,6 +1015,7 @@ Partial Class EmployeeManager
         Me.TextOvertime.Name = "TextOvertime"
         Me.TextOvertime.Size = New System.Drawing.Size(60, 20)
         Me.TextOvertime.TabIndex = 35
+        Me.TextOvertime.Text = "0.00"
         Me.TextOvertime.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
         Me.TextOvertime.ReadOnly = True
         '
@@ -1033,6 +1035,7 @@ Partial Class EmployeeManager
         Me.TextTotalHours.Name = "TextTotalHours"
         Me.TextTotalHours.Size = New System.Drawing.Size(60, 20)
         Me.TextTotalHours.TabIndex = 37
+        Me.TextTotalHours.Text = "0.00"
         Me.TextTotalHours.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
         Me.TextTotalHours.ReadOnly = True
         '
@@ -1052,6 +1055,7 @@ Partial Class EmployeeManager
         Me.TextVacationRemaining.Name = "TextVacationRemaining"
         Me.TextVacationRemaining.Size = New System.Drawing.Size(60, 20)
         Me.TextVacationRemaining.TabIndex = 39
+        Me.TextVacationRemaining.Text = "0.00"
         Me.TextVacationRemaining.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
         Me.TextVacationRemaining.ReadOnly = True
         '
@@ -1061,6 +1065,7 @@ Partial Class EmployeeManager
         Me.TextSickRemaining.Name = "TextSickRemaining"
         Me.TextSickRemaining.Size = New System.Drawing.Size(60, 20)
         Me.TextSickRemaining.TabIndex = 40
+        Me.TextSickRemaining.Text = "0.00"
         Me.TextSickRemaining.Anchor = System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
         Me.TextSickRemaining.ReadOnly = True
         '
