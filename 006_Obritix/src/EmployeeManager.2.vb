@@ -15,7 +15,7 @@ Partial Public Class EmployeeManager
     ''' Taken once when the form is built, so a daylight-saving change while it stays open is not
     ''' picked up. CInt rounds half-hours to the even hour: +5:30 gives 5.5, which becomes 6.
     ''' </summary>
-    Private ReadOnly offset As Integer = CInt(TimeZone.CurrentTimeZone.GetUtcOffset(Date.Now).TotalHours)
+    Private offset As Integer = CInt(TimeZone.CurrentTimeZone.GetUtcOffset(Date.Now).TotalHours)
 
     Private _isloading As Boolean = False
     Private _selectedEid As Long = 0
@@ -33,10 +33,9 @@ Partial Public Class EmployeeManager
 
     Private c As New MySql.Data.MySqlClient.MySqlConnection
     ''' <summary>
-    ''' Field initializers run before InitializeComponent, so the connection string is read when the
-    ''' form is constructed.
+    ''' The IBM i connection, made when the form loads in IBM i mode.
     ''' </summary>
-    Private ic As New OleDb.OleDbConnection(CStr(SharedServices.SharedParms.iSeriesConnSetup()))
+    Private ic As OleDb.OleDbConnection
 
     Public Sub New()
         InitializeComponent()

@@ -189,7 +189,7 @@ Partial Public Class EmployeeManager
     ''' The buttons start disabled and are enabled from the selected row's tm_status: 0 and 1 allow
     ''' edit and deactivate, 9 allows only reactivate. HR managers get none of them.
     ''' </summary>
-    Private Sub DataGridTimecard_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridTimecard.SelectionChanged
+    Private Sub DataGridTimecard_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridTimecard.SelectionChanged, DataGridTimecard.CellContentClick
         ButtonEditTransaction.Enabled = False
         ButtonMarkActive.Enabled = False
         ButtonMarkInactive.Enabled = False
@@ -242,7 +242,7 @@ Partial Public Class EmployeeManager
     ''' Reallocate is always off for time off. The timecard selection is cleared only when exactly
     ''' one time-off row is selected.
     ''' </summary>
-    Private Sub DataGridTimeoff_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridtimeoff.SelectionChanged
+    Private Sub DataGridTimeoff_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridtimeoff.SelectionChanged, DataGridtimeoff.CellContentClick
         ButtonEditTransaction.Enabled = False
         ButtonMarkActive.Enabled = False
         ButtonMarkInactive.Enabled = False
@@ -329,6 +329,7 @@ Partial Public Class EmployeeManager
         Me.Icon = My.Resources.ico_employees
         _isloading = True
         _isAldeRia = (econst.CompanyName = "AldeRia Software, Inc.")
+        _isAgVantage = _isAldeRia
         GroupPRid.Visible = _isAldeRia
         GroupASiADP.Visible = _isAldeRia
         ' This lets the background workers below read and set controls without raising the
@@ -352,6 +353,7 @@ Partial Public Class EmployeeManager
                     c.Open()
                 End If
             Else
+                ic = New OleDb.OleDbConnection(CStr(SharedServices.SharedParms.iSeriesConnSetup()))
                 If ic.State <> ConnectionState.Open Then
                     ic.Open()
                 End If
@@ -453,6 +455,29 @@ Partial Public Class EmployeeManager
         End If
     End Sub
 
+    Private Sub TextExportID_TextChanged(sender As Object, e As EventArgs) Handles TextExportID.TextChanged
+        haschanges = True
+    End Sub
+
+    Private Sub TextSickPolicy_TextChanged(sender As Object, e As EventArgs) Handles TextSickPolicy.TextChanged
+        haschanges = True
+    End Sub
+
+    Private Sub TextVacationPolicy_TextChanged(sender As Object, e As EventArgs) Handles TextVacationPolicy.TextChanged
+        haschanges = True
+    End Sub
+
+    Private Sub TextiSeriesUser_TextChanged(sender As Object, e As EventArgs) Handles TextiSeriesUser.TextChanged
+        haschanges = True
+    End Sub
+
+    ''' <summary>
+    ''' The IBM i user profile is kept in capitals, as GetEmployeeData shows it and SaveChanges sends it.
+    ''' </summary>
+    Private Sub TextiSeriesUser_Leave(sender As Object, e As EventArgs) Handles TextiSeriesUser.Leave
+        TextiSeriesUser.Text = TextiSeriesUser.Text.Trim.ToUpper
+    End Sub
+
     Private Sub TextEmployeeFilter_TextChanged(sender As Object, e As EventArgs) Handles TextEmployeeFilter.TextChanged
 
     End Sub
@@ -503,8 +528,7 @@ Partial Public Class EmployeeManager
 #End Region
 
     ''' <summary>
-    ''' Does nothing while an employee is being added. CInt on TextEmployeeID throws if
-    ''' GetEmployeeData left that box empty or non-numeric.
+    ''' Does nothing while an employee is being added.
     ''' </summary>
     Private Sub refreshData()
         If _addEmployee Then
@@ -523,7 +547,7 @@ Partial Public Class EmployeeManager
                 If econst.ManagerApproval Then
                     TimeCardsNeedingApproval()
                 End If
-                GetTimeOffRemaining(CInt(TextEmployeeID.Text))
+                GetTimeOffRemaining(emp)
 
             End If
             ' The period, the subordinate reload and the label run whenever a row is selected,
@@ -565,7 +589,7 @@ Partial Public Class EmployeeManager
 
             GetEmployeeData(DataGridEmployees.SelectedRows(0).Cells("employee_id").Value)
 
-            GetTimeOffRemaining(CInt(TextEmployeeID.Text))
+            GetTimeOffRemaining(emp)
             ButtonRefresh.Enabled = True
             If Not Parameters.HrMgr Then
                 ButtonManualEntry.Enabled = True

@@ -23,11 +23,10 @@ Partial Public Class EmployeeManager
         Dim newKioskId As String = TextCardNumber.Text
         Dim reader As MySqlDataReader
         Dim empName As String
-        Dim accessCmd As OleDbCommand = New OleDbCommand
+        Dim accessCmd As OleDbCommand
         Dim reader2 As OleDbDataReader
-        ' connI5 is created on every call but opened only on the IBM i path, just before its first
-        ' command.
-        Dim connI5 As New OleDbConnection(SharedParms.iSeriesConnSetup)
+        ' connI5 is made on the IBM i path only, and opened just before its first command.
+        Dim connI5 As OleDbConnection
 
         Try
             ' The IBM i path uses connI5 with positional ? markers. The MySQL path uses named
@@ -73,9 +72,8 @@ Partial Public Class EmployeeManager
                         While reader.Read()
                             If reader.HasRows = True Then
 
-                                ' A row whose em_eid equals empid is treated as the current holder
-                                ' and does not block the save.
-                                If reader("em_eid") = empid Then
+                                ' A row of this employee's own (em_eid = emp) does not block the save.
+                                If reader("em_eid") = emp Then
                                     'This is the same employee
                                     reader.Close()
                                 Else
@@ -342,6 +340,7 @@ Partial Public Class EmployeeManager
                 End If
             Else
                 ' AS400
+                connI5 = New OleDbConnection(SharedParms.iSeriesConnSetup)
                 If isnew Then
 
                     'GET THE NEXT VALUE FOR EID
@@ -377,7 +376,7 @@ Partial Public Class EmployeeManager
                                 ' the holder of the card. CONCAT is nested because DB2 CONCAT
                                 ' takes exactly two arguments.
                                 empName = reader2("empName")
-                                If reader2("em_eid") = empid Then
+                                If reader2("em_eid") = emp Then
                                     'This is the same employee
                                     reader2.Close()
                                 Else
