@@ -67,6 +67,15 @@ Public Class DataCacheTests
     End Sub
 
     <Fact>
+    Public Sub ChangePasswordTakesOnlyTheRightOldPassword()
+        Seed.Company()
+        Dim cp As New ChangePassword(TestDb.ConnString, False)
+        Assert.Equal(False, cp.ChangePassword(3, "wrong", "new"))
+        Assert.Equal(True, cp.ChangePassword(3, "secret", "new"))
+        Assert.Equal("new", TestDb.Scalar("SELECT em_password FROM employee_master WHERE em_eid = 3"))
+    End Sub
+
+    <Fact>
     Public Sub ConstantsSaveTheCompanyRow()
         Seed.Company()
         Dim c As New SharedServices.Constants(TestDb.ConnString)

@@ -52,6 +52,24 @@ Public Class EmployeeDialogsTests
     End Sub
 
     <Fact>
+    Public Sub ManualEntryTakesTheTimesToTheMinuteAndTheWorkCodeShown()
+        Dim shown As String = Nothing
+        Dim result = Run(New Obritix.ManualEntry With {.EmployeeExport = "103", .EmployeeID = 3, .EmployeeName = "Ann Able", .ManagerID = "2"},
+                         Sub(f)
+                             ' The times as they open: the same minute.
+                             f.ButtonOK.PerformClick()
+                             f.DateTimeDate.Value = PeriodStart
+                             f.DateTimeIn.Value = PeriodStart.AddHours(8).AddSeconds(42)
+                             f.DateTimeOut.Value = PeriodStart.AddHours(12)
+                             shown = f.ComboWorkcode.Text
+                             f.ButtonOK.PerformClick()
+                         End Sub, Press("OK"))
+        Assert.Equal(DialogResult.OK, result)
+        Assert.Equal("Field work", shown)
+        Assert.Equal("08:00:00 FIELD 4", TestDb.Scalar("SELECT CONCAT_WS(' ', TIME(tm_in), tm_wcid, tm_hours) FROM time_master"))
+    End Sub
+
+    <Fact>
     Public Sub ReallocationSplitsTheHoursAndTheCardShowsBothWorkCodes()
         Seed.Punch(10, 3, PeriodStart, 8)
         Run(New Obritix.EditReallocations With {.TimeID = 10, .Employee = 3, .WorkCode = "SHOP", .WorkCodeDesc = "Shop work"},

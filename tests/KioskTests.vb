@@ -69,12 +69,13 @@ Public Class KioskTests
     End Sub
 
     <Fact>
-    Public Sub LunchIsRecordedUnderTheDefaultWorkCodeButNotInALockedPeriod()
+    Public Sub LunchIsRecordedUnderTheDefaultWorkCodeButNotInALockedPeriodUpToItsLastDay()
         TestDb.Exec("UPDATE employee_master SET em_wcid = 'FIELD' WHERE em_eid = 3")
         Using k = LogIn()
             Answering(Sub() k.ButtonLunch.PerformClick(), Press("OK", "30"))
             Assert.Equal({"FIELD -0.5 LUNCH"}, k.GridTime.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", r.Cells("tm_wcid").Value, r.Cells("tm_hours").Value, r.Cells("tm_note").Value)))
-            TestDb.Exec("UPDATE payroll_periods SET pp_lockout = 1")
+            ' Locked, today its last day.
+            TestDb.Exec("UPDATE payroll_periods SET pp_lockout = 1, pp_edate = ?p0", Today)
             ' The refusal's message shows inside Lunch's OK click, so both clicks are posted.
             Dim lunch As Form = Nothing
             Answering(Sub() k.ButtonLunch.PerformClick(),

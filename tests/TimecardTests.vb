@@ -122,6 +122,9 @@ Public Class TimecardTests
         Next
         Seed.Punch(5, 3, Seed.PeriodStart.AddDays(5), 9, "FIELD")
         Seed.Punch(9, 4, Seed.PeriodStart.AddDays(2), 8)
+        ' A deleted punch in the same week counts toward no overtime.
+        Seed.Punch(6, 3, Seed.PeriodStart.AddDays(6), 6)
+        TestDb.Exec("UPDATE time_master SET tm_status = 9 WHERE tm_tid = 6")
         TestDb.Exec("UPDATE constants SET cn_lockpr = 1")
         Using f = Window(Seed.PeriodStart, Seed.PeriodEnd, 2)
             ' Ann's 5 hours over 40 are shared out by the hours of each work code: 36 + 9 of 45.

@@ -83,11 +83,11 @@ Namespace MySQLTableAdapters
 
     End Class
 
-    ''' <summary>Every time_master row of a range in date order, as CalculateOvertime walks them.</summary>
+    ''' <summary>Every time_master row of a range but the deleted (status 9) in date order, as CalculateOvertime walks them.</summary>
     Public Class overtimeTableAdapter
         Inherits MySQLTableAdapter
 
-        Private Const SelectAll As String = "SELECT tm_tid, tm_eid, tm_in, tm_out, tm_date, tm_type, tm_wcid, tm_toid, tm_hours, tm_status, tm_note FROM time_master WHERE tm_date >= ?p0 AND tm_date <= ?p1 "
+        Private Const SelectAll As String = "SELECT tm_tid, tm_eid, tm_in, tm_out, tm_date, tm_type, tm_wcid, tm_toid, tm_hours, tm_status, tm_note FROM time_master WHERE tm_status <> 9 AND tm_date >= ?p0 AND tm_date <= ?p1 "
 
         Public Function Fill_Date(ByVal table As MySQL.overtimeDataTable, ByVal sdate As Date, ByVal edate As Date) As Integer
             Return FillBy(table, SelectAll & "ORDER BY tm_date, tm_in, tm_tid", sdate, edate)

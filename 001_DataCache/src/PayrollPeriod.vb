@@ -135,8 +135,9 @@ Public Class PayrollPeriod
                 conn.Open()
                 cmd.Connection = conn
                 cmd.CommandText = "select pp_lockout from payroll_periods WHERE pp_sdate <= ?pp_sdate AND pp_edate >= ?pp_edate"
-                cmd.Parameters.AddWithValue("?pp_sdate", startDate)
-                cmd.Parameters.AddWithValue("?pp_edate", endDate)
+                ' pp_sdate and pp_edate are dates: the days are compared, not the times.
+                cmd.Parameters.AddWithValue("?pp_sdate", startDate.Date)
+                cmd.Parameters.AddWithValue("?pp_edate", endDate.Date)
                 cmd.Prepare()
                 ' ExecuteScalar returns Nothing when no period matches. Nothing = 1 evaluates
                 ' False, so a missing period reads as unlocked.

@@ -150,7 +150,6 @@ Partial Class ManualEntry
         '
         'ComboWorkcode
         '
-        Me.ComboWorkcode.DataSource = Me.workcode_master
         Me.ComboWorkcode.DisplayMember = "wm_desc"
         Me.ComboWorkcode.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboWorkcode.FormattingEnabled = True

@@ -43,6 +43,8 @@ Public Class ManualEntry
         Me.Text = String.Format("Manual Entry - ({0}) {1}", export, ename)
         Me.Icon = My.Resources.ico_clock
         GetWorkcodes()
+        ' Bound once filled: Mono's list keeps no item selected for rows added after binding.
+        ComboWorkcode.DataSource = workcode_master
     End Sub
 
     Private Sub ButtonCancel_Click(sender As Object, e As EventArgs) Handles ButtonCancel.Click
@@ -81,8 +83,9 @@ Public Class ManualEntry
 
     Private Sub ButtonOK_Click(sender As Object, e As EventArgs) Handles ButtonOK.Click
         Dim tmDate As Date = DateTimeDate.Value.Date
-        Dim tmIn As Date = tmDate + DateTimeIn.Value.TimeOfDay
-        Dim tmOut As Date = tmDate + DateTimeOut.Value.TimeOfDay
+        ' To the minute, as the pickers show them.
+        Dim tmIn As Date = tmDate.AddHours(DateTimeIn.Value.Hour).AddMinutes(DateTimeIn.Value.Minute)
+        Dim tmOut As Date = tmDate.AddHours(DateTimeOut.Value.Hour).AddMinutes(DateTimeOut.Value.Minute)
 
         If tmOut <= tmIn Then
             MessageBox.Show("You must select an out time that is later than the in time", "Invalid Time Range",

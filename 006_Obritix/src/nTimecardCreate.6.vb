@@ -568,6 +568,10 @@ Partial Public Class nTimecardCreate
                                                 reg, ot, row("wcid"), toff_code, timeoff))
                                     End If
 
+                                    If row("emp") <> lastemp Then
+                                        totalExported += 1
+                                    End If
+                                    lastemp = row("emp")
                                 Next
                                 ExportTimeCardsBackgroundWorker.ReportProgress(100)
                                 Me.Refresh()
