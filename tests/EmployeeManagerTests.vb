@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Windows.Forms
 Imports Obritix
 
@@ -102,9 +101,6 @@ Public Class EmployeeManagerTests
         SharedServices.SharedParms.sIseries = Nothing
         If f Is Nothing Then Return
         Idle()
-        ' Mono's grid clears its selection as it is disposed, which the list would take for a click
-        ' off every employee ("Please select an employee").
-        GetType(EmployeeManager).GetField("loaded", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, False)
         f.Close()
         f.Dispose()
     End Sub
@@ -228,6 +224,18 @@ Public Class EmployeeManagerTests
         Click(f.ButtonClrDefaults)
         Click(f.ButtonSave)
         Assert.Equal(0L, TestDb.Scalar("SELECT COUNT(*) FROM time_default"))
+    End Sub
+
+    <Fact>
+    Public Sub ClosesWithAnEmployeePickedAndNoMessage()
+        Open()
+        Pick(3)
+        ' Mono's list reports its selection cleared as the window is disposed.
+        Answering(Sub()
+                      f.Close()
+                      Application.DoEvents()
+                  End Sub)
+        Assert.True(f.IsDisposed)
     End Sub
 
     <Fact>

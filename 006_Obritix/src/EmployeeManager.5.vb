@@ -311,6 +311,8 @@ Partial Public Class EmployeeManager
     ''' never opened.
     ''' </summary>
     Private Sub EmployeeManager_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        ' Mono's employee list reports its selection cleared as the form is disposed: no refresh then.
+        loaded = False
         Try
             c.Close()
             c.Dispose()
