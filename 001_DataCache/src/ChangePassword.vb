@@ -33,6 +33,7 @@ Public Class ChangePassword
                 myCommand.Prepare()
                 Dim cnt As Integer = CInt(myCommand.ExecuteScalar())
                 If cnt = 1 Then
+                    myCommand.Dispose()
                     myCommand = New MySqlCommand
                     myCommand.Connection = myConnection
                     myCommand.CommandText = "UPDATE employee_master SET em_password = ?em_password WHERE em_eid = ?em_eid"
@@ -56,6 +57,7 @@ Public Class ChangePassword
                 ibmCmd.Prepare()
                 Dim cnt As Integer = CInt(ibmCmd.ExecuteScalar())
                 If cnt = 1 Then
+                    ibmCmd.Dispose()
                     ibmCmd = New OleDb.OleDbCommand
                     ibmCmd.Connection = ibmConn
                     ibmCmd.CommandText = "UPDATE employee_master SET em_password = ? WHERE em_eid = ?"
@@ -75,6 +77,8 @@ Public Class ChangePassword
         Finally
             myCommand.Dispose()
             myConnection.Dispose()
+            If ibmCmd IsNot Nothing Then ibmCmd.Dispose()
+            If ibmConn IsNot Nothing Then ibmConn.Dispose()
         End Try
 
         Return result
