@@ -151,6 +151,8 @@ Public Class EmployeeLoader
         Finally
             cmd.Dispose()
             myConn.Dispose()
+            If fIbmCmd IsNot Nothing Then fIbmCmd.Dispose()
+            If fIBMConn IsNot Nothing Then fIBMConn.Dispose()
         End Try
 
     End Sub
@@ -234,6 +236,8 @@ Public Class EmployeeLoader
         Finally
             cmd.Dispose()
             myConn.Dispose()
+            If fIbmCmd IsNot Nothing Then fIbmCmd.Dispose()
+            If fIBMConn IsNot Nothing Then fIBMConn.Dispose()
             ' Runs whether or not the load succeeded, so the XML file is written even after an
             ' error was trapped.
             Dim transid As New Guid
@@ -341,6 +345,7 @@ Public Class EmployeeLoader
 
                 ' A fresh command is created so the first query's parameters and prepared
                 ' statement do not carry over to the second query.
+                cmd.Dispose()
                 cmd = New MySqlCommand
                 cmd.Connection = myConn
                 ' Second pass on MySQL. It adds active employees with the same em_empp who have
@@ -380,7 +385,7 @@ Public Class EmployeeLoader
                     ' key. Employees already added by the first query are skipped, which keeps
                     ' each em_eid to one row.
                     row = dtEM.Rows.Find(myReader("em_eid"))
-                    If IsNothing(row) Then
+                    If IsNothing(row) AndAlso (Not one OrElse CInt(myReader("em_eid")) = empid) Then
                         row = dtEM.Newemployee_masterRow
                         row.em_eid = myReader("em_eid")
                         row.em_name = String.Format("{0}, {1}", myReader("em_lastname"), myReader("em_firstname"))
@@ -404,21 +409,21 @@ Public Class EmployeeLoader
                         ' Every selected column is repeated in GROUP BY, which DB2 for i requires
                         ' for non-aggregated columns.
                         fIbmCmd.CommandText = "SELECT em_eid, em_lastname, em_firstname, em_export, em_empp FROM employee_master, time_master WHERE em_eid = tm_eid AND tm_date >= ? AND tm_date <= ? AND em_empp = ? AND tm_status <> 9 and em_eid=? and tm_eid not in (select distinct td_eid from time_default) GROUP BY em_eid, em_lastname, em_firstname, em_export, em_empp HAVING SUM(tm_hours) <> 0 ORDER BY em_lastname, em_firstname"
-                        ' Both bounds are sent as text with a fixed time of day. The start day
+                        ' Both bounds are sent with a fixed time of day. The start day
                         ' counts from 00:00:00 and the end day up to 23:59:59, so the whole end
                         ' day is included whatever time eDate carries.
-                        fIbmCmd.Parameters.Add("?sdate", OleDb.OleDbType.DBTimeStamp).Value = sDate.ToString("MM/dd/yyyy 00:00:00")
-                        fIbmCmd.Parameters.Add("?edate", OleDb.OleDbType.DBTimeStamp).Value = eDate.ToString("MM/dd/yyyy 23:59:59")
+                        fIbmCmd.Parameters.Add("?sdate", OleDb.OleDbType.DBTimeStamp).Value = sDate.Date
+                        fIbmCmd.Parameters.Add("?edate", OleDb.OleDbType.DBTimeStamp).Value = eDate.Date.AddDays(1).AddSeconds(-1)
                         ' em_empp is bound as a 1-character Char, so only the first character of
                         ' pt is meaningful to this comparison.
                         fIbmCmd.Parameters.Add("?em_empp", OleDb.OleDbType.Char, 1).Value = pt
                         fIbmCmd.Parameters.Add("?em_eid", OleDb.OleDbType.Integer).Value = empid
                     Else
-                        fIbmCmd.CommandText = "SELECT em_eid, em_lastname, em_firstname, em_export, em_empp FROM employee_master, time_master WHERE em_eid = tm_eid AND tm_date >= ? AND tm_date <= ? AND em_empp = ? AND tm_status <> 9 and em_eid=? and tm_eid not in (select distinct td_eid from time_default)  GROUP BY em_eid, em_lastname, em_firstname, em_export, em_empp HAVING SUM(tm_hours) <> 0 AND em_eid IN (SELECT es_seid FROM employee_subordinates WHERE es_eid = ?es_eid) ORDER BY em_lastname, em_firstname"
+                        fIbmCmd.CommandText = "SELECT em_eid, em_lastname, em_firstname, em_export, em_empp FROM employee_master, time_master WHERE em_eid = tm_eid AND tm_date >= ? AND tm_date <= ? AND em_empp = ? AND tm_status <> 9 and em_eid=? and tm_eid not in (select distinct td_eid from time_default)  GROUP BY em_eid, em_lastname, em_firstname, em_export, em_empp HAVING SUM(tm_hours) <> 0 AND em_eid IN (SELECT es_seid FROM employee_subordinates WHERE es_eid = ?) ORDER BY em_lastname, em_firstname"
                         ' Positional binding means these Add calls must follow the order of the ?
                         ' markers: sdate, edate, em_empp, em_eid, then es_eid.
-                        fIbmCmd.Parameters.Add("?sdate", OleDb.OleDbType.DBTimeStamp).Value = sDate.ToString("MM/dd/yyyy 00:00:00")
-                        fIbmCmd.Parameters.Add("?edate", OleDb.OleDbType.DBTimeStamp).Value = eDate.ToString("MM/dd/yyyy 23:59:59")
+                        fIbmCmd.Parameters.Add("?sdate", OleDb.OleDbType.DBTimeStamp).Value = sDate.Date
+                        fIbmCmd.Parameters.Add("?edate", OleDb.OleDbType.DBTimeStamp).Value = eDate.Date.AddDays(1).AddSeconds(-1)
                         fIbmCmd.Parameters.Add("?em_empp", OleDb.OleDbType.Char, 1).Value = pt
                         fIbmCmd.Parameters.Add("?em_eid", OleDb.OleDbType.Integer).Value = empid
                         fIbmCmd.Parameters.Add("?es_eid", OleDb.OleDbType.Integer).Value = EmployeeID
@@ -430,8 +435,8 @@ Public Class EmployeeLoader
                         Else
                             fIbmCmd.CommandText = "SELECT em_eid, em_lastname, em_firstname, em_export, em_empp FROM employee_master, time_master WHERE em_eid = tm_eid AND tm_date >= ? AND tm_date <= ? AND em_empp = ? AND tm_status <> 9 and tm_eid not in (select distinct td_eid from time_default)  and em_eid in( select em_eid from employee_master where em_wcid=?) GROUP BY em_eid, em_lastname, em_firstname, em_export, em_empp HAVING SUM(tm_hours) <> 0 ORDER BY em_lastname, em_firstname, em_eid"
                         End If
-                        fIbmCmd.Parameters.Add("?sdate", OleDb.OleDbType.DBTimeStamp).Value = sDate.ToString("MM/dd/yyyy 00:00:00")
-                        fIbmCmd.Parameters.Add("?edate", OleDb.OleDbType.DBTimeStamp).Value = eDate.ToString("MM/dd/yyyy 23:59:59")
+                        fIbmCmd.Parameters.Add("?sdate", OleDb.OleDbType.DBTimeStamp).Value = sDate.Date
+                        fIbmCmd.Parameters.Add("?edate", OleDb.OleDbType.DBTimeStamp).Value = eDate.Date.AddDays(1).AddSeconds(-1)
                         fIbmCmd.Parameters.Add("?em_empp", OleDb.OleDbType.Char, 1).Value = pt
                         If workcode <> Nothing Then
                             ' The workcode marker comes after the three date and pay-type markers
@@ -445,8 +450,8 @@ Public Class EmployeeLoader
                             fIbmCmd.CommandText = "SELECT em_eid, em_lastname, em_firstname, em_export, em_empp FROM employee_master, time_master WHERE em_eid = tm_eid AND tm_date >= ? AND tm_date <= ? AND em_empp = ? AND tm_status <> 9 and tm_eid not in (select distinct td_eid from time_default)  GROUP BY em_eid, em_lastname, em_firstname, em_export, em_empp HAVING SUM(tm_hours) <> 0 AND em_eid IN (select em_eid from employee_master where em_wcid = ? and em_eid in(SELECT es_seid FROM employee_subordinates WHERE es_eid = ?)) ORDER BY em_lastname, em_firstname, em_eid"
                         End If
 
-                        fIbmCmd.Parameters.Add("?sdate", OleDb.OleDbType.DBTimeStamp).Value = sDate.ToString("MM/dd/yyyy 00:00:00")
-                        fIbmCmd.Parameters.Add("?edate", OleDb.OleDbType.DBTimeStamp).Value = eDate.ToString("MM/dd/yyyy 23:59:59")
+                        fIbmCmd.Parameters.Add("?sdate", OleDb.OleDbType.DBTimeStamp).Value = sDate.Date
+                        fIbmCmd.Parameters.Add("?edate", OleDb.OleDbType.DBTimeStamp).Value = eDate.Date.AddDays(1).AddSeconds(-1)
                         fIbmCmd.Parameters.Add("?em_empp", OleDb.OleDbType.Char, 1).Value = pt
                         If workcode <> Nothing Then
                             fIbmCmd.Parameters.Add("?em_wcid", OleDb.OleDbType.Char, 11).Value = workcode
@@ -480,6 +485,8 @@ Public Class EmployeeLoader
         Finally
             cmd.Dispose()
             myConn.Dispose()
+            If fIbmCmd IsNot Nothing Then fIbmCmd.Dispose()
+            If fIBMConn IsNot Nothing Then fIBMConn.Dispose()
         End Try
 
     End Sub
@@ -576,16 +583,16 @@ Public Class EmployeeLoader
                         ' Unlike GetEmployeesWithTime, the bounds keep the time of day carried by
                         ' sDate and eDate. An eDate at midnight therefore leaves out later entries
                         ' on that day.
-                        fIbmCmd.Parameters.Add("?sdate", OleDb.OleDbType.DBTimeStamp).Value = sDate.ToString("MM/dd/yyyy HH:mm:ss")
-                        fIbmCmd.Parameters.Add("?edate", OleDb.OleDbType.DBTimeStamp).Value = eDate.ToString("MM/dd/yyyy HH:mm:ss")
+                        fIbmCmd.Parameters.Add("?sdate", OleDb.OleDbType.DBTimeStamp).Value = sDate
+                        fIbmCmd.Parameters.Add("?edate", OleDb.OleDbType.DBTimeStamp).Value = eDate
                         fIbmCmd.Parameters.Add("?em_empp", OleDb.OleDbType.Char, 1).Value = pt
                         fIbmCmd.Parameters.Add("?em_eid", OleDb.OleDbType.Integer).Value = empid
                     Else
                         ' Markers in order are sdate, edate, em_empp, em_eid and es_eid. The Add
                         ' calls below follow that order.
                         fIbmCmd.CommandText = "SELECT em_eid, em_lastname, em_firstname, em_export, em_empp FROM employee_master, time_master WHERE em_eid = tm_eid AND tm_date >= ? AND tm_date <= ? AND em_empp = ? AND tm_status <> 9 and em_eid=? and tm_toid <> 0 GROUP BY em_eid, em_lastname, em_firstname, em_export, em_empp HAVING SUM(tm_hours) <> 0 AND em_eid IN (SELECT es_seid FROM employee_subordinates WHERE es_eid = ?) ORDER BY em_lastname, em_firstname"
-                        fIbmCmd.Parameters.Add("?sdate", OleDb.OleDbType.DBTimeStamp).Value = sDate.ToString("MM/dd/yyyy HH:mm:ss")
-                        fIbmCmd.Parameters.Add("?edate", OleDb.OleDbType.DBTimeStamp).Value = eDate.ToString("MM/dd/yyyy HH:mm:ss")
+                        fIbmCmd.Parameters.Add("?sdate", OleDb.OleDbType.DBTimeStamp).Value = sDate
+                        fIbmCmd.Parameters.Add("?edate", OleDb.OleDbType.DBTimeStamp).Value = eDate
                         fIbmCmd.Parameters.Add("?em_empp", OleDb.OleDbType.Char, 1).Value = pt
                         fIbmCmd.Parameters.Add("?em_eid", OleDb.OleDbType.Integer).Value = empid
                         fIbmCmd.Parameters.Add("?es_eid", OleDb.OleDbType.Integer).Value = EmployeeID
@@ -595,10 +602,10 @@ Public Class EmployeeLoader
                         If workcode = Nothing Then
                             fIbmCmd.CommandText = "SELECT em_eid, em_lastname, em_firstname, em_export, em_empp FROM employee_master, time_master WHERE em_eid = tm_eid AND tm_date >= ? AND tm_date <= ? AND em_empp = ? AND tm_status <> 9 and tm_toid <> 0 GROUP BY em_eid, em_lastname, em_firstname, em_export, em_empp HAVING SUM(tm_hours) <> 0 ORDER BY em_lastname, em_firstname, em_eid"
                         Else
-                            fIbmCmd.CommandText = "SELECT em_eid, em_lastname, em_firstname, em_export, em_empp FROM employee_master, time_master WHERE em_eid = tm_eid AND tm_date >= ? AND tm_date <= ? AND em_empp = ? AND tm_status <> 9 and em_eid in( select em_eid from employee_master where em_wcid=?em_wcid) and tm_toid <> 0 GROUP BY em_eid, em_lastname, em_firstname, em_export, em_empp HAVING SUM(tm_hours) <> 0 ORDER BY em_lastname, em_firstname, em_eid"
+                            fIbmCmd.CommandText = "SELECT em_eid, em_lastname, em_firstname, em_export, em_empp FROM employee_master, time_master WHERE em_eid = tm_eid AND tm_date >= ? AND tm_date <= ? AND em_empp = ? AND tm_status <> 9 and em_eid in( select em_eid from employee_master where em_wcid=?) and tm_toid <> 0 GROUP BY em_eid, em_lastname, em_firstname, em_export, em_empp HAVING SUM(tm_hours) <> 0 ORDER BY em_lastname, em_firstname, em_eid"
                         End If
-                        fIbmCmd.Parameters.Add("?sdate", OleDb.OleDbType.DBTimeStamp).Value = sDate.ToString("MM/dd/yyyy HH:mm:ss")
-                        fIbmCmd.Parameters.Add("?edate", OleDb.OleDbType.DBTimeStamp).Value = eDate.ToString("MM/dd/yyyy HH:mm:ss")
+                        fIbmCmd.Parameters.Add("?sdate", OleDb.OleDbType.DBTimeStamp).Value = sDate
+                        fIbmCmd.Parameters.Add("?edate", OleDb.OleDbType.DBTimeStamp).Value = eDate
                         fIbmCmd.Parameters.Add("?em_empp", OleDb.OleDbType.Char, 1).Value = pt
                         If workcode <> Nothing Then
                             ' workcode is bound as a 45-character Char here.
@@ -612,8 +619,8 @@ Public Class EmployeeLoader
                         End If
                         ' For the team filter, the order is the dates, em_empp, the optional
                         ' workcode, and then es_eid last, matching the ? markers in the statement.
-                        fIbmCmd.Parameters.Add("?sdate", OleDb.OleDbType.DBTimeStamp).Value = sDate.ToString("MM/dd/yyyy HH:mm:ss")
-                        fIbmCmd.Parameters.Add("?edate", OleDb.OleDbType.DBTimeStamp).Value = eDate.ToString("MM/dd/yyyy HH:mm:ss")
+                        fIbmCmd.Parameters.Add("?sdate", OleDb.OleDbType.DBTimeStamp).Value = sDate
+                        fIbmCmd.Parameters.Add("?edate", OleDb.OleDbType.DBTimeStamp).Value = eDate
                         fIbmCmd.Parameters.Add("?em_empp", OleDb.OleDbType.Char, 1).Value = pt
                         If workcode <> Nothing Then
                             fIbmCmd.Parameters.Add("?em_wcid", OleDb.OleDbType.Char, 45).Value = workcode
@@ -643,6 +650,8 @@ Public Class EmployeeLoader
         Finally
             cmd.Dispose()
             myConn.Dispose()
+            If fIbmCmd IsNot Nothing Then fIbmCmd.Dispose()
+            If fIBMConn IsNot Nothing Then fIBMConn.Dispose()
         End Try
     End Sub
     ''' <summary>
@@ -724,6 +733,8 @@ Public Class EmployeeLoader
         Finally
             cmd.Dispose()
             myConn.Dispose()
+            If fIbmCmd IsNot Nothing Then fIbmCmd.Dispose()
+            If fIBMConn IsNot Nothing Then fIBMConn.Dispose()
         End Try
 
     End Sub
