@@ -216,6 +216,7 @@ Public Class GenericDataRequests
             Err.Trap(ex, "GenericDataRequests", "EmployeeOmit", False)
         Finally
             dao.Dispose()
+            If iConn IsNot Nothing Then iConn.Dispose()
         End Try
         Return export
     End Function
@@ -235,7 +236,7 @@ Public Class GenericDataRequests
             db.CommandText = "select * from etalog"
             db.Prepare()
             Try
-                db.ExecuteReader()
+                db.ExecuteReader().Close()
                 db.Dispose()
             Catch ex As Exception
                 GoTo 5
@@ -353,6 +354,8 @@ Public Class GenericDataRequests
         Catch ex As Exception
             Err.Trap(ex, "GenericDataRequests", "getEmployeeList", False)
         Finally
+            If iDAR IsNot Nothing Then iDAR.Close()
+            If iConn IsNot Nothing Then iConn.Dispose()
         End Try
         Return dt
     End Function
@@ -411,6 +414,7 @@ Public Class GenericDataRequests
             Err.Trap(ex, "GenericDataRequests", "GetSubordinateList", False)
         Finally
             dao.Dispose()
+            If iConn IsNot Nothing Then iConn.Dispose()
         End Try
 
         Return subordinateList
@@ -630,8 +634,8 @@ Public Class GenericDataRequests
     End Function
 
     ''' <summary>
-    ''' Closes and disposes only the MySQL connection. A failure on Close is swallowed so that
-    ''' Dispose still runs.
+    ''' Closes and disposes the MySQL and the OLE DB connections. A failure on Close is swallowed so
+    ''' that Dispose still runs.
     ''' </summary>
     Public Sub Dispose()
         Try
@@ -639,6 +643,12 @@ Public Class GenericDataRequests
         Catch ex As Exception
         Finally
             c.Dispose()
+        End Try
+        Try
+            ic.Close()
+        Catch ex As Exception
+        Finally
+            If ic IsNot Nothing Then ic.Dispose()
         End Try
     End Sub
     ''' <summary>
