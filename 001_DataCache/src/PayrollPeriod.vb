@@ -107,15 +107,16 @@ Public Class PayrollPeriod
                     iSeriesRdr.Close()
                     iSeriesConn.Close()
                 Catch ex As Exception
-
+                    Err.Trap(ex, "EmployeeLoader", "New", False)
                 End Try
             End If
         Catch ex As Exception
             Err.Trap(ex, "EmployeeLoader", "New", False)
         Finally
-            ' Only the MySQL objects are disposed here; the OleDb connection is closed only on the
-            ' success path.
+            ' The MySQL and OleDb objects are disposed here.
             cmd.Dispose()
+            If iSeriesCmd IsNot Nothing Then iSeriesCmd.Dispose()
+            If iSeriesConn IsNot Nothing Then iSeriesConn.Dispose()
 
             conn.Dispose()
 
@@ -153,10 +154,9 @@ Public Class PayrollPeriod
                 iSeriesConn.Open()
                 iSeriesCmd.Connection = iSeriesConn
                 iSeriesCmd.CommandText = "select pp_lockout from payroll_periods WHERE pp_sdate <= ? AND pp_edate >= ?"
-                ' The time parts of the arguments are ignored here. Start is compared at midnight
-                ' and end at 23:59:59, so pp_edate must reach the end of the end day.
-                iSeriesCmd.Parameters.Add("?startDate", OleDbType.DBTimeStamp).Value = startDate.ToString("MM/dd/yyyy 00:00:00")
-                iSeriesCmd.Parameters.Add("?endDate", OleDbType.DBTimeStamp).Value = endDate.ToString("MM/dd/yyyy 23:59:59")
+                ' pp_sdate and pp_edate are dates: the days are compared, not the times.
+                iSeriesCmd.Parameters.Add("?startDate", OleDbType.DBTimeStamp).Value = startDate.Date
+                iSeriesCmd.Parameters.Add("?endDate", OleDbType.DBTimeStamp).Value = endDate.Date
 
                 iSeriesCmd.Prepare()
                 Dim iSeriesResult = iSeriesCmd.ExecuteScalar
@@ -170,9 +170,13 @@ Public Class PayrollPeriod
 
         Catch ex As Exception
             Err.Trap(ex, "EmployeeLoader", "New", False)
-            ' Any failure is reported as unlocked.
-            isPRLocked = False
+            ' Any failure is reported as locked.
+            isPRLocked = True
         Finally
+            cmd.Dispose()
+            conn.Dispose()
+            If iSeriesCmd IsNot Nothing Then iSeriesCmd.Dispose()
+            If iSeriesConn IsNot Nothing Then iSeriesConn.Dispose()
 
 
         End Try
@@ -254,6 +258,8 @@ Public Class PayrollPeriod
 
         Finally
             cmd.Dispose()
+            If iSeriesCmd IsNot Nothing Then iSeriesCmd.Dispose()
+            If iSeriesConn IsNot Nothing Then iSeriesConn.Dispose()
 
             conn.Dispose()
 
@@ -313,6 +319,11 @@ Public Class PayrollPeriod
         Catch ex As Exception
             Err.Trap(ex, "PR Lock", "logPRLock", True)
 
+        Finally
+            cmd.Dispose()
+            conn.Dispose()
+            If iSeriesCmd IsNot Nothing Then iSeriesCmd.Dispose()
+            If iSeriesConn IsNot Nothing Then iSeriesConn.Dispose()
         End Try
     End Function
 End Class
