@@ -144,6 +144,11 @@ Public Class TimeLoaderTests
         Assert.Equal({40.0, 6.0}, {tl.RegularHours, tl.OvertimeHours})
         tl.CalcOT8(1, Mon, Sun, "B", False)
         Assert.Equal({38.0, 8.0}, {tl.RegularHours, tl.OvertimeHours})
+        ' By the day, with Tuesday empty and Wednesday in two rows: each day still counts alone.
+        TestDb.Exec("UPDATE constants SET cn_othours = 8, cn_ottype = 'D'")
+        TestDb.Exec("UPDATE time_master SET tm_date = ?p0 WHERE tm_tid = 11", Mon.AddDays(2))
+        tl = Card(1)
+        Assert.Equal({30.0, 16.0}, {tl.RegularHours, tl.OvertimeHours})
     End Sub
 
     <Fact>

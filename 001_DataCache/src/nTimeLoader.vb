@@ -442,21 +442,21 @@ Public Class TimeLoader
             '
             '================================================================================================================
             '
-            tempStart = CDate(tempStart.ToString("MM/dd/yyyy 00:00:00"))
-            tempEnd = CDate(tempStart.AddDays(i).ToString("MM/dd/yyyy 23:59:59"))
+            tempStart = tempStart.Date
+            tempEnd = tempStart.AddDays(i).Date.Add(New TimeSpan(23, 59, 59))
             For Each r In dtTM.Rows
                 '
                 dfTimeOff = Nothing
                 '
-                If (r.tm_date < tempEnd) = False Then
+                Do While (r.tm_date < tempEnd) = False
                     AddHours(tempStart, tempEnd, dReg, dRegNoCount, dTimeOffNoOT, dOT, cons.cn_othours, dtTotals)
                     dReg = 0
                     dRegNoCount = 0
                     dTimeOffNoOT = 0
                     dOT = 0
-                    tempStart = CDate(tempEnd.AddDays(1).ToString("MM/dd/yyyy 00:00:00"))       ' Begin of next period
-                    tempEnd = CDate(tempStart.AddDays(i).ToString("MM/dd/yyyy 23:59:59"))
-                End If
+                    tempStart = tempEnd.AddDays(1).Date       ' Begin of next period
+                    tempEnd = tempStart.AddDays(i).Date.Add(New TimeSpan(23, 59, 59))
+                Loop
                 '
                 If r.tm_date < p_start = True Then                 ' Time is in the grace period.  
                     '                                                      Count but do not write out
@@ -601,9 +601,9 @@ Public Class TimeLoader
                         If CDbl(testid) = rM.tm_tid Then
                             bProcess = True
                             If IsNothing(wcstring) Then
-                                wcstring = String.Format("{0},{1},{2}", rM.tm_tid, rM.tm_hours, rM.tm_wcid)
+                                wcstring = String.Format(System.Globalization.CultureInfo.InvariantCulture, "{0},{1},{2}", rM.tm_tid, rM.tm_hours, rM.tm_wcid)
                             Else
-                                wcstring = wcstring & String.Format(":{0},{1},{2}", rM.tm_tid, rM.tm_hours, rM.tm_wcid)
+                                wcstring = wcstring & String.Format(System.Globalization.CultureInfo.InvariantCulture, ":{0},{1},{2}", rM.tm_tid, rM.tm_hours, rM.tm_wcid)
                             End If
                         End If
                         If bProcess = True Then
@@ -620,17 +620,15 @@ Public Class TimeLoader
                             If trr.ta_tid = rM.tm_tid Then
                                 rE = dtTC.Newtime_cardRow
                                 rE.tm_tid = rM.tm_tid
-                                ' CDate parses with the current culture, so this month-first
-                                ' text round trip assumes a month-first culture. It drops the
-                                ' time of day.
-                                rE.tm_date = CDate(rM.tm_date.ToString("MM/dd/yyyy"))
+                                ' The time of day is dropped.
+                                rE.tm_date = rM.tm_date.Date
                                 rE.tm_hours = trr.ta_hours
                                 rE.tm_note = Trim(rM.tm_note)
                                 rE.tm_status = rM.tm_status
                                 rE.tm_wcid = trr.ta_wcid
                                 '
-                                If rE.Istm_mgrchkNull = False Then
-                                    If rE.tm_mgrchk = 0 Then
+                                If rM.Istm_mgrchkNull = False Then
+                                    If rM.tm_mgrchk = 0 Then
                                         rE.tm_mgrchk = ""
                                     Else
                                         rE.tm_mgrchk = rM.tm_mgrchk
@@ -640,7 +638,7 @@ Public Class TimeLoader
                                     rE.tm_mgrchk = ""
                                 End If
                                 '
-                                If rE.Istm_mgrtsNull = False Then
+                                If rM.IsNull("tm_mgrts") = False Then
                                     rE.tm_mgrts = rM.tm_mgrts
                                 Else
                                     rE.tm_mgrts = ""
@@ -656,7 +654,7 @@ Public Class TimeLoader
                     If rM.tm_eid = eid Then
                         rE = dtTC.Newtime_cardRow
                         rE.tm_tid = rM.tm_tid
-                        rE.tm_date = CDate(rM.tm_date.ToString("MM/dd/yyyy"))
+                        rE.tm_date = rM.tm_date.Date
                         If rM.Istm_inNull() = False Then
                             rE.tm_in = rM.tm_in
                         End If
@@ -668,14 +666,14 @@ Public Class TimeLoader
                         ' 05 May 2021 - add an M for manual entry for the mob apps. 
                         ' A transfer ID with mini apps
                         '
-                        If rM.tm_apptag <> 0 And rE.tm_note <> vbNullString Then
-                            rE.tm_note = String.Format("M - {0}", rE.tm_wcid)
+                        If rM.tm_apptag <> 0 And rM.tm_note <> vbNullString Then
+                            rE.tm_note = String.Format("M - {0}", rM.tm_wcid)
                         Else
                             rE.tm_note = Trim(rM.tm_note)
                         End If
                         '
-                        If rE.Istm_mgrchkNull = False Then
-                            If rE.tm_mgrchk = 0 Then
+                        If rM.Istm_mgrchkNull = False Then
+                            If rM.tm_mgrchk = 0 Then
                                 rE.tm_mgrchk = ""
                             Else
                                 rE.tm_mgrchk = rM.tm_mgrchk
@@ -684,7 +682,7 @@ Public Class TimeLoader
                         Else
                             rE.tm_mgrchk = ""
                         End If
-                        If rE.Istm_mgrtsNull = False Then
+                        If rM.IsNull("tm_mgrts") = False Then
                             rE.tm_mgrts = rM.tm_mgrts
                         Else
                             rE.tm_mgrts = ""
@@ -703,7 +701,7 @@ Public Class TimeLoader
                     [to] = dtTO.NewRow
                     [to].to_tid = Mto.tm_tid
                     [to].to_toid = Mto.tt_toid
-                    [to].to_date = CDate(Mto.tm_date.ToString("MM/dd/yyyy"))
+                    [to].to_date = Mto.tm_date.Date
                     [to].to_desc = Mto.tt_desc
                     [to].to_hours = Mto.tm_hours
                     [to].to_note = Trim(Mto.tm_note)
@@ -724,7 +722,7 @@ Public Class TimeLoader
                 For Each t In xtcstr
                     Dim c() As String = t.Split(",")
                     Dim tid As Long = CLng(c(0))
-                    Dim hr As Double = CDbl(c(1))
+                    Dim hr As Double = Double.Parse(c(1), System.Globalization.CultureInfo.InvariantCulture)
                     Dim wc As String = c(2)
                     '
                     For Each rTotals As MySQL.time_cardRow In myData.time_card.Rows
