@@ -20,6 +20,8 @@ Public Class UpdateLoader
     End Sub
 
     Private Sub ButtonDownloadUpdates_Click(sender As Object, e As EventArgs) Handles ButtonDownloadUpdates.Click
+        If busy Then Exit Sub
+        busy = True
         count = 0
         DownloadFile(count)
     End Sub
@@ -32,11 +34,10 @@ Public Class UpdateLoader
             Dim s_key As Microsoft.Win32.RegistryKey
 
             Dim configured As Boolean
-            If My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Obritix", True) Is Nothing Then
+            s_key = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Obritix", False)
+            If s_key Is Nothing Then
                 configured = False
             Else
-
-                s_key = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Obritix", True)
 
                 If s_key.GetValue("obritixServer") <> "" Then
                     obritixSVR = s_key.GetValue("obritixServer")
@@ -44,6 +45,7 @@ Public Class UpdateLoader
                 Else
                     configured = False
                 End If
+                s_key.Close()
             End If
 
             If configured Then
@@ -93,6 +95,7 @@ Public Class UpdateLoader
             End If
 
         Catch ex As Exception
+            busy = False
             TrapError(ex)
         End Try
 
@@ -100,6 +103,14 @@ Public Class UpdateLoader
 
     Private Sub DownloadComplete(sender As Object, e As AsyncCompletedEventArgs)
         Try
+
+            If e.Cancelled OrElse e.Error IsNot Nothing Then
+                busy = False
+                ProgressStatus.Value = 0
+                LabelStatus.Text = "Ready"
+                If e.Error IsNot Nothing Then TrapError(e.Error)
+                Exit Sub
+            End If
 
             count += 1
 
@@ -125,11 +136,13 @@ Public Class UpdateLoader
                 DownloadFile(count)
             Else
                 LabelStatus.Text = "Ready"
+                busy = False
                 MessageBox.Show("All program updates have been downloaded and installed.", "Obritix Updater", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
 
         Catch ex As Exception
             ' error trapping
+            busy = False
             MsgBox(ex.ToString)
         End Try
 
@@ -152,6 +165,7 @@ Public Class UpdateLoader
         Dim obritixCon As New MySqlConnection(String.Format("Data Source={0};Database={1};User ID={2};Password={3};", obritixSVR, "access", obritixUID, obritixPWD))
 
         Dim obritixCmd As New MySqlCommand
+        Dim obritixRd As MySqlDataReader = Nothing
 
         Try
 
@@ -160,7 +174,7 @@ Public Class UpdateLoader
 
             obritixCmd.CommandText = "SELECT * FROM version_updates ORDER BY vu_description"
 
-            Dim obritixRd As MySqlDataReader = obritixCmd.ExecuteReader
+            obritixRd = obritixCmd.ExecuteReader
 
             Dim r As DataRow
 
@@ -189,6 +203,9 @@ Public Class UpdateLoader
             MessageBox.Show("A connection to the update server could not be established; check your network connection and try your request again." + vbCrLf + "If you continue to receive this message, contact support for assistance.", "Obritix Updates", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
             TrapError(ex)
+        Finally
+            If obritixRd IsNot Nothing Then obritixRd.Close()
+            obritixCon.Close()
         End Try
 
     End Sub
