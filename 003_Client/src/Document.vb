@@ -21,7 +21,15 @@ Partial Public Class Document
     Private Shared doc As New Collection
 
     Public Sub New()
+        DisposeImages()
         doc = New Collection
+    End Sub
+
+    Private Shared Sub DisposeImages()
+        If doc Is Nothing Then Return
+        For Each entry As Object() In doc
+            If CStr(entry(0)) = "G" Then DirectCast(entry(1), Image).Dispose()
+        Next
     End Sub
 
     ''' <summary>
@@ -66,7 +74,7 @@ Partial Public Class Document
                 Ratioh = height / img.Height
             End If
             If Ratiow < Ratioh Then Ratio = Ratiow
-            If Ratioh < Ratiow Then Ratio = Ratioh
+            If Ratioh <= Ratiow Then Ratio = Ratioh
             doc.Add({"G", img, x, y, CInt(img.Width * Ratio), CInt(img.Height * Ratio)})
         End If
     End Sub
@@ -87,7 +95,7 @@ Partial Public Class Document
 
             If shortpage = True Then
                 ' PaperSize heights are in hundredths of an inch, so 800 is 8 inches.
-                pd.PrinterSettings.PaperSizes(0).Height = 800
+                pd.DefaultPageSettings.PaperSize = New PaperSize("Custom", pd.DefaultPageSettings.PaperSize.Width, 800)
             End If
 
             If showdialog Then
@@ -105,8 +113,9 @@ Partial Public Class Document
             RemoveHandler pd.PrintPage, AddressOf OnPrintPage
 
         Catch ex As Exception
-
+            MsgBox(ex.ToString)
         Finally
+            DisposeImages()
             doc = Nothing
             pdialog.Dispose()
             pd.Dispose()
