@@ -54,7 +54,12 @@ Public Class ClientTests
     Public Sub LunchIsRecordedUnderTheEmployeesWorkCode()
         TestDb.Exec("UPDATE employee_master SET em_wcid = 'FIELD' WHERE em_eid = 3")
         Using w = LoggedIn()
-            Answering(Sub() w.ButtonLunch.PerformClick(), Press("OK", "30"))
+            ' OK with no minutes typed leaves the window open for them.
+            Answering(Sub() w.ButtonLunch.PerformClick(),
+                      Sub(f)
+                          Press("OK", "")(f)
+                          Press("OK", "30")(f)
+                      End Sub)
             Assert.Equal(-0.5, TestDb.Scalar("SELECT tm_hours FROM time_master WHERE tm_eid = 3 AND tm_wcid = 'FIELD' AND tm_note = 'LUNCH' AND tm_date = ?p0", Today))
             Assert.Equal(1, w.GridTime.Rows.Count)
         End Using

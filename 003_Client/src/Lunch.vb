@@ -41,9 +41,16 @@ Public Class Lunch
 
 
     Private Sub ButtonOK_Click(sender As Object, e As EventArgs) Handles ButtonOK.Click
-        ' TextHours holds minutes and is converted to Integer at this call, outside AddLunch's
-        ' Try.
-        AddLunch(Parameters.EmployeeID, DateTimeStart.Value, TextHours.Text)
+        ' TextHours holds minutes and is converted to Integer here, before AddLunch is called;
+        ' text that does not convert keeps the dialog open.
+        Dim iMinutes As Integer
+        Try
+            iMinutes = CInt(TextHours.Text)
+        Catch ex As Exception
+            TextHours.Focus()
+            Return
+        End Try
+        AddLunch(Parameters.EmployeeID, DateTimeStart.Value, iMinutes)
     End Sub
 
     Private Sub ButtonCancel_Click(sender As Object, e As EventArgs) Handles ButtonCancel.Click
