@@ -22,7 +22,11 @@ Public Class PrinterSelection
         If ComboPrinter.SelectedIndex <> -1 And IsNumeric(TextCopies.Text) Then
             sPrinter = ComboPrinter.Text
             ' The text is converted with rounding to even, so "2.5" gives 2 copies.
-            iCopies = TextCopies.Text
+            Try
+                iCopies = TextCopies.Text
+            Catch ex As OverflowException
+                Exit Sub
+            End Try
             Me.DialogResult = Windows.Forms.DialogResult.OK
         End If
     End Sub
