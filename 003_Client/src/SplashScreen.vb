@@ -6,7 +6,7 @@ Partial Public NotInheritable Class SplashScreen
         Dim myFileVersion As FileVersionInfo
 
         ' Get the version information.
-        myFileVersion = FileVersionInfo.GetVersionInfo("Client.exe")
+        myFileVersion = FileVersionInfo.GetVersionInfo(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "Client.exe"))
         Version.Text = System.String.Format("Version: {0}.{1}", myFileVersion.FileMajorPart, myFileVersion.FileMinorPart)
 
     End Sub
