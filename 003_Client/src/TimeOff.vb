@@ -211,6 +211,8 @@ Public Class TimeOff
         Finally
             cm.Dispose()
             cn.Dispose()
+            If i5cm IsNot Nothing Then i5cm.Dispose()
+            If i5cn IsNot Nothing Then i5cn.Dispose()
         End Try
 
     End Sub
