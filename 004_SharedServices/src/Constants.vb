@@ -473,7 +473,7 @@ Public Class Constants
                             "cn_clientRequestTimeoff, cn_vacationheading, cn_sickheading, cn_lockpr, cn_semiStart1, " & _
                             "cn_semiStart2, cn_showComputerName, cn_offset, CN_COMPPASS,CN_noPR FROM constants WHERE cn_id = 1"
 
-                        Dim drisSeries As OleDbDataReader = cmiSeries.ExecuteReader
+                        Using drisSeries As OleDbDataReader = cmiSeries.ExecuteReader
                         If drisSeries.HasRows Then
                             _constSetup = True 'constants are setup
                             drisSeries.Read()
@@ -515,10 +515,14 @@ Public Class Constants
 
                         End If
                         drisSeries.Close()
+                        End Using
                         cniSeries.Close()
                     End If
                 Catch ex As Exception
                     Err.Trap(ex, "Constants", "LoadConstants", False)
+                Finally
+                    If cmiSeries IsNot Nothing Then cmiSeries.Dispose()
+                    If cniSeries IsNot Nothing Then cniSeries.Dispose()
                 End Try
             End Using
         End Using
@@ -727,6 +731,9 @@ Public Class Constants
                     ' The error is trapped and not rethrown. Save therefore completes even when
                     ' the update fails.
                     Err.Trap(ex, "Constants", "SaveConstants", False)
+                Finally
+                    If cmiSeries IsNot Nothing Then cmiSeries.Dispose()
+                    If cniSeries IsNot Nothing Then cniSeries.Dispose()
                 End Try
             End Using
         End Using
