@@ -13,10 +13,9 @@ Partial Public Class Document
     Private cLine As Int16
     Private Pos As New Point(0, 0)
     ''' <summary>
-    ''' Shared, so every Document instance uses one list. Each New replaces it, which drops anything
-    ''' added through another instance.
+    ''' Per instance, so each Document keeps its own list and other instances do not touch it.
     ''' </summary>
-    Private Shared doc As New Collection
+    Private doc As New Collection
 #End Region
 
 #Region " Properties "
@@ -74,7 +73,7 @@ Partial Public Class Document
             ' image in a 100x100 box gives 0.25 and 0.5, so it is drawn at 100x50.
             If Img.Width > width Then xDivisor = width / Img.Width
             If Img.Height > height Then yDivisor = height / Img.Height
-            If xDivisor < yDivisor Then Divisor = xDivisor
+            If xDivisor <= yDivisor Then Divisor = xDivisor
             If yDivisor < xDivisor Then Divisor = yDivisor
 
             doc.Add(New Object() {"G", Img, x, y, CInt(Img.Width * Divisor), CInt(Img.Height * Divisor)})
@@ -93,9 +92,9 @@ Partial Public Class Document
             ' StandardPrintController prints without the progress status dialog.
             pd.PrintController = New StandardPrintController
 
-            ' PaperSize height is in hundredths of an inch, so 800 makes the first paper size 8
-            ' inches tall.
-            If shortpage Then pd.PrinterSettings.PaperSizes(0).Height = 800
+            ' PaperSize height is in hundredths of an inch, so 800 gives a custom paper size 8
+            ' inches tall, as wide as the page's paper size.
+            If shortpage Then pd.DefaultPageSettings.PaperSize = New PaperSize("Custom", pd.DefaultPageSettings.PaperSize.Width, 800)
 
             If showdialog Then
                 ' The dialog edits this same settings object, so choices made there apply to pd.
@@ -117,9 +116,16 @@ Partial Public Class Document
             RemoveHandler pd.PrintPage, AddressOf OnPrintPage
 
         Catch ex As Exception
+            MsgBox(ex.ToString)
         Finally
             ' Runs even after a cancel or failure. The list is gone after any Print call, so a new
             ' Document is needed before adding more.
+            If doc IsNot Nothing Then
+                For Each entry As Object In doc
+                    Dim item As Object() = CType(entry, Object())
+                    If CStr(item(0)) = "G" Then CType(item(1), Image).Dispose()
+                Next
+            End If
             doc = Nothing
             dlg.Dispose()
             pd.Dispose()
