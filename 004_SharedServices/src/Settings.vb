@@ -15,7 +15,7 @@ Public Class Settings
     Private Err As New ErrorHandler
     ''' <summary>
     ''' Set only in the constructor. Creating the file later with CreateDefaultSettings does not
-    ''' change it, so IsConfigured keeps returning False for this instance.
+    ''' change it; IsConfigured checks the file itself.
     ''' </summary>
     Private exists As Boolean = False
     Private file As String = Nothing
@@ -26,7 +26,7 @@ Public Class Settings
 
     Public Property IsConfigured As Boolean
         Get
-            If Not exists Then Return False
+            If Not System.IO.File.Exists(file) Then Return False
 
             ' The stored text is converted to Boolean. WriteSettings stores "True" or "False".
             Return ReadSettings(Me.xml, "General", "IsConfigured")
