@@ -36,9 +36,10 @@ Public Module SharedParms
         ' Otherwise a missing HKLM key leaves objRegKey as Nothing and GetValue throws.
         If Not _isSupportMode Then
             Dim sRegistryEntry As String = "SOFTWARE\Obritix"
-            Dim objRegKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey(sRegistryEntry, True)
+            Dim objRegKey As Microsoft.Win32.RegistryKey = My.Computer.Registry.LocalMachine.OpenSubKey(sRegistryEntry, False)
             sIseries = objRegKey.GetValue("AldeRiaSystemI", Nothing)
             sLibrary = objRegKey.GetValue("AldeRiaCompanyLib", Nothing)
+            objRegKey.Close()
         End If
 
         ' For example, sIseries "SYS1" and sLibrary "LIBA" give "Provider=IBMDA400;Data
@@ -132,14 +133,15 @@ Public Module SharedParms
                 ' second failure is swallowed.
                 sql = String.Format("CALL QGPL.RUNCMD('UASETLIBL {0}')", libCode)
 
+                oCmd.Dispose()
                 oCmd = New OleDbCommand(sql, con)
                 oCmd.Connection = con
                 oCmd.CommandText = sql
                 oCmd.Prepare()
                 oCmd.ExecuteNonQuery()
+            Finally
+                oCmd.Dispose()
             End Try
-
-            oCmd.Dispose()
 
         Catch ex As Exception
         End Try 'db
