@@ -44,8 +44,7 @@ Public Class AddNote
 
     Private Sub ButtonSave_Click(sender As System.Object, e As System.EventArgs) Handles ButtonSave.Click
         SaveNote()
-        ' SaveNote traps its own exceptions, so OK is returned whether or not the save succeeded.
-        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        ' SaveNote traps its own exceptions and sets OK only when the save succeeded.
         Me.Close()
     End Sub
 
@@ -113,6 +112,9 @@ Public Class AddNote
         Finally
             myCmd.Dispose()
             myConn.Close()
+            If oleDbReader IsNot Nothing Then oleDbReader.Close()
+            If oleDbCmd IsNot Nothing Then oleDbCmd.Dispose()
+            If oleDbConn IsNot Nothing Then oleDbConn.Dispose()
         End Try
     End Sub
 
@@ -212,6 +214,9 @@ Public Class AddNote
         Finally
             myCmd.Dispose()
             myConn.Dispose()
+            If oleDbReader IsNot Nothing Then oleDbReader.Close()
+            If oleDbCmd IsNot Nothing Then oleDbCmd.Dispose()
+            If oleDbConn IsNot Nothing Then oleDbConn.Dispose()
         End Try
     End Sub
 
@@ -226,6 +231,7 @@ Public Class AddNote
             ' use.
             tl.ibmI = SharedServices.SharedParms._ibmI
             tl.SaveNote(TextReason.Text.Trim, tid, eid)
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Catch ex As Exception
             Err.Trap(ex, "AddNote", "SaveNote", False)
         End Try
