@@ -74,19 +74,21 @@ Public Class KioskTests
         Using k = LogIn()
             Answering(Sub() k.ButtonLunch.PerformClick(), Press("OK", "30"))
             Assert.Equal({"FIELD -0.5 LUNCH"}, k.GridTime.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(" ", r.Cells("tm_wcid").Value, r.Cells("tm_hours").Value, r.Cells("tm_note").Value)))
-            ' Locked, today its last day.
-            TestDb.Exec("UPDATE payroll_periods SET pp_lockout = 1, pp_edate = ?p0", Today)
-            ' The refusal's message shows inside Lunch's OK click, so both clicks are posted.
-            Dim lunch As Form = Nothing
-            Answering(Sub() k.ButtonLunch.PerformClick(),
-                      Sub(f)
-                          lunch = f
-                          f.BeginInvoke(Press("OK", "45"), f)
-                      End Sub,
-                      Sub(m)
-                          Press("OK")(m)
-                          lunch.BeginInvoke(Press("Cancel"), lunch)
-                      End Sub)
+            ' No minutes typed, then 45 in a period locked today, its last day. Each refusal's
+            ' message shows inside Lunch's OK click, so both clicks are posted.
+            For Each minutes In {"", "45"}
+                If minutes <> "" Then TestDb.Exec("UPDATE payroll_periods SET pp_lockout = 1, pp_edate = ?p0", Today)
+                Dim lunch As Form = Nothing
+                Answering(Sub() k.ButtonLunch.PerformClick(),
+                          Sub(f)
+                              lunch = f
+                              f.BeginInvoke(Press("OK", minutes), f)
+                          End Sub,
+                          Sub(m)
+                              Press("OK")(m)
+                              lunch.BeginInvoke(Press("Cancel"), lunch)
+                          End Sub)
+            Next
         End Using
         Assert.Equal(1L, TestDb.Scalar("SELECT COUNT(*) FROM time_master"))
     End Sub

@@ -64,9 +64,16 @@ Partial Public Class Lunch
 
     End Sub
     Private Sub ButtonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOK.Click
-        ' CInt runs before AddLunch's handler, so empty or non-numeric text throws here; "12.5"
+        ' CInt runs before AddLunch's handler, so empty or non-numeric text is caught here; "12.5"
         ' rounds to 12.
-        AddLunch(eid, Me.DateTimeStart.Value, CInt(Me.TextHours.Text))
+        Dim iMinutes As Integer
+        Try
+            iMinutes = CInt(Me.TextHours.Text)
+        Catch ex As Exception
+            MessageBox.Show("Please enter the number of minutes.", "Lunch Break", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End Try
+        AddLunch(eid, Me.DateTimeStart.Value, iMinutes)
     End Sub
     Private Sub ButtonCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCancel.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
