@@ -22,12 +22,13 @@ Public Class AutoHoursReport
 
             Dim mySQLPHConn As New MySqlConnection
             Dim mySQLPHCmd As New MySqlCommand
-            Dim mySQLPHDr As MySqlDataReader
+            Dim mySQLPHDr As MySqlDataReader = Nothing
 
             Dim iSeriesConn As OleDbConnection
             Dim iSeriesCmd As OleDbCommand
-            Dim iSeriesRdr As OleDbDataReader
+            Dim iSeriesRdr As OleDbDataReader = Nothing
 
+            Try
             If Not SharedParms._ibmI Then
                 If mySQLPHConn.State <> ConnectionState.Open Then
                     mySQLPHConn.ConnectionString = Parameters.ConnString
@@ -124,6 +125,12 @@ Public Class AutoHoursReport
                     End While
                 End If
             End If 'if iseries
+            Finally
+                If mySQLPHDr IsNot Nothing Then mySQLPHDr.Close()
+                mySQLPHConn.Dispose()
+                If iSeriesRdr IsNot Nothing Then iSeriesRdr.Close()
+                If iSeriesConn IsNot Nothing Then iSeriesConn.Dispose()
+            End Try
 
             ' The report goes to the printer only when the dialog returns OK; cancelling
             ' prints nothing.
@@ -132,9 +139,8 @@ Public Class AutoHoursReport
                 .ShowDialog()
                 If .DialogResult = Windows.Forms.DialogResult.OK Then
                     D.Print(1, False, .Printer, False, Parameters.EmployeeID, False, False)
-                Else
-                    Printer.Dispose()
                 End If
+                Printer.Dispose()
 
             End With
 
