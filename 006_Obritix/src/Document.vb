@@ -27,7 +27,18 @@ Partial Public Class Document
     Public Sub New()
 
         ' Constructing any Document discards content added through every other instance.
+        DisposeImages()
         doc = New Collection
+
+    End Sub
+
+    Private Shared Sub DisposeImages()
+
+        If doc Is Nothing Then Return
+        For Each o As Object In doc
+            Dim a As Object() = DirectCast(o, Object())
+            If CStr(a(0)) = "G" Then DirectCast(a(1), Bitmap).Dispose()
+        Next
 
     End Sub
 
@@ -84,7 +95,7 @@ Partial Public Class Document
             r = 1
             If i.Width > width Then r1 = width / i.Width
             If i.Height > height Then r2 = height / i.Height
-            If r1 < r2 Then r = r1
+            If r1 <= r2 Then r = r1
             If r2 < r1 Then r = r2
 
             doc.Add(New Object() {"G", i, x, y, CInt(i.Width * r), CInt(i.Height * r)})
@@ -131,7 +142,7 @@ Partial Public Class Document
 
             If shortpage Then
                 ' Paper size height is in hundredths of an inch, so 800 is 8 inches.
-                pd.PrinterSettings.PaperSizes(0).Height = 800
+                pd.DefaultPageSettings.PaperSize = New PaperSize("Custom", pd.DefaultPageSettings.PaperSize.Width, 800)
             End If
 
 
@@ -185,6 +196,7 @@ Partial Public Class Document
         Finally
 
             ' After printing, a new Document must be constructed before adding again.
+            DisposeImages()
             doc = Nothing
             pds.Dispose()
             pd.Dispose()
