@@ -117,8 +117,9 @@ Partial Public Class EmployeeManager
                 End If
                 reader.Close()
 
-                ' An empty first slot means no eligible employee was read, so nothing is inserted.
-                If separateleavers(0) <> Nothing Then
+                ' No slot, or an empty first slot, means no eligible employee was read, so nothing
+                ' is inserted.
+                If separateleavers.Length > 0 AndAlso separateleavers(0) <> Nothing Then
 
                     'get all defined holidays
                     ccmd = New MySqlCommand
@@ -141,8 +142,8 @@ Partial Public Class EmployeeManager
                     End If
                     reader.Close()
 
-                    ' An empty first slot means auto_hours has no rows.
-                    If holidayarray(0) = Nothing Then
+                    ' No slot, or an empty first slot, means auto_hours has no rows.
+                    If holidayarray.Length = 0 OrElse holidayarray(0) = Nothing Then
                         'no holidays set up, do nothing
                     Else
                         Dim dte As Date
@@ -301,7 +302,7 @@ Partial Public Class EmployeeManager
                 End If
                 readOleReader.Close()
 
-                If separateleavers(0) <> Nothing Then
+                If separateleavers.Length > 0 AndAlso separateleavers(0) <> Nothing Then
 
                     'get all defined holidays
                     readOleCmd = New OleDbCommand
@@ -324,7 +325,7 @@ Partial Public Class EmployeeManager
                     End If
                     readOleReader.Close()
 
-                    If holidayarray(0) = Nothing Then
+                    If holidayarray.Length = 0 OrElse holidayarray(0) = Nothing Then
                         'no holidays set up, do nothing
                     Else
                         Dim dte As Date
@@ -503,6 +504,8 @@ Partial Public Class EmployeeManager
             ' Any error outside the per-insert Try ends the run at that point. Inserts already
             ' executed stay in the database.
             Err.Trap(ex, Me.Text, "AutoHolidays", False)
+            cn.Close()
+            If myOleconn IsNot Nothing Then myOleconn.Close()
         End Try
         ' This runs after the Catch, so the form leaves the busy state after a trapped error as
         ' well.
