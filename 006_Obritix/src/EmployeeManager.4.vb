@@ -152,7 +152,7 @@ Partial Public Class EmployeeManager
                 Else
                     ButtonEditTransaction.Enabled = True
                 End If
-            Else
+            ElseIf DataGridtimeoff.SelectedRows.Count > 0 Then
                 If DataGridtimeoff.SelectedRows(0).Cells("to_lockout").Value = 1 Then
                     ButtonEditTransaction.Enabled = False
                 Else
@@ -435,6 +435,7 @@ Partial Public Class EmployeeManager
                     ' No delete is issued when Data.subordinates has no rows, even if the database
                     ' still holds subordinates for this employee.
                     For Each dr As DataCache.Data.subordinatesRow In Data.subordinates.Rows
+                        sqlUpdate.Dispose()
                         sqlUpdate = New MySqlCommand
                         sqlUpdate.Connection = c
                         sqlUpdate.CommandText = "DELETE FROM employee_subordinates WHERE es_eid = ?es_eid"
@@ -454,6 +455,7 @@ Partial Public Class EmployeeManager
                     If iCmd.ExecuteScalar <> 0 Then
                         'delete subordinate entry employee_subordinates
                         For Each dr As DataCache.Data.subordinatesRow In Data.subordinates.Rows
+                            iCmd.Dispose()
                             iCmd = New OleDbCommand
                             iCmd.Connection = ic
                             iCmd.CommandText = "DELETE FROM employee_subordinates WHERE es_eid = ?"
@@ -505,6 +507,8 @@ Partial Public Class EmployeeManager
                     ' iResult is True when the count is zero. Any pending request for any of this
                     ' employee's time_master rows reverts the checkbox.
                     iResult = iCmd.ExecuteScalar = 0
+                    iCmd.Dispose()
+                    iConnection.Dispose()
                     If Not iResult Then
                         MessageBox.Show("This employee has pending change requests. Please address pending requests before proceeding,", "Pending Change Requests", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         CheckEnabled.Checked = True
