@@ -6,6 +6,9 @@ Partial Public Class EmployeeManager
     Inherits System.Windows.Forms.Form
 
     Private _isAldeRia As Boolean
+    ' Set when the subordinate list is asked for while its worker is busy; the worker runs again
+    ' when it completes.
+    Private _subsAgain As Boolean
 
     ''' <summary>
     ''' Opens EditTime in hours mode ("H") for the selected punch. Non-super users cannot open rows
@@ -13,7 +16,7 @@ Partial Public Class EmployeeManager
     ''' OK the timecard reloads for the same period.
     ''' </summary>
     Private Sub DataGridTimecard_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridTimecard.CellDoubleClick
-        If Not Parameters.SuperUser Then
+        If Not Parameters.SuperUser AndAlso DataGridTimecard.SelectedRows.Count > 0 Then
             If DataGridTimecard.SelectedRows(0).Cells("tm_lockout").Value = 1 Then
                 Return
             End If
@@ -76,7 +79,7 @@ Partial Public Class EmployeeManager
     ''' HrMgr.
     ''' </summary>
     Private Sub DataGridTimeoff_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridtimeoff.CellContentDoubleClick
-        If Not Parameters.SuperUser Then
+        If Not Parameters.SuperUser AndAlso DataGridtimeoff.SelectedRows.Count > 0 Then
             If DataGridtimeoff.SelectedRows(0).Cells("to_lockout").Value = 1 Then
                 Return
             End If
@@ -157,19 +160,22 @@ Partial Public Class EmployeeManager
                         End If
                     End Try
                 Else
-
-                    eIseriesCommand = New OleDbCommand()
-                    If (eIseriesc.State <> ConnectionState.Open) Then
-                        eIseriesc.Open()
-                    End If
-                    eIseriesCommand.Connection = eIseriesc
-                    eIseriesCommand.CommandText = "DELETE FROM employee_subordinates WHERE es_eid = ? AND es_seid = ?"
-                    eIseriesCommand.Parameters.Add("?es_eid", OleDbType.Integer).Value = emp
-                    eIseriesCommand.Parameters.Add("?es_seid", OleDbType.Integer).Value = DataGridSubordinates.Rows(e.RowIndex).Cells("es_eid").Value
-                    eIseriesCommand.Prepare()
-                    eIseriesCommand.ExecuteNonQuery()
-
+                    Try
+                        eIseriesCommand = New OleDbCommand()
+                        If (eIseriesc.State <> ConnectionState.Open) Then
+                            eIseriesc.Open()
+                        End If
+                        eIseriesCommand.Connection = eIseriesc
+                        eIseriesCommand.CommandText = "DELETE FROM employee_subordinates WHERE es_eid = ? AND es_seid = ?"
+                        eIseriesCommand.Parameters.Add("?es_eid", OleDbType.Integer).Value = emp
+                        eIseriesCommand.Parameters.Add("?es_seid", OleDbType.Integer).Value = DataGridSubordinates.Rows(e.RowIndex).Cells("es_eid").Value
+                        eIseriesCommand.Prepare()
+                        eIseriesCommand.ExecuteNonQuery()
+                    Catch ex As Exception
+                        Err.Trap(ex, Me.Name, "SaveEmployee", False)
+                    End Try
                 End If
+                eIseriesc.Dispose()
             End If
         End If
     End Sub
@@ -215,11 +221,11 @@ Partial Public Class EmployeeManager
                         ButtonReallocate.Enabled = False
                 End Select
                 ' For non-super users this lockout check replaces whatever the status case set for
-                ' the Edit button.
+                ' the Edit button, but a status 9 row is never enabled for edit.
                 If Not Parameters.SuperUser Then
                     If DataGridTimecard.SelectedRows(0).Cells("tm_lockout").Value = 1 Then
                         ButtonEditTransaction.Enabled = False
-                    Else
+                    ElseIf DataGridTimecard.SelectedRows(0).Cells("tm_status").Value <> 9 Then
                         ButtonEditTransaction.Enabled = True
                     End If
                 End If
@@ -269,7 +275,7 @@ Partial Public Class EmployeeManager
                 If DataGridtimeoff.SelectedRows.Count = 1 Then
                     If DataGridtimeoff.SelectedRows(0).Cells("to_lockout").Value = 1 Then
                         ButtonEditTransaction.Enabled = False
-                    Else
+                    ElseIf DataGridtimeoff.SelectedRows(0).Cells("to_status").Value <> 9 Then
                         ButtonEditTransaction.Enabled = True
                     End If
 
@@ -342,10 +348,10 @@ Partial Public Class EmployeeManager
 
         DataGridEmployees.DataSource = Nothing
 
-        ' The key is opened for writing, which needs write access to HKLM. If the key is missing,
+        ' The key is opened read-only. If the key is missing,
         ' reg is Nothing and GetValue throws inside the Try, which is reported as a connection
         ' failure.
-        reg = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Obritix", True)
+        reg = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Obritix", False)
         Time = New TimeServer.Time(Parameters.ConnString)
         Try
             If Not SharedServices.SharedParms._ibmI Then
@@ -556,7 +562,7 @@ Partial Public Class EmployeeManager
             ' even when loaded is still False.
             GetPayrollPeriod()
             If pullSubs Then
-                EmpSubsBackgroundWorker.RunWorkerAsync()
+                If EmpSubsBackgroundWorker.IsBusy Then _subsAgain = True Else EmpSubsBackgroundWorker.RunWorkerAsync()
             Else
                 ListView1.Clear()
             End If
@@ -683,6 +689,9 @@ Partial Public Class EmployeeManager
         DataGridSubordinates.ScrollBars = ScrollBars.Both
 
         setBusy(False)
+        ' A list asked for while this load ran is loaded now, for the employee shown now.
+        If _subsAgain AndAlso loaded AndAlso pullSubs Then EmpSubsBackgroundWorker.RunWorkerAsync()
+        _subsAgain = False
 
     End Sub
 
