@@ -144,12 +144,13 @@ Partial Public Class EmployeeManager
             Err.Trap(ex, Name, "AddEmployee", False)
         Finally
             cmd.Dispose()
+            If conn IsNot Nothing Then conn.Dispose()
         End Try
     End Sub
 
     Private Sub addRemoveSub(ByVal subEID As Long, ByVal action As String)
         If _ibmI Then
-            Dim conn As New OleDbConnection(iSeriesConnSetup)
+            Using conn As New OleDbConnection(iSeriesConnSetup)
             Dim cmd As New OleDbCommand
             If action = "add" Then
                 Try
@@ -180,6 +181,7 @@ Partial Public Class EmployeeManager
                 cmd.Prepare()
                 cmd.ExecuteNonQuery()
             End If
+            End Using
         Else
             Dim cmd As New MySqlCommand
             If c.State <> ConnectionState.Open Then
@@ -230,7 +232,7 @@ Partial Public Class EmployeeManager
                 cmd.ExecuteNonQuery()
             Else
                 Dim cmd As New OleDbCommand
-                Dim conn As New OleDbConnection(iSeriesConnSetup)
+                Using conn As New OleDbConnection(iSeriesConnSetup)
                 If conn.State <> ConnectionState.Open Then
                     conn.Open()
                 End If
@@ -244,6 +246,7 @@ Partial Public Class EmployeeManager
                 cmd.Parameters.Add("?tm_eid", OleDbType.Integer).Value = eid
                 cmd.Prepare()
                 cmd.ExecuteNonQuery()
+                End Using
             End If
 
         Catch ex As Exception
@@ -312,7 +315,7 @@ Partial Public Class EmployeeManager
                 cmd.Prepare()
                 cmd.ExecuteNonQuery()
             Else
-                Dim conn As New OleDbConnection(iSeriesConnSetup)
+                Using conn As New OleDbConnection(iSeriesConnSetup)
                 Dim cmd As New OleDbCommand
                 If conn.State <> ConnectionState.Open Then
                     conn.Open()
@@ -338,6 +341,7 @@ Partial Public Class EmployeeManager
                 cmd.Parameters.Add("@EID", OleDbType.Integer).Direction = ParameterDirection.Input
                 cmd.Parameters(0).Value = eid
                 cmd.ExecuteNonQuery()
+                End Using
             End If
 
             haschanges = False
