@@ -32,7 +32,7 @@ Public Class PrinterSelection
     Private Sub ButtonPrint_Click(sender As Object, e As EventArgs) Handles ButtonPrint.Click
         ' IsNumeric accepts decimals, and CInt rounds them to the nearest even number, so
         ' "2.5" gives 2.
-        If ComboPrinter.SelectedIndex <> -1 And IsNumeric(TextCopies.Text) Then
+        If ComboPrinter.SelectedIndex <> -1 AndAlso IsNumeric(TextCopies.Text) AndAlso Math.Round(CDbl(TextCopies.Text)) >= 1 AndAlso Math.Round(CDbl(TextCopies.Text)) <= Integer.MaxValue Then
             sPrinter = ComboPrinter.Text
             iCopies = CInt(TextCopies.Text)
             Me.DialogResult = DialogResult.OK
