@@ -12,6 +12,7 @@ Public Class Settings
     Dim Err As New ErrorHandler
     Dim dtOT As New DataTable
     Dim constants As SharedServices.Constants
+    Dim saveFailed As Boolean
 
 
     Private Sub ButtonCancel_Click(sender As Object, e As EventArgs) Handles ButtonCancel.Click
@@ -20,9 +21,14 @@ Public Class Settings
     End Sub
 
     Private Sub ButtonOK_Click(sender As Object, e As EventArgs) Handles ButtonOK.Click
+        saveFailed = False
         SaveConstants()
-        ' SaveConstants traps its own errors, so the dialog closes with OK even when the save
-        ' failed.
+        ' SaveConstants traps its own errors and flags a failure, so the dialog stays open when
+        ' the save failed.
+        If saveFailed Then
+            DialogResult = Windows.Forms.DialogResult.None
+            Exit Sub
+        End If
         DialogResult = Windows.Forms.DialogResult.OK
         Close()
     End Sub
@@ -180,6 +186,7 @@ Public Class Settings
             constants.Save()
         Catch ex As Exception
             Err.Trap(ex, Name, "SaveConstants", False)
+            saveFailed = True
         End Try
 
     End Sub
