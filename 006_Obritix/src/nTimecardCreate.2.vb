@@ -4,13 +4,12 @@ Partial Public Class nTimecardCreate
     Inherits System.Windows.Forms.Form
 
     Private Sub ButtonGenerate_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonGenerate.Click
-        ' The picker date is formatted with a midnight time and implicitly converted back to Date,
-        ' so PeriodStart is midnight of the chosen day. The conversion uses the current culture
-        ' and expects month-first order.
-        Dim PeriodStart As Date = DateTimePicker1.Value.ToString("MM/dd/yyyy 00:00:00")
+        ' The picker date is taken without its time part, so PeriodStart is midnight of the
+        ' chosen day.
+        Dim PeriodStart As Date = DateTimePicker1.Value.Date
         ' PeriodEnd is the last second of the chosen day, so rows dated on that day fall inside
         ' the period and the day loop includes it.
-        Dim PeriodEnd As Date = DateTimePicker2.Value.ToString("MM/dd/yyyy 23:59:59")
+        Dim PeriodEnd As Date = DateTimePicker2.Value.Date.AddDays(1).AddSeconds(-1)
 
         ' data
         Dim IDB As New DataCache.MySQL
@@ -249,7 +248,7 @@ Partial Public Class nTimecardCreate
                                             While fm.Length > 30
                                                 Dim s = fm.Substring(0, 30)
                                                 doc.Add(s, doc.fCN10, Brushes.Black, 250, doc.fCN10.GetHeight, doc.jL, True)
-                                                fm = fm.Replace(s, "")
+                                                fm = fm.Substring(30)
                                             End While
                                             If fm.Length > 0 Then
                                                 doc.Add(fm, doc.fCN10, Brushes.Black, 250, doc.fCN10.GetHeight, doc.jL, True)
@@ -375,6 +374,7 @@ Partial Public Class nTimecardCreate
                             tdate = PeriodStart
                             dtimecardtotals = 0.0
                             dofftime = 0.0
+                            ps1.Dispose()
                         End If
                         ' Cleared after every employee, printed or not, so one card's approver
                         ' never appears on the next.
@@ -588,6 +588,7 @@ Partial Public Class nTimecardCreate
                             tdate = PeriodStart
                             dtimecardtotals = 0.0
                             dofftime = 0.0
+                            ps1.Dispose()
                         End If
                         mgrAppID = Nothing
                         mgrAppTS = Nothing
@@ -763,7 +764,7 @@ Partial Public Class nTimecardCreate
                                                 ' On IBM i, change reasons and notes use the 8-point
                                                 ' font instead of the 10-point font of the row.
                                                 doc.Add(s, doc.fCN8, Brushes.Black, 250, doc.fCN8.GetHeight, doc.jL, True)
-                                                fm = fm.Replace(s, "")
+                                                fm = fm.Substring(30)
                                             End While
                                             If fm.Length > 0 Then doc.Add(fm, doc.fCN8, Brushes.Black, 250, doc.fCN8.GetHeight, doc.jL, True)
                                             printedfmessage = True
@@ -856,6 +857,7 @@ Partial Public Class nTimecardCreate
                             tdate = PeriodStart
                             dtimecardtotals = 0.0
                             dofftime = 0.0
+                            ps1.Dispose()
                             mgrAppID = Nothing
                             mgrAppTS = Nothing
                         End If
@@ -1034,6 +1036,7 @@ Partial Public Class nTimecardCreate
                         tdate = PeriodStart
                         dtimecardtotals = 0.0
                         dofftime = 0.0
+                        ps1.Dispose()
                     End If
                     mgrAppID = Nothing
                     mgrAppTS = Nothing
