@@ -603,12 +603,14 @@ Partial Public Class nTimecardCreate
                 End While
 
                 workcodereader.Close()
+                conn.Close()
             Else
                 Try
-                    ' A failure to build the IBM i connection string is swallowed. sysconn then
+                    ' A failure to build the IBM i connection string is reported. sysconn then
                     ' stays Nothing, and the work-code list is left unloaded.
                     sysconn = iSeriesConnSetup()
                 Catch ex As Exception
+                    Err.Trap(ex, Me.Name, "GetWorkcodes", False)
                 End Try
 
                 If Not IsNothing(sysconn) Then
@@ -634,6 +636,7 @@ Partial Public Class nTimecardCreate
                     End While
 
                     oleworkcodereader.Close()
+                    oleconn.Close()
                 End If
             End If
 
