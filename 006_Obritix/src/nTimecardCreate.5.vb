@@ -7,10 +7,10 @@ Partial Public Class nTimecardCreate
 
     Private Sub viewTimeCards2(ByVal view As Boolean)
         ' sdate is midnight of the chosen start day and edate is the last second of the end day,
-        ' so range fills and the day loop cover the whole end day. The formatted string is turned
-        ' back into a Date when it is assigned.
-        Dim sdate As Date = DateTimePicker1.Value.ToString("MM/dd/yyyy 00:00:00")
-        Dim edate As Date = DateTimePicker2.Value.ToString("MM/dd/yyyy 23:59:59")
+        ' so range fills and the day loop cover the whole end day. Both are built from the
+        ' pickers' date parts.
+        Dim sdate As Date = DateTimePicker1.Value.Date
+        Dim edate As Date = DateTimePicker2.Value.Date.AddDays(1).AddSeconds(-1)
         Dim ds As New DataCache.MySQL
         Dim _mgrCheck As String = Nothing
         Dim _mgrDate As String = Nothing
@@ -290,14 +290,14 @@ Partial Public Class nTimecardCreate
                                             Dim temp As String
 
                                             ' Each pass prints the first 30 characters and removes
-                                            ' that text from the note with Replace, and whatever
+                                            ' them from the front of the note, and whatever
                                             ' is left prints on its own line. A 70-character note
-                                            ' with no repeated 30-character piece prints as lines
+                                            ' prints as lines
                                             ' of 30, 30 and 10 characters.
                                             Do While chgNote.Length > 30
                                                 temp = chgNote.Substring(0, 30)
                                                 pdf.Add(temp, pdf.fCN10, Brushes.Black, 250, pdf.fCN10.GetHeight, pdf.jL, True)
-                                                chgNote = chgNote.Replace(temp, "")
+                                                chgNote = chgNote.Substring(30)
                                             Loop
 
                                             If chgNote.Length > 0 Then
@@ -884,7 +884,7 @@ Partial Public Class nTimecardCreate
                                                 ' temp is already 30 characters, so padding and
                                                 ' cutting leave it unchanged apart from Trim.
                                                 pdf.Add(temp.PadRight(30, " ").Substring(0, 30).Trim, pdf.fCN8, Brushes.Black, 250, pdf.fCN8.GetHeight, pdf.jL, True)
-                                                chgNote = chgNote.Replace(temp, "")
+                                                chgNote = chgNote.Substring(30)
                                             Loop
                                             If chgNote.Length > 0 Then
                                                 pdf.Add(chgNote.PadRight(30, " ").Substring(0, 30).Trim, pdf.fCN8, Brushes.Black, 250, pdf.fCN10.GetHeight, pdf.jL, True)
