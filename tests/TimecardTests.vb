@@ -154,9 +154,13 @@ Public Class TimecardTests
 
     <Fact>
     Public Sub TimeOffAloneIsExportedAsHoursThreeWithNoRegularHours()
-        TestDb.Exec("INSERT INTO time_master (tm_tid, tm_eid, tm_date, tm_type, tm_wcid, tm_toid, tm_hours, tm_status) VALUES (1, 4, ?p0, 1, '', 1, 8, 1)", Seed.PeriodStart.AddDays(2))
+        For eid = 3 To 4
+            TestDb.Exec("INSERT INTO time_master (tm_tid, tm_eid, tm_date, tm_type, tm_wcid, tm_toid, tm_hours, tm_status) VALUES (?p0, ?p0, ?p1, 1, '', 1, 8, 1)", eid, Seed.PeriodStart.AddDays(2))
+        Next
+        ' Ann's work code goes to no line: her Temp Dept stays empty, the columns keep their places.
+        TestDb.Exec("UPDATE employee_master SET em_wcadp = 1 WHERE em_eid = 3")
         Using f = Window(Seed.PeriodStart, Seed.PeriodEnd, 2)
-            Assert.Equal("AC,B1,104,,,SHOP,V,8.00", ExportAdp(f).Last())
+            Assert.Equal({"AC,B1,103,,,,V,8.00", "AC,B1,104,,,SHOP,V,8.00"}, ExportAdp(f).Skip(1))
         End Using
     End Sub
 

@@ -23,8 +23,8 @@ Partial Public Class nTimecardCreate
 
         ' The start is set to midnight and the end to 23:59:59, so every entry on the last day of
         ' the period is included.
-        Dim start_date As Date = CDate(DateTimePicker1.Value.ToString("MM/dd/yyyy 00:00:00"))
-        Dim end_date As Date = CDate(DateTimePicker2.Value.ToString("MM/dd/yyyy 23:59:59"))
+        Dim start_date As Date = DateTimePicker1.Value.Date
+        Dim end_date As Date = DateTimePicker2.Value.Date.Add(New TimeSpan(23, 59, 59))
         Dim save_data As New DataCache.MySQL
         Dim ta_timecard As New DataCache.MySQLTableAdapters.time_cardTableAdapter
         Dim ta_timeoff As New DataCache.MySQLTableAdapters.time_offTableAdapter
@@ -218,6 +218,7 @@ Partial Public Class nTimecardCreate
                                     "AgVantage Payroll not ready for export", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     reader.Close()
                     cmd.Dispose()
+                    c.Close()
                     ButtonExportTimeCards.Enabled = True
                     ButtonExportTimeCards.Text = "&Export Time Cards"
 
@@ -247,6 +248,7 @@ Partial Public Class nTimecardCreate
 
                     If IsNothing(omit) = False Then
                         Dim flds As String()
+                        Dim omitted As Boolean = False
 
                         flds = omit.Split(New Char() {","c})
                         ' Each entry must convert to Integer, or the whole export fails into the
@@ -255,8 +257,10 @@ Partial Public Class nTimecardCreate
                             Dim str As Integer
                             str = strng
                             If str = empno Then
+                                omitted = True
                             End If
                         Next
+                        If omitted Then Continue For
                     End If
 
 
@@ -504,7 +508,7 @@ Partial Public Class nTimecardCreate
             If ComboExportType.SelectedIndex = 1 Then
                 ' A cancelled dialog leaves success False, so there is no message, no lock and no
                 ' restart.
-                If SaveFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                If CType(Me.Invoke(New Func(Of DialogResult)(Function() SaveFileDialog.ShowDialog())), DialogResult) = System.Windows.Forms.DialogResult.OK Then
                     If SaveFileDialog.FileName <> Nothing Then
 
                         Select Case SaveFileDialog.DefaultExt
@@ -547,13 +551,13 @@ Partial Public Class nTimecardCreate
                                     If CDbl(row("timeoff")) <> 0 Then
                                         toff_code = CStr(TextTimeOffCode.Text)
                                     End If
-                                    ' When wcadp is 1 the work code is left out and seven fields
-                                    ' are written. Otherwise the work code fills the Temp Dept
+                                    ' When wcadp is 1 the work code is left out and the Temp Dept
+                                    ' field is left empty. Otherwise the work code fills the Temp Dept
                                     ' column.
                                     If row("wcadp") = 1 Then
                                         writer.WriteLine(
                                             String.Format(
-                                                "{0},{1},{2},{3},{4},{5},{6}",
+                                                "{0},{1},{2},{3},{4},,{5},{6}",
                                                 TextCompanyCode.Text,
                                                 TextBatchNumber.Text,
                                                 row("emp"),
@@ -622,6 +626,7 @@ Partial Public Class nTimecardCreate
 
         Catch ex As Exception
             ' Any exception is reported under this name. Settings not yet saved stay unsaved.
+            If c IsNot Nothing Then c.Close()
             Err.Trap(ex, Me.Name, "ButtonExportTimCards_Click", False)
         End Try
 
