@@ -12,9 +12,16 @@ Partial Public Class nTimecardCreate
         ButtonExportTimeCards.Enabled = True
         ButtonExportTimeCards.Text = "&Export Time Cards"
 
-        ' On failure nothing is reported and the app keeps running, so the re-enabled button
-        ' allows a retry.
-        If success Then
+        ' On failure the app keeps running (an exception from the export is shown), so the
+        ' re-enabled button allows a retry.
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(
+                String.Format("Export failed: {0}", e.Error.Message),
+                My.Application.Info.Title,
+                MessageBoxButtons.OK,
+                MessageBoxIcon.Error
+            )
+        ElseIf success Then
             MessageBox.Show(
                 String.Format("Exported {0} of {1} employees successfully.",
                 totalExported,
