@@ -14,8 +14,8 @@ Partial Public Class nTimecardCreate
     ''' </summary>
     Private Sub ViewTimeCards(ByVal view As Boolean)
         ' full timecard
-        Dim sdate As Date = CDate(Me.DateTimePicker1.Value.ToString("MM/dd/yyyy 00:00:00"))
-        Dim edate As Date = CDate(Me.DateTimePicker2.Value.ToString("MM/dd/yyyy 23:59:59"))
+        Dim sdate As Date = Me.DateTimePicker1.Value.Date
+        Dim edate As Date = Me.DateTimePicker2.Value.Date.AddDays(1).AddSeconds(-1)
         Dim data1 As New DataCache.MySQL
         Dim doc As New Document
         Dim tc_apr As String = Nothing
@@ -266,7 +266,7 @@ Partial Public Class nTimecardCreate
                                                 While dscr.Length > 30
                                                     Dim tmpstr As String = dscr.Substring(0, 30)
                                                     doc.Add(tmpstr, doc.fCN10, Brushes.Black, 250, doc.fCN10.GetHeight, doc.jL, True)
-                                                    dscr = dscr.Replace(tmpstr, "")
+                                                    dscr = dscr.Substring(30)
                                                 End While
                                                 ' with no length left do it one last time
                                                 If dscr.Length > 0 Then doc.Add(dscr, doc.fCN10, Brushes.Black, 250, doc.fCN10.GetHeight, doc.jL, True)
@@ -807,7 +807,7 @@ Partial Public Class nTimecardCreate
                                                 While dscr.Length > 30
                                                     Dim tmpstr As String = dscr.Substring(0, 30)
                                                     doc.Add(tmpstr, doc.fCN10, Brushes.Black, 250, doc.fCN10.GetHeight, doc.jL, True)
-                                                    dscr = dscr.Replace(tmpstr, "")
+                                                    dscr = dscr.Substring(30)
                                                 End While
                                                 ' with no length left do it one last time
                                                 If dscr.Length > 0 Then doc.Add(dscr, doc.fCN10, Brushes.Black, 250, doc.fCN10.GetHeight, doc.jL, True)
@@ -1041,7 +1041,7 @@ Partial Public Class nTimecardCreate
                                         While dscr.Length > 30
                                             Dim tmpstr As String = dscr.Substring(0, 30)
                                             doc.Add(tmpstr, doc.fCN10, Brushes.Black, 250, doc.fCN10.GetHeight, doc.jL, True)
-                                            dscr = dscr.Replace(tmpstr, "")
+                                            dscr = dscr.Substring(30)
                                         End While
                                         ' with no length left do it one last time
                                         If dscr.Length > 0 Then doc.Add(dscr, doc.fCN10, Brushes.Black, 250, doc.fCN10.GetHeight, doc.jL, True)
