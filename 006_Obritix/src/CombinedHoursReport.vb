@@ -38,8 +38,8 @@ Public Class CombinedHoursReport
                 iAdapter = New OleDbDataAdapter("SELECT em_export, concat(concat(trim(em_lastname), ', '), trim(em_firstname)) AS em_name, SUM(CASE WHEN tm_type = 1 THEN 0 ELSE tm_hours END) AS worked, " &
                         "SUM(CASE WHEN tm_type = 1 THEN tm_hours ELSE 0 END) AS timeoff, SUM(tm_hours) AS total FROM time_master JOIN employee_master ON em_eid = tm_eid WHERE tm_status <> 9 AND tm_date >= ? AND tm_date <= ?" &
                         If(superuser, "", " AND em_eid IN (SELECT es_seid FROM employee_subordinates WHERE es_eid = ?)") & " GROUP BY em_eid, em_export, em_lastname, em_firstname ORDER BY em_lastname, em_firstname", iConn)
-                iAdapter.SelectCommand.Parameters.Add("?sdate", OleDbType.DBTimeStamp).Value = DateTimePicker1.Value.ToString("MM/dd/yyyy 00:00:00")
-                iAdapter.SelectCommand.Parameters.Add("?edate", OleDbType.DBTimeStamp).Value = DateTimePicker2.Value.ToString("MM/dd/yyyy 00:00:00")
+                iAdapter.SelectCommand.Parameters.Add("?sdate", OleDbType.DBTimeStamp).Value = DateTimePicker1.Value.Date
+                iAdapter.SelectCommand.Parameters.Add("?edate", OleDbType.DBTimeStamp).Value = DateTimePicker2.Value.Date
                 If Not superuser Then iAdapter.SelectCommand.Parameters.Add("?es_eid", OleDbType.Integer).Value = Parameters.EmployeeID
                 iAdapter.Fill(t)
                 iConn.Close()

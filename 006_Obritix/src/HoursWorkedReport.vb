@@ -49,8 +49,8 @@ Public Class HoursWorkedReport
                 iAdapter = New OleDbDataAdapter("SELECT em_eid AS te_eid, concat(concat(trim(em_lastname), ', '), trim(em_firstname)) AS te_name, SUM(tm_hours) AS te_hours " &
                         "FROM time_master JOIN employee_master ON em_eid = tm_eid WHERE tm_type = 0 AND tm_status <> 9 AND tm_date >= ? AND tm_date <= ? AND em_empp = ?" &
                         If(superuser, "", " AND em_eid IN (SELECT es_seid FROM employee_subordinates WHERE es_eid = ?)") & " GROUP BY em_eid, em_lastname, em_firstname ORDER BY em_lastname, em_firstname", iConn)
-                iAdapter.SelectCommand.Parameters.Add("?sdate", OleDbType.DBTimeStamp).Value = DateTimePicker1.Value.ToString("MM/dd/yyyy 00:00:00")
-                iAdapter.SelectCommand.Parameters.Add("?edate", OleDbType.DBTimeStamp).Value = DateTimePicker2.Value.ToString("MM/dd/yyyy 00:00:00")
+                iAdapter.SelectCommand.Parameters.Add("?sdate", OleDbType.DBTimeStamp).Value = DateTimePicker1.Value.Date
+                iAdapter.SelectCommand.Parameters.Add("?edate", OleDbType.DBTimeStamp).Value = DateTimePicker2.Value.Date
                 iAdapter.SelectCommand.Parameters.Add("?em_empp", OleDbType.Char, 1).Value = pt
                 If Not superuser Then iAdapter.SelectCommand.Parameters.Add("?es_eid", OleDbType.Integer).Value = Parameters.EmployeeID
                 iAdapter.Fill(Data.totals_employee)

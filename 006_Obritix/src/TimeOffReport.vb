@@ -44,8 +44,8 @@ Public Class TimeOffReport
                     iAdapter = New OleDbDataAdapter("SELECT tm_tid AS to_tid, tm_status AS to_status, tm_eid AS to_eid, tm_toid AS to_toid, COALESCE(tt_desc, '') AS to_desc, tm_date AS to_date, tm_hours AS to_hours, tm_note AS to_note " &
                             "FROM time_master LEFT JOIN timeoff_types ON tt_toid = tm_toid WHERE tm_eid = ? AND tm_type = 1 AND tm_status <> 9 AND tm_date >= ? AND tm_date <= ? ORDER BY tm_date", iConn)
                     iAdapter.SelectCommand.Parameters.Add("?tm_eid", OleDbType.Integer).Value = em.em_eid
-                    iAdapter.SelectCommand.Parameters.Add("?sdate", OleDbType.DBTimeStamp).Value = sdate.ToString("MM/dd/yyyy 00:00:00")
-                    iAdapter.SelectCommand.Parameters.Add("?edate", OleDbType.DBTimeStamp).Value = edate.ToString("MM/dd/yyyy 00:00:00")
+                    iAdapter.SelectCommand.Parameters.Add("?sdate", OleDbType.DBTimeStamp).Value = sdate.Date
+                    iAdapter.SelectCommand.Parameters.Add("?edate", OleDbType.DBTimeStamp).Value = edate.Date
                     iAdapter.Fill(Data.time_off)
                     iConn.Close()
                 End If

@@ -31,8 +31,8 @@ Public Class rv_ChangeLog
             Else
                 iConn = New OleDbConnection(SharedParms.iSeriesConnSetup())
                 iAdapter = New OleDbDataAdapter(ApproveChanges.SelectChangesI & "WHERE tm_date >= ? AND tm_date <= ? ORDER BY tm_date, e.em_lastname, e.em_firstname", iConn)
-                iAdapter.SelectCommand.Parameters.Add("?sdate", OleDbType.DBTimeStamp).Value = DateTimePicker1.Value.ToString("MM/dd/yyyy 00:00:00")
-                iAdapter.SelectCommand.Parameters.Add("?edate", OleDbType.DBTimeStamp).Value = DateTimePicker2.Value.ToString("MM/dd/yyyy 00:00:00")
+                iAdapter.SelectCommand.Parameters.Add("?sdate", OleDbType.DBTimeStamp).Value = DateTimePicker1.Value.Date
+                iAdapter.SelectCommand.Parameters.Add("?edate", OleDbType.DBTimeStamp).Value = DateTimePicker2.Value.Date
                 iAdapter.Fill(Data.time_changes)
                 iConn.Close()
             End If

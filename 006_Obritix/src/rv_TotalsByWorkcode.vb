@@ -38,8 +38,8 @@ Public Class rv_TotalsByWorkcode
                         "(SELECT CASE WHEN tm_type = 1 THEN em_wcid ELSE tm_wcid END AS tw_wcid, SUM(CASE WHEN tm_type = 1 THEN 0 ELSE tm_hours END) AS tw_hours, SUM(CASE WHEN tm_type = 1 THEN tm_hours ELSE 0 END) AS tw_timeOff, SUM(tm_hours) AS tw_totalHours " &
                         "FROM time_master JOIN employee_master ON em_eid = tm_eid WHERE tm_date >= ? AND tm_date <= ? AND tm_status <> 9 GROUP BY CASE WHEN tm_type = 1 THEN em_wcid ELSE tm_wcid END) t " &
                         "LEFT JOIN workcode_master ON wm_wcid = tw_wcid ORDER BY tw_wcid", iConn)
-                iAdapter.SelectCommand.Parameters.Add("?sdate", OleDbType.DBTimeStamp).Value = sdate.ToString("MM/dd/yyyy 00:00:00")
-                iAdapter.SelectCommand.Parameters.Add("?edate", OleDbType.DBTimeStamp).Value = DateTimePicker2.Value.ToString("MM/dd/yyyy 00:00:00")
+                iAdapter.SelectCommand.Parameters.Add("?sdate", OleDbType.DBTimeStamp).Value = sdate.Date
+                iAdapter.SelectCommand.Parameters.Add("?edate", OleDbType.DBTimeStamp).Value = DateTimePicker2.Value.Date
                 iAdapter.Fill(t)
                 iConn.Close()
             End If
