@@ -161,7 +161,7 @@ Public Class TimeLoaderTests
         Assert.Empty(tl.GetTimeOffTotals(1, Mon, Sun))
     End Sub
 
-    ''' <summary>With Reset each card starts from 0; without it the totals add up, as in nTimeLoader.</summary>
+    ''' <summary>With Reset each card starts from 0; without it the totals add up.</summary>
     <Fact>
     Public Sub ResetStartsEachEmployeeFromZero()
         For n = 0 To 4
