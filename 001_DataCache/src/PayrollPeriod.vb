@@ -81,9 +81,9 @@ Public Class PayrollPeriod
                     iSeriesCmd.CommandText =
                     "SELECT pp_sdate, pp_edate, pp_lockout FROM payroll_periods WHERE pp_sdate <= ? AND pp_edate >= ?"
                     iSeriesCmd.Parameters.Add("?startDate", OleDbType.DBTimeStamp).Value =
-                    startDate.ToString("MM/dd/yyyy HH:mm:ss")
+                    startDate
                     iSeriesCmd.Parameters.Add("?endDate", OleDbType.DBTimeStamp).Value =
-                    endDate.ToString("MM/dd/yyyy HH:mm:ss")
+                    endDate
 
                     iSeriesCmd.Prepare()
                     Dim iSeriesRdr As OleDbDataReader = iSeriesCmd.ExecuteReader
