@@ -644,12 +644,14 @@ Public Class GenericDataRequests
         Finally
             c.Dispose()
         End Try
-        Try
-            ic.Close()
-        Catch ex As Exception
-        Finally
-            If ic IsNot Nothing Then ic.Dispose()
-        End Try
+        If ic IsNot Nothing Then
+            Try
+                ic.Close()
+            Catch ex As Exception
+            Finally
+                ic.Dispose()
+            End Try
+        End If
     End Sub
     ''' <summary>
     ''' Opens only one connection, chosen by SharedParms._ibmI. On IBM i, ConnString is ignored and
