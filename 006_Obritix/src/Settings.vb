@@ -25,10 +25,7 @@ Public Class Settings
         SaveConstants()
         ' SaveConstants traps its own errors and flags a failure, so the dialog stays open when
         ' the save failed.
-        If saveFailed Then
-            DialogResult = Windows.Forms.DialogResult.None
-            Exit Sub
-        End If
+        If saveFailed Then Exit Sub
         DialogResult = Windows.Forms.DialogResult.OK
         Close()
     End Sub
