@@ -121,9 +121,8 @@ Partial Public Class Document
             ' Runs even after a cancel or failure. The list is gone after any Print call, so a new
             ' Document is needed before adding more.
             If doc IsNot Nothing Then
-                For Each entry As Object In doc
-                    Dim item As Object() = CType(entry, Object())
-                    If CStr(item(0)) = "G" Then CType(item(1), Image).Dispose()
+                For Each entry As Object() In doc
+                    If CStr(entry(0)) = "G" Then DirectCast(entry(1), Image).Dispose()
                 Next
             End If
             doc = Nothing
