@@ -24,7 +24,7 @@ Partial Public Class nTimecardCreate
         ' The start is set to midnight and the end to 23:59:59, so every entry on the last day of
         ' the period is included.
         Dim start_date As Date = DateTimePicker1.Value.Date
-        Dim end_date As Date = DateTimePicker2.Value.Date.Add(New TimeSpan(23, 59, 59))
+        Dim end_date As Date = DateTimePicker2.Value.Date.AddDays(1).AddSeconds(-1)
         Dim save_data As New DataCache.MySQL
         Dim ta_timecard As New DataCache.MySQLTableAdapters.time_cardTableAdapter
         Dim ta_timeoff As New DataCache.MySQLTableAdapters.time_offTableAdapter
