@@ -638,11 +638,7 @@ Public Class TimeLoader
                                     rE.tm_mgrchk = ""
                                 End If
                                 '
-                                If rM.IsNull("tm_mgrts") = False Then
-                                    rE.tm_mgrts = rM.tm_mgrts
-                                Else
-                                    rE.tm_mgrts = ""
-                                End If
+                                rE.tm_mgrts = rM.tm_mgrts
                                 '
                                 dtTC.Rows.Add(rE)
                                 '
@@ -682,11 +678,7 @@ Public Class TimeLoader
                         Else
                             rE.tm_mgrchk = ""
                         End If
-                        If rM.IsNull("tm_mgrts") = False Then
-                            rE.tm_mgrts = rM.tm_mgrts
-                        Else
-                            rE.tm_mgrts = ""
-                        End If
+                        rE.tm_mgrts = rM.tm_mgrts
                         rE.tm_status = rM.tm_status
                         rE.tm_wcid = rM.tm_wcid
                         '
