@@ -130,7 +130,7 @@ Public Class CheckForUpdates
 
             Dim fleInfo As New System.IO.FileInfo(tempPath)
 
-            If fleInfo.Length > 0 Then
+            If e.Error Is Nothing AndAlso Not e.Cancelled AndAlso fleInfo.Length > 0 Then
 
                 If File.Exists(NewFilePath) Then
                     File.Delete(NewFilePath)
