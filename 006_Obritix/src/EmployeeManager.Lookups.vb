@@ -187,6 +187,7 @@ Partial Public Class EmployeeManager
             m.Dispose()
 
             m1?.Dispose()
+            c1?.Dispose()
             loadingSubs = False
 
             setBusy(False)
@@ -291,6 +292,8 @@ Partial Public Class EmployeeManager
         Finally
 
             m.Dispose()
+            m1?.Dispose()
+            c1?.Dispose()
             DataGridTimeDefault.AllowUserToAddRows = True
         End Try
 
