@@ -343,6 +343,7 @@ Partial Public Class EmployeeManager
         Catch ex As Exception
             Err.Trap(ex, Name, "GetEmployeeData", False)
         Finally
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
             cmd.Dispose()
             If prLocked And Not SuperUser And Not HrMgr Then
                 'disable time changes if pr is locked
@@ -350,6 +351,7 @@ Partial Public Class EmployeeManager
                 ButtonTimeoff.Enabled = False
             End If
             icmd?.Dispose()
+            iroot?.Dispose()
         End Try
     End Sub
     Private Sub GetEmployees()
