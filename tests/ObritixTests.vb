@@ -84,6 +84,18 @@ Public Class ObritixTests
             text = String.Join(vbLf, PrintedPages(Sub() Answering(Sub() f.ButtonGenList.PerformClick(), PickPdf)))
             Assert.Matches("W1 - Field\s+103 - Cal Cole\s+W2 - Shop\s+102 - Bob Baker", text)
             Assert.DoesNotContain("Ann", text)
+
+            ' Active Only leaves Cal out of either list; List Workcode adds each subordinate's.
+            TestDb.Exec("UPDATE employee_master SET em_active = 0 WHERE em_eid = 3")
+            f.CheckActiveOnly.Checked = True
+            text = String.Join(vbLf, PrintedPages(Sub() Answering(Sub() f.ButtonGenList.PerformClick(), PickPdf)))
+            Assert.Matches("W2 - Shop\s+102 - Bob Baker", text)
+            Assert.DoesNotContain("Cal", text)
+            f.CheckWorkcode.Checked = False
+            f.CheckListWorkCode.Checked = True
+            text = String.Join(vbLf, PrintedPages(Sub() Answering(Sub() f.ButtonGenList.PerformClick(), PickPdf)))
+            Assert.Matches("101 - Ann Able\s+102 - Bob Baker - W2 \(Shop\)", text)
+            Assert.DoesNotContain("Cal", text)
         End Using
     End Sub
 

@@ -73,7 +73,17 @@ Public Class SubordinateList
                             ' Subordinates are found through es_seid for the current supervisor's
                             ' es_eid. A supervisor with no subordinate rows still prints, followed
                             ' by no indented lines.
-                            MysqlCmd2 = New MySqlCommand("select concat(em_firstname, ' ', em_lastname) as ename, em_export from employee_master where em_eid in(SELECT es_seid FROM  employee_subordinates where es_eid = ?es_eid) order by em_lastname asc", MyMySqlConnection2)
+                            ' The options add to the query as on the iSeries side.
+                            Dim sqlsub As String = "select concat(em_firstname, ' ', em_lastname) as ename, em_export"
+                            Dim fromsub As String = " from employee_master"
+                            Dim wheresub As String = " where em_eid in(SELECT es_seid FROM  employee_subordinates where es_eid = ?es_eid)"
+                            If CheckListWorkCode.Checked Then
+                                sqlsub &= ", em_wcid, wm_desc"
+                                fromsub &= ", workcode_master"
+                                wheresub &= " and em_wcid = wm_wcid"
+                            End If
+                            If CheckActiveOnly.Checked Then wheresub &= " and em_active = 1"
+                            MysqlCmd2 = New MySqlCommand(sqlsub & fromsub & wheresub & " order by em_lastname asc", MyMySqlConnection2)
                             MysqlCmd2.Parameters.AddWithValue("?es_eid", MyReader("es_eid"))
                             If MyMySqlConnection2.State = ConnectionState.Open Then
                             Else
@@ -84,6 +94,7 @@ Public Class SubordinateList
                             If MyReader2.HasRows Then
                                 While MyReader2.Read()
                                     Dim strPrint2 As String = $"{MyReader2("em_export")} - {MyReader2("ename")}"
+                                    If CheckListWorkCode.Checked Then strPrint2 &= $" - {MyReader2("em_wcid")} ({MyReader2("wm_desc")})"
                                     .Add(strPrint2, .fCN10, Brushes.Black, 45, .fCN10.GetHeight, .jL, True)
                                 End While
                             End If
@@ -219,7 +230,7 @@ Public Class SubordinateList
                 ' A heading is printed each time em_wcid changes, so this ORDER BY must keep
                 ' em_wcid first. Otherwise a work code's heading would repeat for every run of
                 ' rows.
-                MySqlCmd = New MySqlCommand("select distinct em_eid, em_firstname, em_lastname, em_wcid, em_export, wm_desc from employee_master, employee_subordinates, workcode_master where em_eid = es_seid and em_wcid = wm_wcid order by em_wcid, em_firstname, em_lastname", MyMySqlConnection)
+                MySqlCmd = New MySqlCommand("select distinct em_eid, em_firstname, em_lastname, em_wcid, em_export, wm_desc from employee_master, employee_subordinates, workcode_master where em_eid = es_seid and em_wcid = wm_wcid" & If(CheckActiveOnly.Checked, " and em_active = 1", "") & " order by em_wcid, em_firstname, em_lastname", MyMySqlConnection)
                 MySqlCmd.Connection = MyMySqlConnection
 
                 If MyMySqlConnection.State = ConnectionState.Open Then
