@@ -506,7 +506,7 @@ Partial Public Class EmployeeManager
                             Else
                                 accessCmd.Parameters.Add("?em_preventActivation", OleDbType.Integer).Value = 0
                             End If
-                            accessCmd.Parameters.Add("?em_card", OleDbType.Integer).Value = card
+                            accessCmd.Parameters.Add("?em_card", OleDbType.Char, 45).Value = card
                             accessCmd.Parameters.Add("?em_username", OleDbType.Char, 10).Value = userID
                             accessCmd.Parameters.Add("?em_eid", OleDbType.Integer).Value = emp
                             accessCmd.Prepare()
