@@ -165,6 +165,19 @@ Public Class TimecardTests
     End Sub
 
     <Fact>
+    Public Sub ReallocatedHoursAreExportedUnderTheirNewWorkCode()
+        ' Bob's punch 2 goes to FIELD. Ann's card, made first, moves it to a row of its own for
+        ' Bob's, and that row must not give way to Bob's punch 1002.
+        Seed.Punch(1, 3, Seed.PeriodStart.AddDays(1), 8)
+        Seed.Punch(2, 4, Seed.PeriodStart.AddDays(1), 8)
+        Seed.Punch(1002, 4, Seed.PeriodStart.AddDays(2), 8, "FIELD")
+        TestDb.Exec("INSERT INTO time_reallocations (ta_tid, ta_wcid, ta_percent, ta_hours) VALUES (2, 'FIELD', 100, 8)")
+        Using f = Window(Seed.PeriodStart, Seed.PeriodEnd, 2)
+            Assert.Equal({"AC,B1,103,8.00,,SHOP,,", "AC,B1,104,16.00,,FIELD,,"}, ExportAdp(f).Skip(1))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AnEmptyPeriodListsNoOneAndLeavesPrintAndExportOff()
         Seed.Punch(1, 3, Seed.PeriodStart.AddDays(1), 8)
         Using f = Window(Seed.PeriodEnd.AddDays(1), Seed.PeriodEnd.AddDays(14), 2)

@@ -743,6 +743,11 @@ Public Class TimeLoader
                                     rec.tm_eid = rTotals.tm_eid
                                     rec.tm_hours = xRow.ta_hours
                                     rec.tm_note = rTotals.tm_note
+                                    ' The made-up id steps past a row that already holds it with these
+                                    ' hours and work code.
+                                    Do While myData.time_card.FindBytm_tidtm_wcidtm_hours(realID, xRow.ta_wcid, xRow.ta_hours) IsNot Nothing
+                                        realID = realID + 10
+                                    Loop
                                     rec.tm_tid = realID
                                     rec.tm_status = rTotals.tm_status
                                     rec.tm_wcid = xRow.ta_wcid
